@@ -1,0 +1,57 @@
+Partial Class frmSettings
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdClose As MyXPButton.MyXPButton
+    Friend WithEvents tabSettings As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents lblDBHinweis As System.Windows.Forms.Label
+    Friend WithEvents Basisdaten As System.Windows.Forms.TabPage
+    Friend WithEvents tabProgrammSettings As System.Windows.Forms.TabPage
+    Friend WithEvents lblTitel As System.Windows.Forms.Label
+    Friend WithEvents cmdDBPathOpen As MyXPButton.MyXPButton
+    Friend WithEvents txtDBPath As System.Windows.Forms.TextBox
+    Friend WithEvents lblDBPath As System.Windows.Forms.Label
+    Friend WithEvents OFD As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents lblBasisdatenTitel As System.Windows.Forms.Label
+    Friend WithEvents cmbHersteller As System.Windows.Forms.ComboBox
+    Friend WithEvents lblHersteller As System.Windows.Forms.Label
+    Friend WithEvents cmbBaureihe As System.Windows.Forms.ComboBox
+    Friend WithEvents lblBaureihe As System.Windows.Forms.Label
+    Friend WithEvents cmdSaveBaureihe As MyXPButton.MyXPButton
+    Friend WithEvents cmdRefreshBaureihe As MyXPButton.MyXPButton
+    Friend WithEvents cmdSchliessen As MyXPButton.MyXPButton
+    Friend WithEvents cmdUpdateBaureihe As MyXPButton.MyXPButton
+    Friend WithEvents cmdOpenDBPath As MyXPButton.MyXPButton
+    Friend WithEvents cmdRefreshBR As MyXPButton.MyXPButton
+    Friend WithEvents cmdDeleteBaureihe As MyXPButton.MyXPButton
+    Friend WithEvents lblKlasse As System.Windows.Forms.Label
+    Friend WithEvents cmdDeleteKlasse As MyXPButton.MyXPButton
+    Friend WithEvents cmdRefreshKlasse As MyXPButton.MyXPButton
+    Friend WithEvents cmdSaveKlasse As MyXPButton.MyXPButton
+    Friend WithEvents cmbKlasse As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTreibstoff As System.Windows.Forms.Label
+    Friend WithEvents cmdDeleteTreibstoff As MyXPButton.MyXPButton
+    Friend WithEvents cmdRefreshTreibstoff As MyXPButton.MyXPButton
+    Friend WithEvents cmdSaveTreibstoff As MyXPButton.MyXPButton
+    Friend WithEvents cmbTreibstoff As System.Windows.Forms.ComboBox
+    Friend WithEvents lblAufbau As System.Windows.Forms.Label
+    Friend WithEvents cmdDeleteAufbau As MyXPButton.MyXPButton
+    Friend WithEvents cmdRefreshAufbau As MyXPButton.MyXPButton
+    Friend WithEvents cmdSaveAufbau As MyXPButton.MyXPButton
+    Friend WithEvents cmbAufbau As System.Windows.Forms.ComboBox
+    Friend WithEvents lblZulassungsart As System.Windows.Forms.Label
+    Friend WithEvents cmdZulassungsartDelete As MyXPButton.MyXPButton
+    Friend WithEvents cmdZulassungsartRefresh As MyXPButton.MyXPButton
+    Friend WithEvents cmdZulassungsartSave As MyXPButton.MyXPButton
+    Friend WithEvents cmbZulassungsart As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTerminart As System.Windows.Forms.Label
+    Friend WithEvents cmdTerminartDelete As MyXPButton.MyXPButton
+    Friend WithEvents cmdTerminartRefresh As MyXPButton.MyXPButton
+    Friend WithEvents cmdTerminartSave As MyXPButton.MyXPButton
+    Friend WithEvents cmbTerminart As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdDeleteGruppe As MyXPButton.MyXPButton
+    Friend WithEvents cmdRefreshGruppen As MyXPButton.MyXPButton
+    Friend WithEvents cmdSaveGruppe As MyXPButton.MyXPButton
+    Friend WithEvents cmbGruppen As System.Windows.Forms.ComboBox
+    Friend WithEvents lblGruppen As System.Windows.Forms.Label
+End Class
