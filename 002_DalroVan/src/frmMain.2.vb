@@ -29,7 +29,6 @@ Partial Public Class frmMain
         End Set
     End Property
 
-    Public Delegate Sub NotifyServer()
 
     Public Property TestZeitraumAbgelaufen As Boolean
         Get

@@ -1,0 +1,5 @@
+Namespace NPCalendarItems
+    Public Class clsCalItems
+        Public Property ID As Double
+    End Class
+End Namespace

@@ -1,0 +1,2 @@
+Public Class clsDraw
+End Class

@@ -1,0 +1,4 @@
+Public Class clsRelationFieldProperty
+    Public Property FieldName As String
+    Public Property ForeignFieldName As String
+End Class

@@ -1,0 +1,4 @@
+Public Class frmProgressbar
+    Inherits System.Windows.Forms.Form
+    Friend WithEvents PRGBar As New System.Windows.Forms.ProgressBar
+End Class

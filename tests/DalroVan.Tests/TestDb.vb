@@ -1,0 +1,35 @@
+Imports System.IO
+Imports Mono.Data.Sqlite
+
+''' <summary>
+''' A fresh database made from the program's own db/Fahrzeuge.sql in a temporary folder: the setting DBPfad
+''' points at it and modMain.Conn is opened on it through clsMain, as the program does at its start.
+''' </summary>
+Public Class TestDb
+    Public Shared Function Create() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "dalrovan-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Dim file As String = Path.Combine(folder, "Fahrzeuge.accdb")
+        Dim script As String = IO.File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Fahrzeuge.sql"))
+        Using con As New SqliteConnection("Data Source=" & file)
+            con.Open()
+            Using cmd As New SqliteCommand(script, con)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        SaveSetting("Cars-Management", "Settings", "DBPfad", file)
+        If DalroVan.modMain.Conn.State <> 0 Then DalroVan.modMain.Conn.Close()
+        DalroVan.modMain.MainCLS.OpenConnection()
+        Return file
+    End Function
+
+    ''' <summary>Runs one statement on the test database directly, beside the program's connection.</summary>
+    Public Shared Function Scalar(ByVal file As String, ByVal sql As String) As Object
+        Using con As New SqliteConnection("Data Source=" & file)
+            con.Open()
+            Using cmd As New SqliteCommand(sql, con)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+End Class
