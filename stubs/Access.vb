@@ -1,6 +1,13 @@
-' STAND-IN for the outside library Microsoft.Office.Interop.Access (+Dao), which can't be had here: only the members the program calls.
-Imports System.Drawing
+' STAND-IN for Microsoft Access (Microsoft.Office.Interop.Access), which can't be had here: only the members the program calls.
+' The database is the SQLite file that the ADODB stand-in also opens (DAO: stubs/Dao.vb). A report named R is the
+' file's VIEW named R, standing in for the rows the report shows: preview shows them in a plain window, printing
+' writes them as text to R.txt in the temporary folder.
+Imports System.Data
+Imports System.IO
 Imports System.Windows.Forms
+Imports Microsoft.VisualBasic
+Imports Mono.Data.Sqlite
+Imports Microsoft.Office.Interop.Access.Dao
 
 Namespace Global.Microsoft.Office.Interop.Access
     Public Enum AcControlType
@@ -16,38 +23,120 @@ Namespace Global.Microsoft.Office.Interop.Access
         acCmdWindowHide = 2
     End Enum
     Public Enum AcView
+        acViewNormal = 0
         acViewPreview = 2
     End Enum
+
     Public Class AccessObject
         Public ReadOnly Property Name As String
+        Friend Sub New(ByVal name As String)
+            Me.Name = name
+        End Sub
     End Class
+
+    ''' <summary>The reports of the current database: its views.</summary>
     Public Class AllObjects
+        Private ReadOnly App As Application
+        Friend Sub New(ByVal app As Application)
+            Me.App = app
+        End Sub
+        Private Function Names() As List(Of String)
+            Return Rows(App.Current, "SELECT name FROM sqlite_master WHERE type = 'view' ORDER BY rowid").Select(Function(r) CStr(r(0))).ToList()
+        End Function
         Public ReadOnly Property Count As Integer
+            Get
+                Return Names().Count
+            End Get
+        End Property
         Default Public ReadOnly Property Item(ByVal index As Object) As AccessObject
             Get
-                Return Nothing
+                Return New AccessObject(Names()(CInt(index)))
             End Get
         End Property
     End Class
+
     Public Class CurrentProject
-        Public ReadOnly Property AllReports As New AllObjects
+        Public ReadOnly Property AllReports As AllObjects
+        Friend Sub New(ByVal app As Application)
+            AllReports = New AllObjects(app)
+        End Sub
     End Class
+
     Public Class DoCmd
+        Private ReadOnly App As Application
+        Friend Sub New(ByVal app As Application)
+            Me.App = app
+        End Sub
+
         Public Sub DeleteObject(ByVal ObjectType As AcObjectType, ByVal ObjectName As Object)
+            Exec(App.Current, "DROP VIEW " & Q(ObjectName))
         End Sub
+
+        ''' <summary>Exports a report of the current database into the database file DatabaseName, replacing one of that name.</summary>
         Public Sub TransferDatabase(ByVal TransferType As AcDataTransferType, ByVal DatabaseType As Object, ByVal DatabaseName As Object, ByVal ObjectType As AcObjectType, ByVal Source As Object, ByVal Destination As Object, ByVal StructureOnly As Object)
+            Dim found As List(Of Object()) = Rows(App.Current, "SELECT sql FROM sqlite_master WHERE type = 'view' AND name = ? COLLATE NOCASE", Source)
+            If found.Count = 0 Then Throw New ArgumentException("The report '" & Source & "' does not exist.")
+            ' The view's query: what follows the view's name and AS.
+            Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(CStr(found(0)(0)), "^\s*CREATE\s+VIEW\s+(""(?:[^""]|"""")*""|\[[^\]]*\]|`[^`]*`|\S+)\s+AS\s", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            Using con As SqliteConnection = Connect(DatabaseName)
+                Exec(con, "DROP VIEW IF EXISTS " & Q(Destination))
+                Exec(con, "CREATE VIEW " & Q(Destination) & " AS " & CStr(found(0)(0)).Substring(m.Length))
+            End Using
         End Sub
+
         Public Sub NavigateTo(ByVal Category As Object)
+            ' There is no navigation pane here.
         End Sub
+
         Public Sub RunCommand(ByVal Command As AcCommand)
+            ' acCmdWindowHide hides the database window, which does not exist here.
         End Sub
-        Public Sub OpenReport(ByVal ReportName As Object, Optional ByVal View As AcView = AcView.acViewPreview, Optional ByVal FilterName As Object = Nothing, Optional ByVal WhereCondition As Object = Nothing)
-        End Sub
+
+        ''' <summary>
+        ''' Opens the report's rows, filtered by WhereCondition (SQL on the view; a table qualifier such as
+        ''' "Lizenzdaten.Key" names the view's columns). Preview shows them in a window; the normal view prints them
+        ''' as text to ReportName.txt in the temporary folder and returns that file's path.
+        ''' </summary>
+        Public Function OpenReport(ByVal ReportName As Object, Optional ByVal View As AcView = AcView.acViewNormal, Optional ByVal FilterName As Object = Nothing, Optional ByVal WhereCondition As Object = Nothing) As String
+            Dim con As SqliteConnection = App.Current
+            Dim name As String = CStr(ReportName)
+            Dim qualifier As String = name
+            Dim where As String = If(WhereCondition Is Nothing, "", CStr(WhereCondition))
+            For Each t As Object() In Rows(con, "SELECT name FROM sqlite_master WHERE type = 'table'")
+                If where.IndexOf(CStr(t(0)) & ".", StringComparison.OrdinalIgnoreCase) >= 0 Then qualifier = CStr(t(0))
+            Next
+            Dim table As New DataTable(name)
+            Using cmd As New SqliteCommand("SELECT * FROM " & Q(name) & " AS " & Q(qualifier) & If(where = "", "", " WHERE " & where), con),
+                  rd As SqliteDataReader = cmd.ExecuteReader()
+                table.Load(rd)
+            End Using
+            If View = AcView.acViewPreview Then
+                Dim frm As New Form With {.Text = name, .Width = 640, .Height = 400}
+                frm.Controls.Add(New DataGridView With {.Dock = DockStyle.Fill, .DataSource = table, .ReadOnly = True, .AllowUserToAddRows = False})
+                frm.Show()
+                Return Nothing
+            End If
+            Dim file As String = Path.Combine(Path.GetTempPath(), name & ".txt")
+            Using w As New StreamWriter(file)
+                w.WriteLine(name)
+                w.WriteLine(String.Join(vbTab, table.Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName)))
+                For Each r As DataRow In table.Rows
+                    w.WriteLine(String.Join(vbTab, r.ItemArray.Select(Function(v) Convert.ToString(v))))
+                Next
+            End Using
+            Return file
+        End Function
     End Class
+
     Public Class Application
-        Public ReadOnly Property DBEngine As New Dao.DBEngine
-        Public ReadOnly Property CurrentProject As New CurrentProject
-        Public ReadOnly Property DoCmd As New DoCmd
+        Private _Current As SqliteConnection
+        Public ReadOnly Property DBEngine As New DBEngine
+        Public ReadOnly Property CurrentProject As CurrentProject
+        Public ReadOnly Property DoCmd As DoCmd
+        Public Sub New()
+            CurrentProject = New CurrentProject(Me)
+            DoCmd = New DoCmd(Me)
+        End Sub
         Public ReadOnly Property Application As Application
             Get
                 Return Me
@@ -55,144 +144,22 @@ Namespace Global.Microsoft.Office.Interop.Access
         End Property
         Public Property Visible As Boolean
         Public Sub OpenCurrentDatabase(ByVal filepath As String, Optional ByVal Exclusive As Boolean = False)
+            If _Current IsNot Nothing Then Throw New InvalidOperationException("A database is already open.")
+            _Current = Connect(filepath)
         End Sub
         Public Sub CloseCurrentDatabase()
+            If _Current IsNot Nothing Then _Current.Close()
+            _Current = Nothing
         End Sub
+        Friend ReadOnly Property Current As SqliteConnection
+            Get
+                If _Current Is Nothing Then Throw New InvalidOperationException("No database is open.")
+                Return _Current
+            End Get
+        End Property
     End Class
+
     Public Class ApplicationClass
         Inherits Application
-    End Class
-End Namespace
-Namespace Global.Microsoft.Office.Interop.Access.Dao
-    Public Enum DataTypeEnum
-        dbBoolean = 1
-        dbInteger = 3
-        dbText = 10
-    End Enum
-    Public Class DBEngine
-        Public Function OpenDatabase(ByVal Name As String) As Database
-            Return Nothing
-        End Function
-    End Class
-    Public Class [Property]
-        Public Property Name As String
-        Public Property Value As Object
-    End Class
-    Public Class Properties
-        Public ReadOnly Property Count As Integer
-        Default Public ReadOnly Property Item(ByVal index As Object) As [Property]
-            Get
-                Return Nothing
-            End Get
-        End Property
-        Public Sub Delete(ByVal Name As String)
-        End Sub
-        Public Sub Refresh()
-        End Sub
-        Public Sub Append(ByVal obj As Object)
-        End Sub
-    End Class
-    Public Class Field
-        Public Property Name As String
-        Public Property Type As Short
-        Public Property Size As Integer
-        Public Property Attributes As Integer
-        Public Property AllowZeroLength As Boolean
-        Public Property Required As Boolean
-        Public Property DefaultValue As Object
-        Public Property ValidationText As String
-        Public Property ValidationRule As String
-        Public Property OrdinalPosition As Short
-        Public Property ForeignName As String
-        Public ReadOnly Property Properties As New Properties
-        Public Function CreateProperty(Optional ByVal Name As Object = Nothing, Optional ByVal Type As Object = Nothing, Optional ByVal Value As Object = Nothing) As [Property]
-            Return Nothing
-        End Function
-    End Class
-    Public Class Fields
-        Implements IEnumerable
-        Public ReadOnly Property Count As Short
-        Default Public ReadOnly Property Item(ByVal index As Object) As Field
-            Get
-                Return Nothing
-            End Get
-        End Property
-        Public Sub Append(ByVal obj As Object)
-        End Sub
-        Public Sub Refresh()
-        End Sub
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Nothing
-        End Function
-    End Class
-    Public Class Index
-        Public Property Name As String
-        Public Property IgnoreNulls As Boolean
-        Public Property Primary As Boolean
-        Public Property Unique As Boolean
-        Public Property Fields As Object
-    End Class
-    Public Class Indexes
-        Public ReadOnly Property Count As Short
-        Default Public ReadOnly Property Item(ByVal index As Object) As Index
-            Get
-                Return Nothing
-            End Get
-        End Property
-        Public Sub Append(ByVal obj As Object)
-        End Sub
-    End Class
-    Public Class TableDef
-        Public Property Name As String
-        Public ReadOnly Property Fields As New Fields
-        Public ReadOnly Property Indexes As New Indexes
-        Public Function CreateField(Optional ByVal Name As Object = Nothing, Optional ByVal Type As Object = Nothing, Optional ByVal Size As Object = Nothing) As Field
-            Return Nothing
-        End Function
-        Public Function CreateIndex(Optional ByVal Name As Object = Nothing) As Index
-            Return Nothing
-        End Function
-    End Class
-    Public Class TableDefs
-        Public ReadOnly Property Count As Short
-        Default Public ReadOnly Property Item(ByVal index As Object) As TableDef
-            Get
-                Return Nothing
-            End Get
-        End Property
-        Public Sub Append(ByVal obj As Object)
-        End Sub
-    End Class
-    Public Class Relation
-        Public Property Name As String
-        Public Property Table As String
-        Public Property ForeignTable As String
-        Public Property Attributes As Integer
-        Public ReadOnly Property Fields As New Fields
-        Public Function CreateField(Optional ByVal Name As Object = Nothing, Optional ByVal Type As Object = Nothing, Optional ByVal Size As Object = Nothing) As Field
-            Return Nothing
-        End Function
-    End Class
-    Public Class Relations
-        Public ReadOnly Property Count As Short
-        Default Public ReadOnly Property Item(ByVal index As Object) As Relation
-            Get
-                Return Nothing
-            End Get
-        End Property
-        Public Sub Append(ByVal obj As Object)
-        End Sub
-    End Class
-    Public Class Database
-        Public ReadOnly Property TableDefs As New TableDefs
-        Public ReadOnly Property Relations As New Relations
-        Public Function CreateRelation(Optional ByVal Name As Object = Nothing, Optional ByVal Table As Object = Nothing, Optional ByVal ForeignTable As Object = Nothing, Optional ByVal Attributes As Object = Nothing) As Relation
-            Return Nothing
-        End Function
-        Public Function CreateTableDef(Optional ByVal Name As Object = Nothing) As TableDef
-            Return Nothing
-        End Function
-        Public Sub Close()
-        End Sub
     End Class
 End Namespace

@@ -144,6 +144,7 @@ Module modDB
                 cRelation.ForeignTable = reldefs.Item(i).ForeignTable
                 cRelation.Name = reldefs.Item(i).Name
                 cRelation.Table = reldefs.Item(i).Table
+                collRelationFields = New clsRelationFields
                 For z = 0 To rDef.Fields.Count - 1
                     rFld = rDef.Fields.Item(z)
                     cRelationFieldProperty = New clsRelationFieldProperty
@@ -439,8 +440,8 @@ L0:
         For i = 1 To iCount
 
             Err.Clear()
-            ' Relations are looked up by the string keys "1" to iCount.
-            cRelation = collRelations.ClassRelations.Item(CStr(i))
+            ' Relations are taken in the order they were read.
+            cRelation = collRelations.ClassRelations.Values.ElementAt(i - 1)
             rdef = cRelation.RelationFieldObject
             ' The target relation gets the template's name with the prefix "T_". Table, foreign
             ' table and attributes come straight from the template.
@@ -448,11 +449,12 @@ L0:
 
             bErr = False
             Fields = rdef.ClassFields
-            rFld = Fields(i)
+            For Each rFld In Fields.Values
 
             fld = relObj.CreateField(rFld.FieldName)
             fld.ForeignName = rFld.ForeignFieldName
             relObj.Fields.Append(fld)
+            Next
             If Err.Number <> 0 Then
                 bErr = True
             End If
@@ -477,7 +479,7 @@ L0:
         Dim C1 As Object
         For Each fld1 In tdef.Fields
             C1 = collTables.ClassTables(X).collFields.ClassFields
-            For index0 As Object = 1 To C1.Count - 1
+            For index0 As Object = 0 To C1.Count - 1
                 If fld1.Name = C1.Item(index0).FieldName Then
                     If C1.Item(index0).Description <> "" Then
                         fld1.Properties.Item("Description").Value = C1.Item(index0).Description
@@ -558,14 +560,14 @@ weiter1:
         tdef = DBZiel.CreateTableDef([myClass].Tablename)
         With [myClass]
 
-            For Class_Field = 1 To .collFields.ClassFields.Count
+            For Class_Field = 0 To .collFields.ClassFields.Count - 1
 
                 cFields = .collFields.ClassFields.Item(Class_Field)
                 bErr = CreateField(tdef)
 
             Next
             collIndex = collTables.ClassTables.Item(T).IndexItem
-            For Class_Field = 1 To collIndex.iCount
+            For Class_Field = 0 To collIndex.iCount - 1
                 cIndex = collIndex.ClassIndex.Item(Class_Field)
                 idx = tdef.CreateIndex
                 With idx
@@ -683,7 +685,7 @@ SetTableColumnDescriptions_Continue:
         ' Conn and OLEDBConn are closed before Access opens the files. They are reopened at the
         ' end of this method, and only if no step before that throws.
         Conn.Close()
-        OLEDBConn.Close()
+        OLEDBConn?.Close()
         AppSource = New Microsoft.Office.Interop.Access.Application
         AppDest = New Microsoft.Office.Interop.Access.Application
         ' AppSource opens the copy under the startup folder's db directory, and AppDest opens the

@@ -54,3 +54,5 @@ CREATE TABLE Tankdaten (ID INTEGER PRIMARY KEY AUTOINCREMENT, FahrzeugID INTEGER
   Kartennummer TEXT, Bemerkungen TEXT, ErfassDatum TEXT, ErfassZeit TEXT);
 CREATE TABLE Lizenzdaten ([Key] TEXT, [Anz] INTEGER, Edition TEXT, Zahlung TEXT, [Datum] TEXT);
 CREATE TABLE Sprachen (ID INTEGER PRIMARY KEY, Deutsch TEXT, Englisch TEXT);
+-- Reports: the Access stand-in shows a report named R as the rows of the view R.
+CREATE VIEW Lizenzinfos AS SELECT [Key], Anz, Edition, Zahlung, Datum FROM Lizenzdaten;
