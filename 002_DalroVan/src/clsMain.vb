@@ -1,12 +1,35 @@
 Public Class clsMain
     Public Property bViewTermineErledigt As Boolean
     Public Property FahrtenArt As String
+    ''' <summary>
+    ''' Opens modMain.Conn on the database at GetDBPfad. If that fails, Conn stays closed; the callers
+    ''' test Conn.State.
+    ''' </summary>
     Public Sub OpenConnection()
+        Try
+            Conn.Open("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & GetDBPfad())
+        Catch ex As Exception
+        End Try
     End Sub
+    ''' <summary>
+    ''' Opens modMain.OLEDBConn on the same file. Mono has no OleDb: constructing an OleDbConnection
+    ''' there throws and its finalizer then ends the process, so on Mono OLEDBConn stays Nothing.
+    ''' </summary>
     Public Sub OpenOLEDBConnection()
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then Exit Sub
+        Try
+            OLEDBConn = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & GetDBPfad())
+            OLEDBConn.Open()
+        Catch ex As Exception
+        End Try
     End Sub
+    ''' <summary>
+    ''' The setting DBPfad; without it, db\Fahrzeuge.accdb beside the program.
+    ''' </summary>
     Public Function GetDBPfad() As String
-        Return ""
+        Dim DBPfad As String = GetSetting("Cars-Management", "Settings", "DBPfad", "")
+        If DBPfad = "" Then DBPfad = IO.Path.Combine(Application.StartupPath, "db", "Fahrzeuge.accdb")
+        Return DBPfad
     End Function
     Public Function LoadBild(ByVal Hersteller As String, ByVal Kennzeichen As String) As String
         Return ""
