@@ -1,3 +1,4 @@
+Imports System.IO
 Imports DalroVan
 
 ''' <summary>
@@ -17,5 +18,49 @@ Public Class DatabaseTests
         Assert.Equal(Deutsch, modMain.MyNSLabels.GetItem(458, 1))
         Assert.Equal(Englisch, modMain.MyNSLabels.GetItem(458, 2))
         Assert.Equal("", modMain.MyNSLabels.GetItem(9999, 1))
+    End Sub
+
+    <Fact>
+    Public Sub TermineAddInsertsAPrivateAppointmentOnlyOncePerDateAndTime()
+        Dim file As String = TestDb.Create()
+        modMain.FahrzeugID = 7
+        For i As Integer = 1 To 2
+            modMain.TermineAdd(#3/12/2024#, #3/12/2024 9:05:00 AM#, "Service 'A'", 42, New ListView, New ListView)
+        Next
+        Assert.Equal(1L, TestDb.Scalar(file, "Select Count(*) From Termine"))
+        Assert.Equal("7|Privater Termin|12.03.2024|09:05|0|Service 'A'|42", TestDb.Scalar(file,
+            "Select FahrzeugID || '|' || Terminart || '|' || Datum || '|' || Zeit || '|' || Erledigt || '|' || Bemerkungen || '|' || CalenderID From Termine"))
+    End Sub
+
+    <Fact>
+    Public Sub CopyDBCopiesTheDatabaseIntoTheBackupFolder()
+        Dim file As String = TestDb.Create()
+        Dim backup As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "drive_c", "TMP")
+        Assert.False(Directory.Exists(backup), "needs a fresh HOME")
+        SaveSetting("Cars-Management", "Settings", "DBCopy", "1")
+        modMain.CopyDB()
+        Assert.Equal(IO.File.ReadAllBytes(file), IO.File.ReadAllBytes(Path.Combine(backup, "Fahrzeuge.accdb")))
+        Directory.Delete(backup, True)
+    End Sub
+
+    <Fact>
+    Public Sub ReadSettingsGivesGermanAndFrancsWithoutSettingsAndKeepsAStoredChoice()
+        Dim Previous As clsSettings.Settings = modMain.cSettings
+        Try
+            For Each k As String In {"SprachID", "WährungID"}
+                If GetSetting("Cars-Management", "Settings", k) <> "" Then DeleteSetting("Cars-Management", "Settings", k)
+            Next
+            modMain.cSettings = New clsSettings.Settings
+            modSettings.ReadSettings()
+            Assert.Equal("1 Deutsch 1 CHF", String.Join(" ", cSettings.SprachID, cSettings.Sprache, cSettings.WährungID, cSettings.Währung))
+            SaveSetting("Cars-Management", "Settings", "SprachID", "2")
+            SaveSetting("Cars-Management", "Settings", "WährungID", "3")
+            modSettings.ReadSettings()
+            Assert.Equal("2 Englisch 3 USD", String.Join(" ", cSettings.SprachID, cSettings.Sprache, cSettings.WährungID, cSettings.Währung))
+        Finally
+            DeleteSetting("Cars-Management", "Settings", "SprachID")
+            DeleteSetting("Cars-Management", "Settings", "WährungID")
+            modMain.cSettings = Previous
+        End Try
     End Sub
 End Class
