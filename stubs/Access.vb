@@ -103,7 +103,7 @@ Namespace Global.Microsoft.Office.Interop.Access
             Dim qualifier As String = name
             Dim where As String = If(WhereCondition Is Nothing, "", CStr(WhereCondition))
             For Each t As Object() In Rows(con, "SELECT name FROM sqlite_master WHERE type = 'table'")
-                If where.IndexOf(CStr(t(0)) & ".", StringComparison.OrdinalIgnoreCase) >= 0 Then qualifier = CStr(t(0))
+                If Text.RegularExpressions.Regex.IsMatch(where, "(?<!\w)\[?" & Text.RegularExpressions.Regex.Escape(CStr(t(0))) & "\]?\.", Text.RegularExpressions.RegexOptions.IgnoreCase) Then qualifier = CStr(t(0))
             Next
             Dim table As New DataTable(name)
             Using cmd As New SqliteCommand("SELECT * FROM " & Q(name) & " AS " & Q(qualifier) & If(where = "", "", " WHERE " & where), con),

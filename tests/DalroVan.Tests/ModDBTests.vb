@@ -1,0 +1,82 @@
+Imports System.IO
+Imports Microsoft.Office.Interop.Access.Dao
+
+Public Class ModDBTests
+    ''' <summary>Clicks OK on the message boxes the code under test shows (ReadVorlageTabelle reports its success).</summary>
+    Private Class MsgBoxCloser
+        Implements IDisposable
+        Private ReadOnly Clock As New Timer With {.Interval = 200}
+        Public Sub New()
+            AddHandler Clock.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                           If f.GetType().Name = "MessageBoxForm" Then f.Close()
+                                       Next
+                                   End Sub
+            Clock.Start()
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Clock.Dispose()
+        End Sub
+    End Class
+
+    Private Shared Function Description(ByVal file As String, ByVal table As String, ByVal field As String) As Object
+        Dim db As Database = New Microsoft.Office.Interop.Access.Application().DBEngine.OpenDatabase(file)
+        Try
+            Return db.TableDefs(table).Fields(field).Properties("Description").Value
+        Finally
+            db.Close()
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub CheckTablesAndFieldsPutsBackTheTemplatesTableColumnAndIndexWithDescriptions()
+        Dim template As String = TestDb.Create()
+        TestDb.Scalar(template, "CREATE INDEX ixFahrtenbuchFahrzeugDatum ON Fahrtenbuch (FahrzeugID, Datum)")
+        Dim db As Database = New Microsoft.Office.Interop.Access.Application().DBEngine.OpenDatabase(template)
+        Dim fld As Field = db.TableDefs("Anlässe").Fields("Anlass")
+        fld.Properties.Append(fld.CreateProperty("Description", DataTypeEnum.dbText, "Anlass der Fahrt"))
+        db.Close()
+        Dim work As String = TestDb.Create()
+        TestDb.Scalar(work, "DROP TABLE Anlässe")
+        TestDb.Scalar(work, "ALTER TABLE Kontakte DROP COLUMN Bild")
+
+        Using New MsgBoxCloser()
+            DalroVan.modDB.ReadVorlageTabelle(template)
+        End Using
+        DalroVan.modDB.OpenZielDatenbank(work)
+        DalroVan.modDB.CheckTablesAndFields()
+
+        Assert.Equal("CREATE TABLE ""Anlässe"" (""ID"" INTEGER PRIMARY KEY AUTOINCREMENT, ""Anlass"" TEXT)", TestDb.Scalar(work, "SELECT sql FROM sqlite_master WHERE name = 'Anlässe'"))
+        Assert.Equal(1L, TestDb.Scalar(work, "SELECT count(*) FROM pragma_table_info('Kontakte') WHERE name = 'Bild'"))
+        Assert.Equal("FahrzeugID,Datum", TestDb.Scalar(work, "SELECT group_concat(name) FROM pragma_index_info('ixFahrtenbuchFahrzeugDatum')"))
+        ' The template's description, or else the field's name spaced at its capitals.
+        Assert.Equal("Anlass der Fahrt", Description(work, "Anlässe", "Anlass"))
+        Assert.Equal("I D", Description(work, "Anlässe", "ID"))
+    End Sub
+
+    <Fact>
+    Public Sub CopyReportsReplacesTheReportsWithTheTemplatesAndReopensTheConnection()
+        ' The template is db\Fahrzeuge.accdb beside the program; under the test runner that is the runner's folder.
+        Dim template As String = Path.Combine(Application.StartupPath, "db", "Fahrzeuge.accdb")
+        Dim made As Boolean = Not File.Exists(template)
+        If made Then
+            Directory.CreateDirectory(Path.GetDirectoryName(template))
+            File.Copy(TestDb.Create(), template)
+        End If
+        Dim work As String = TestDb.Create()
+        TestDb.Scalar(work, "DROP VIEW Lizenzinfos")
+        TestDb.Scalar(work, "CREATE VIEW Alt AS SELECT ID FROM Fahrzeuge")
+        Try
+            DalroVan.modDB.CopyReports()
+
+            Assert.Equal(TestDb.Scalar(template, "SELECT group_concat(name) FROM sqlite_master WHERE type = 'view'"),
+                         TestDb.Scalar(work, "SELECT group_concat(name) FROM sqlite_master WHERE type = 'view'"))
+            Dim rs As New ADODB.Recordset
+            rs.Open("Select * From Lizenzinfos", DalroVan.modMain.Conn, 3, 3)
+            Assert.True(rs.EOF)
+            rs.Close()
+        Finally
+            If made Then File.Delete(template)
+        End Try
+    End Sub
+End Class
