@@ -585,6 +585,28 @@ namespace OSSMTP
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(0x6003003d)]
         public virtual extern void SaveToEML([MarshalAs(UnmanagedType.BStr), In] string FILE_NAME);
+
+        /// <summary>
+        /// The runtime routes adding and removing these handlers to the event provider named by
+        /// __SMTPSession_Event's ComEventInterface attribute.
+        /// </summary>
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __SMTPSession_ConnectSMTPEventHandler ConnectSMTP;
+
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __SMTPSession_SendSMTPEventHandler SendSMTP;
+
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __SMTPSession_CloseSMTPEventHandler CloseSMTP;
+
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __SMTPSession_StatusChangedEventHandler StatusChanged;
+
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __SMTPSession_ErrorSMTPEventHandler ErrorSMTP;
+
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __SMTPSession_MessageSavedEventHandler MessageSaved;
     }
 
     /// <summary>
@@ -681,6 +703,16 @@ namespace OSSMTP
     }
 
     /// <summary>
+    /// Interface SMTPSession
+    /// </summary>
+    [ComImport, Guid("15E9FB63-238F-4848-B777-D38E0139F5F8"), CoClass(typeof(SMTPSessionClass))]
+    public interface SMTPSession : _SMTPSession, __SMTPSession_Event
+    {
+        // The coclass interface carries the default interface's ID and adds no member of its own:
+        // the methods come from _SMTPSession, the events from __SMTPSession_Event.
+    }
+
+    /// <summary>
     /// Interface __SMTPSession
     /// </summary>
     [Guid("B39F1962-480F-40F1-AF02-44B69014F384"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
@@ -716,6 +748,30 @@ namespace OSSMTP
 
         [MethodImpl(MethodImplOptions.InternalCall | MethodImplOptions.PreserveSig), DispId(6)]
         void MessageSaved();
+    }
+
+    /// <summary>
+    /// Interface __SMTPSession_Event
+    /// </summary>
+    [ComEventInterface(typeof(__SMTPSession), typeof(__SMTPSession_EventProvider)), TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
+    public interface __SMTPSession_Event
+    {
+        /// <summary>
+        /// For a COM object the runtime reads the ComEventInterface attribute above and creates the
+        /// event provider it names with that object; adding or removing a handler then advises or
+        /// unadvises one sink on the source interface __SMTPSession.
+        /// </summary>
+        event __SMTPSession_ConnectSMTPEventHandler ConnectSMTP;
+
+        event __SMTPSession_SendSMTPEventHandler SendSMTP;
+
+        event __SMTPSession_CloseSMTPEventHandler CloseSMTP;
+
+        event __SMTPSession_StatusChangedEventHandler StatusChanged;
+
+        event __SMTPSession_ErrorSMTPEventHandler ErrorSMTP;
+
+        event __SMTPSession_MessageSavedEventHandler MessageSaved;
     }
 
     /// <summary>
