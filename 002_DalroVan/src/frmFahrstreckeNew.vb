@@ -50,7 +50,7 @@ Public Class frmFahrstreckeNew
                 MyRS.Close()
                 MyRS = Nothing
 
-                If MyRet = MsgBoxResult.Ok Then
+                If MyRet = MsgBoxResult.Ok Or MyRet = MsgBoxResult.Yes Then
                     strSQL = "Select Count(ID)+1 As NR From Route"
                     MyRS = New Recordset
                     MyRS.Open(strSQL, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)

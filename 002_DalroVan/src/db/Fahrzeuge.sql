@@ -209,7 +209,7 @@ INSERT INTO Sprachen (ID, Deutsch, Englisch) VALUES
 (182, 'Willkommen bei PW-Soft', 'Welcome to PW-Soft'),
 (183, 'Verwalten Sie Ihre Fahrzeuge mit Fahrtenbuch, Tankdaten, Kosten, Schlüsseln, Dokumenten, Kontakten, Reifen, Reparaturen, Schäden und Terminen an einem Ort.', 'Manage your vehicles with trip log, fuel data, costs, keys, documents, contacts, tyres, repairs, damage and appointments in one place.');
 INSERT INTO Sprachen (ID, Deutsch, Englisch) VALUES
-(184, 'Die Testphase von PW-Soft beträgt noch [$] Tage', 'The trial period of PW-Soft has [$] days left'),
+(184, 'Die Testphase beträgt noch [$] Tage', 'The trial period has [$] days left'),
 (185, 'Erledigte Termine ausblenden', 'Hide completed appointments'),
 (186, 'Erledigte Termine anzeigen', 'Show completed appointments'),
 (189, 'Bitte nur Zahlen eingeben.', 'Please enter numbers only.'),
