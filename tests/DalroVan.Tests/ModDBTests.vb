@@ -29,12 +29,20 @@ Public Class ModDBTests
     End Function
 
     <Fact>
-    Public Sub CheckTablesAndFieldsPutsBackTheTemplatesTableColumnAndIndexWithDescriptions()
+    Public Sub CheckTablesAndFieldsPutsBackTheTemplatesTableColumnIndexAndRelationsWithDescriptions()
         Dim template As String = TestDb.Create()
         TestDb.Scalar(template, "CREATE INDEX ixFahrtenbuchFahrzeugDatum ON Fahrtenbuch (FahrzeugID, Datum)")
         Dim db As Database = New Microsoft.Office.Interop.Access.Application().DBEngine.OpenDatabase(template)
         Dim fld As Field = db.TableDefs("Anlässe").Fields("Anlass")
         fld.Properties.Append(fld.CreateProperty("Description", DataTypeEnum.dbText, "Anlass der Fahrt"))
+        ' Two relations on the same field name.
+        For Each child As String In {"Termine", "Kontakte"}
+            Dim rel As Relation = db.CreateRelation("Fahrzeug" & child, "Fahrzeuge", child, 0)
+            Dim relField As Field = rel.CreateField("ID")
+            relField.ForeignName = "FahrzeugID"
+            rel.Fields.Append(relField)
+            db.Relations.Append(rel)
+        Next
         db.Close()
         Dim work As String = TestDb.Create()
         TestDb.Scalar(work, "DROP TABLE Anlässe")
@@ -49,6 +57,8 @@ Public Class ModDBTests
         Assert.Equal("CREATE TABLE ""Anlässe"" (""ID"" INTEGER PRIMARY KEY AUTOINCREMENT, ""Anlass"" TEXT)", TestDb.Scalar(work, "SELECT sql FROM sqlite_master WHERE name = 'Anlässe'"))
         Assert.Equal(1L, TestDb.Scalar(work, "SELECT count(*) FROM pragma_table_info('Kontakte') WHERE name = 'Bild'"))
         Assert.Equal("FahrzeugID,Datum", TestDb.Scalar(work, "SELECT group_concat(name) FROM pragma_index_info('ixFahrtenbuchFahrzeugDatum')"))
+        Assert.Equal("T_FahrzeugTermine Fahrzeuge.ID Termine.FahrzeugID,T_FahrzeugKontakte Fahrzeuge.ID Kontakte.FahrzeugID",
+                     TestDb.Scalar(work, "SELECT group_concat(Name || ' ' || TableName || '.' || FieldName || ' ' || ForeignTable || '.' || ForeignName) FROM MSysRelations"))
         ' The template's description, or else the field's name spaced at its capitals.
         Assert.Equal("Anlass der Fahrt", Description(work, "Anlässe", "Anlass"))
         Assert.Equal("I D", Description(work, "Anlässe", "ID"))
