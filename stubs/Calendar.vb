@@ -1,7 +1,8 @@
 ' STAND-IN for the calendar control library (Calendar, CalendarItem, MonthView, CalendarHighlightRange and
 ' CalendarColorTable in namespace System.Windows.Forms.Calendar), which can't be had here: a Calendar that paints
 ' the items of its view range (ViewStart to ViewEnd) as days with a time scale (up to 7 days) or as a month
-' grid, a click selecting an item, and a MonthView month grid with its arrows, selection and holiday colours.
+' grid, a click selecting an item, its text edited in place, and a MonthView month grid with its arrows,
+' selection and holiday colours.
 ' Only the members the program calls, plus the view range, the item looks and the selection that its calendar
 ' code sets and reads.
 Imports System.Drawing
@@ -197,6 +198,8 @@ Namespace Global.System.Windows.Forms.Calendar
         Private _selStart As Date
         Private _selEnd As Date
         Private _pendingRow As Integer
+        Private _editBox As TextBox
+        Private _editItem As CalendarItem
 
         Public Property HighlightRanges As CalendarHighlightRange() = New CalendarHighlightRange() {}
         Public ReadOnly Property Items As CalendarItemCollection
@@ -561,6 +564,35 @@ Namespace Global.System.Windows.Forms.Calendar
                 If dayColumns Then flags = flags Or TextFormatFlags.WordBreak Else flags = flags Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine
                 TextRenderer.DrawText(g, it.StartDate.ToString("HH:mm") & " " & it.Text, Font, textRect, Color.Black, flags)
             End If
+        End Sub
+
+        ' The item's text is edited in a box over the item (when it is shown): Enter or leaving the box
+        ' keeps the text, Esc drops it.
+        Public Sub EditItem(ByVal item As CalendarItem)
+            Dim place As KeyValuePair(Of CalendarItem, Rectangle) = ItemPlaces().FirstOrDefault(Function(p) p.Key Is item)
+            If place.Key Is Nothing Then Return
+            EndEdit(False)
+            _editItem = item
+            _editBox = New TextBox With {.Text = item.Text, .Bounds = place.Value}
+            AddHandler _editBox.KeyDown, Sub(s, e)
+                                             If e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Escape Then
+                                                 e.SuppressKeyPress = True
+                                                 EndEdit(e.KeyCode = Keys.Enter)
+                                             End If
+                                         End Sub
+            AddHandler _editBox.Leave, Sub() EndEdit(True)
+            Controls.Add(_editBox)
+            _editBox.Focus()
+            _editBox.SelectAll()
+        End Sub
+
+        Private Sub EndEdit(ByVal keep As Boolean)
+            If _editBox Is Nothing Then Return
+            Dim box As TextBox = _editBox
+            _editBox = Nothing
+            If keep Then _editItem.Text = box.Text
+            Controls.Remove(box)
+            box.Dispose()
         End Sub
 
         ' A click (any button) selects the item under the pointer, and the time slot or day there.

@@ -291,9 +291,9 @@ Module modMain
 
         MyTerminRec = New ADODB.Recordset
 
-        ' Finds an appointment of any vehicle at the same date and time. If none exists, a new one
+        ' Finds the appointment linked to the calendar item by CalenderID. If none exists, a new one
         ' is inserted as 'Privater Termin', not done.
-        SQLString = "Select ID, Datum, Zeit From Termine Where Datum = '" & Startdatum.ToString("dd.MM.yyyy") & "' And Zeit = '" & Startzeit.ToString("HH:mm") & "'"
+        SQLString = "Select ID, Datum, Zeit From Termine Where CalenderID = " & CalenderID
 
         MyTerminRec.Open(SQLString, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
 
@@ -306,7 +306,6 @@ Module modMain
             Conn.Execute(SQLString)
         Else
             If MyTerminRec.Fields("Datum").Value <> Startdatum.ToString("dd.MM.yyyy") Or MyTerminRec.Fields("Zeit").Value <> Startzeit.ToString("HH:mm") Then
-                ' Updates by CalenderID, not by the row found above.
                 SQLString = "Update Termine Set Datum = '" & Startdatum.ToString("dd.MM.yyyy") & "', Zeit = '" & Startzeit.ToString("HH:mm") & "' Where CalenderID = " & CalenderID
                 Conn.Execute(SQLString)
             End If

@@ -21,8 +21,9 @@ Public Class ItemInfo
     Public G As Integer
     Public B As Integer
 
-    Private pattern As HatchStyle
-    Private patternColor As Color
+    Public pattern As HatchStyle
+    ' The pattern's colour as ARGB (like A/R/G/B, which a Color field can't be stored as); 0: no pattern.
+    Public patternColor As Integer
 
     Sub New()
 
