@@ -246,4 +246,9 @@ Partial Public Class frmMain
         Erinnerung = New frmErinnerung
         Erinnerung.Show(Me)
     End Sub
+
+    ' The form does not dispose its components, so T1 would go on after it has closed.
+    Private Sub frmMain_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        T1.Enabled = False
+    End Sub
 End Class

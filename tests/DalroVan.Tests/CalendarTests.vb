@@ -27,6 +27,7 @@ Public Class CalendarTests
         fm.Show()
         Application.DoEvents()
         modMain.FahrzeugID = 1
+        fm.cmdKalender.PerformClick()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
