@@ -1,6 +1,6 @@
 ' STAND-IN for the EnhancedPanel control library (EnhancedPanel.EnhancedPanel.PSLPanel), which can't be had
-' here: a Panel that paints a gradient background, a caption band and a border as set. Only the members the
-' program calls.
+' here: a Panel that paints a gradient background, a caption band and a border as set. Its child controls sit
+' in the area beside the caption (their Location counts from there). Only the members the program calls.
 Imports System.Drawing
 Imports System.Drawing.Drawing2D
 Imports System.Windows.Forms
@@ -25,15 +25,50 @@ Namespace Global.EnhancedPanel
             Inherits System.Windows.Forms.Panel
 
             Private _captionText As String = ""
+            Private _captionHeight As Integer = 22
+            Private _captionPosition As CaptionPositions = CaptionPositions.Top
+            Private _captionVisible As Boolean = True
+            ' Holds the child controls, beside the caption and inside the border.
+            Private ReadOnly _body As New Panel() With {.BackColor = Color.Transparent}
+
+            Public Property CaptionHeight As Integer
+                Get
+                    Return _captionHeight
+                End Get
+                Set(value As Integer)
+                    _captionHeight = value
+                    PerformLayout()
+                    Invalidate()
+                End Set
+            End Property
+
+            Public Property CaptionPosition As CaptionPositions
+                Get
+                    Return _captionPosition
+                End Get
+                Set(value As CaptionPositions)
+                    _captionPosition = value
+                    PerformLayout()
+                    Invalidate()
+                End Set
+            End Property
+
+            Public Property CaptionVisible As Boolean
+                Get
+                    Return _captionVisible
+                End Get
+                Set(value As Boolean)
+                    _captionVisible = value
+                    PerformLayout()
+                    Invalidate()
+                End Set
+            End Property
 
             Public Property BorderColor As Color = SystemColors.ControlDark
             Public Shadows Property BorderStyle As BorderStyles = BorderStyles.Solid
             Public Property CaptionBeginColor As Color = SystemColors.GradientActiveCaption
             Public Property CaptionEndColor As Color = SystemColors.Window
             Public Property CaptionGradientDirection As LinearGradientMode = LinearGradientMode.Vertical
-            Public Property CaptionHeight As Integer = 22
-            Public Property CaptionPosition As CaptionPositions = CaptionPositions.Top
-            Public Property CaptionVisible As Boolean = True
             Public Property GradientDirection As LinearGradientMode = LinearGradientMode.Vertical
             Public Property GradientEnd As Color
             Public Property GradientStart As Color
@@ -53,11 +88,44 @@ Namespace Global.EnhancedPanel
 
             Public Sub New()
                 SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint, True)
+                Controls.Add(_body)
+            End Sub
+
+            ' Controls.Add puts a child into the area beside the caption.
+            Protected Overrides Function CreateControlsInstance() As ControlCollection
+                Return New PanelControls(Me)
+            End Function
+
+            Private Class PanelControls
+                Inherits ControlCollection
+                Private ReadOnly _panel As PSLPanel
+
+                Public Sub New(owner As PSLPanel)
+                    MyBase.New(owner)
+                    _panel = owner
+                End Sub
+
+                Public Overrides Sub Add(value As Control)
+                    If value Is _panel._body Then MyBase.Add(value) Else _panel._body.Controls.Add(value)
+                End Sub
+            End Class
+
+            Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+                MyBase.OnLayout(e)
+                If _body Is Nothing Then Return ' still in the base constructor
+                Dim b As Integer = If(BorderStyle = BorderStyles.Solid, 1, 2)
+                Dim cap As Integer = If(CaptionVisible, Math.Max(CaptionHeight, b), b)
+                If CaptionPosition = CaptionPositions.Left Then
+                    _body.Bounds = New Rectangle(cap, b, Math.Max(Width - cap - b, 0), Math.Max(Height - 2 * b, 0))
+                Else
+                    _body.Bounds = New Rectangle(b, cap, Math.Max(Width - 2 * b, 0), Math.Max(Height - cap - b, 0))
+                End If
             End Sub
 
             ' Repaints the panel with its current settings.
             Public Sub Refreshpanel()
-                Invalidate()
+                PerformLayout()
+                Invalidate(True)
                 Update()
             End Sub
 
