@@ -47,12 +47,6 @@ Namespace Global.System.Windows.Forms.Calendar
             _calendar = cal
         End Sub
 
-        Public ReadOnly Property Calendar As Calendar
-            Get
-                Return _calendar
-            End Get
-        End Property
-
         Public Property Tag As Object
         ' The project's own: the Termine ID, the item's id, and the reminder state.
         Public Property ExtID As Long
