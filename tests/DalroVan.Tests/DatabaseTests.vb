@@ -14,10 +14,15 @@ Public Class DatabaseTests
         Dim Deutsch As String = TestDb.Scalar(file, "Select Deutsch From Sprachen Where ID = 458")
         Dim Englisch As String = TestDb.Scalar(file, "Select Englisch From Sprachen Where ID = 458")
         modMain.dict.Clear()
-        modSettings.ReadAllLabelText()
-        Assert.Equal(Deutsch, modMain.MyNSLabels.GetItem(458, 1))
-        Assert.Equal(Englisch, modMain.MyNSLabels.GetItem(458, 2))
-        Assert.Equal("", modMain.MyNSLabels.GetItem(9999, 1))
+        Try
+            modSettings.ReadAllLabelText()
+            Assert.Equal(Deutsch, modMain.MyNSLabels.GetItem(458, 1))
+            Assert.Equal(Englisch, modMain.MyNSLabels.GetItem(458, 2))
+            Assert.Equal("", modMain.MyNSLabels.GetItem(9999, 1))
+        Finally
+            ' frmMain's constructor reads the labels again into dict
+            modMain.dict.Clear()
+        End Try
     End Sub
 
     <Fact>
@@ -30,6 +35,18 @@ Public Class DatabaseTests
         Assert.Equal(1L, TestDb.Scalar(file, "Select Count(*) From Termine"))
         Assert.Equal("7|Privater Termin|12.03.2024|09:05|0|Service 'A'|42", TestDb.Scalar(file,
             "Select FahrzeugID || '|' || Terminart || '|' || Datum || '|' || Zeit || '|' || Erledigt || '|' || Bemerkungen || '|' || CalenderID From Termine"))
+    End Sub
+
+    <Fact>
+    Public Sub GetRegKeyEditionSavesTheEditionAndUpsertsLizenzdaten()
+        Dim file As String = TestDb.Create()
+        SaveSetting("Cars-Management", "Settings", "Key", "K-1")
+        modMain.dict.Clear()
+        modMain.getRegKeyEdition("5;Professional;0;01.02.2024")
+        modMain.getRegKeyEdition("10;Enterprise;1;03.04.2024")
+        Assert.Equal("Enterprise|1|10|03.04.2024", String.Join("|", {"Edition", "Zahlung", "Anzahl", "Regdatum"}.Select(Function(k) GetSetting("Cars-Management", "Settings", k))))
+        Assert.Equal("1|K-1|10|Enterprise|Ja|03.04.2024", TestDb.Scalar(file,
+            "Select Count(*) || '|' || Max([Key]) || '|' || Max(Anz) || '|' || Max(Edition) || '|' || Max(Zahlung) || '|' || Max(Datum) From Lizenzdaten"))
     End Sub
 
     <Fact>
