@@ -338,7 +338,7 @@ Module modMain
                         ' its name. True overwrites an existing copy.
                         fs.CopyFile(sDbPath, "C:\TMP\", True)
                     Else
-                        Fld = sDbPath.Split("\")
+                        Fld = sDbPath.Split("\"c, "/"c)
                         FileName = Fld(Fld.length - 1)
                         fs.CopyFile(sDbPath, "C:\TMP\" & FileName, True)
                     End If
