@@ -385,7 +385,6 @@ Partial Public Class frmMain
         FahrzeugBasis.BackColor = Me.BackColor
         FahrzeugBasis.Width = 897
         FahrzeugBasis.Height = 460
-        lblTestphaseBisInfo.Visible = False
 
         cmdDeleteTermin.Enabled = False
 
@@ -407,8 +406,8 @@ Partial Public Class frmMain
         Dim GetDate As Date = GetSetting("Cars-Management", "Settings", "ÜbrigeKostenStartdatum", dtpStartDatum.Text)
         Dim CurrentDate As Date = "01." & Date.Now.ToString("MM.yyyy")
         If GetDate <> CurrentDate Then
-            dtpStartDatum.Text = GetSetting("Cars-Management", "Settings", "ÜbrigeKostenStartdatum", dtpStartDatum.Text)
-            dtpBisDatum.Value = GetSetting("Cars-Management", "Settings", "ÜbrigeKostenEnddatum", dtpBisDatum.Value)
+            dtpStartDatum.Text = GetSetting("Cars-Management", "Settings", "ÜbrigeKostenStartdatum", CurrentDate)
+            dtpBisDatum.Value = GetSetting("Cars-Management", "Settings", "ÜbrigeKostenEnddatum", DateAdd("d", -1, DateAdd("M", 1, CurrentDate)))
         Else
             dtpStartDatum.Text = CurrentDate
             dtpBisDatum.Value = DateAdd("d", -1, DateAdd("M", 1, Date.Now.ToString("MM.yyyy"))).ToString()
@@ -419,12 +418,12 @@ Partial Public Class frmMain
         If GetDateTanken <> CurrentDateTanken Then
             dtpTankenDatumAb.Text = GetSetting("Cars-Management", "Settings", "TankenStartdatum", CurrentDateTanken)
             If GetSetting("Cars-Management", "Settings", "TankenEnddatum", "") = "" Then
-                SaveSetting("Cars-Management", "Settings", "TankenEnddatum", DateAdd("d", -1, DateAdd("M", 1, Date.Now.ToString("MM.yyyy"))).ToString())
+                SaveSetting("Cars-Management", "Settings", "TankenEnddatum", DateAdd("d", -1, DateAdd("M", 1, Date.Now.ToString("MM.yyyy"))).ToString("dd.MM.yyyy"))
             End If
             dtpTankenDatumBis.Text = GetSetting("Cars-Management", "Settings", "TankenEnddatum", "")
         Else
             dtpTankenDatumAb.Text = CurrentDateTanken
-            dtpTankenDatumBis.Text = DateAdd("d", -1, DateAdd("M", 1, Date.Now.ToString("MM.yyyy"))).ToString()
+            dtpTankenDatumBis.Text = DateAdd("d", -1, DateAdd("M", 1, Date.Now.ToString("MM.yyyy"))).ToString("dd.MM.yyyy")
         End If
 
         Call LoadDetailData()

@@ -4,8 +4,8 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Fills lvFahrzeuge with one row per vehicle, showing its manufacturer logo. A vehicle whose
-    ''' manufacturer has no row in Hersteller gets no list entry, so list positions then no longer
-    ''' match the vehicle order.
+    ''' manufacturer has no row in Hersteller is listed without logo, so list positions match the
+    ''' vehicle order.
     ''' </summary>
     Public Sub LoadAllLogo()
         Dim rstHersteller As New ADODB.Recordset
@@ -42,6 +42,8 @@ Partial Public Class frmMain
                 lstviewItem.Tag = rstHersteller.Fields("Hersteller").Value & ";" & rs.Fields("Baureihe").Value & ";" & rs.Fields("Kennzeichen").Value
                 lvFahrzeuge.Items.Add(lstviewItem)
                 lvFahrzeuge.Columns(0).Text = "Fahrzeuge"
+            Else
+                lvFahrzeuge.Items.Add(New ListViewItem(CStr(rs.Fields("Hersteller").Value & vbCrLf & rs.Fields("Baureihe").Value)) With {.Tag = rs.Fields("Hersteller").Value & ";" & rs.Fields("Baureihe").Value & ";" & rs.Fields("Kennzeichen").Value})
             End If
 
             rstHersteller.Close()
@@ -59,6 +61,9 @@ Partial Public Class frmMain
         ' txtKennzeichen_Leave sees a plate.
         NeuesFahrzeug = True
         BindingNavigatorAddNewItem.Enabled = False
+        ' An empty row of BS for the detail controls; Save_data inserts it.
+        BS.AddNew()
+        BS.Position = BS.Count - 1
 
 
         BindingNavSave.Enabled = True

@@ -443,7 +443,8 @@ Partial Public Class frmMain
         Dim Sql As String
         Dim Datum3 As String
 
-        Datum3 = lvTermine.SelectedItems(0).SubItems(1).Text
+        If lvTermine.SelectedItems.Count = 0 Then Exit Sub
+        Datum3 = lvTermine.SelectedItems(0).SubItems(3).Text
         ' TerminID is this form's field. Both the database delete and the calendar removal use it.
         TerminID = lvTermine.SelectedItems(0).Text
         If lvTermine.SelectedItems.Count > 0 Then

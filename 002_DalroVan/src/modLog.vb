@@ -8,7 +8,7 @@ Module modLog
 
     Public Sub OpenGlobalLogFile()
         Dim MyPathForUserData As String = Reflection.Assembly.GetExecutingAssembly().Location
-        MyPathForUserData = MyPathForUserData.Substring(0, MyPathForUserData.LastIndexOf("\") + 1) 'SubString
+        MyPathForUserData = MyPathForUserData.Substring(0, MyPathForUserData.LastIndexOf(Path.DirectorySeparatorChar) + 1) 'SubString
         MyPathForUserData = MyPathForUserData & "\Log"
 
         If Not Directory.Exists(MyPathForUserData) Then

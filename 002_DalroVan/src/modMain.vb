@@ -326,9 +326,9 @@ Module modMain
         MyBlockDBCopy = GetSetting("Cars-Management", "Settings", "AUTODBSAVE", -1)
 
         Try
-            ' Copies only when DBCopy is 1. A missing setting gives "", which makes CInt throw, so
-            ' the Catch shows the message and sets DBCopy to 0, turning off later copies.
-            If CInt(GetSetting("Cars-Management", "Settings", "DBCopy", "")) = 1 Then
+            ' Copies only when DBCopy is 1; a missing setting reads as 0. When the copy fails, the
+            ' Catch shows the message and sets DBCopy to 0, turning off later copies.
+            If CInt(GetSetting("Cars-Management", "Settings", "DBCopy", "0")) = 1 Then
                 sDbPath = GetSetting("Cars-Management", "Settings", "DBPfad", "")
 
                 If fs.FileExists(sDbPath) Then
