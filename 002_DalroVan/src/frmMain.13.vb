@@ -106,8 +106,8 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Puts contextItem at the pickers' date and start time, keeping its length; with NeuesEnde its
-    ''' end takes the end picker's time instead (when that is after the start).
+    ''' Puts contextItem at the pickers' date and start time, keeping its length (the end picker
+    ''' follows); with NeuesEnde its end takes the end picker's time instead (when after the start).
     ''' </summary>
     Private Sub MoveKalenderItem(ByVal NeuesEnde As Boolean)
         Dim Start As Date, Ende As Date
@@ -120,6 +120,7 @@ Partial Public Class frmMain
         End If
         contextItem.StartDate = Start
         contextItem.EndDate = Ende
+        If Not NeuesEnde Then DTPKalenderEndZeit.Value = Ende
     End Sub
 
     ''' <summary>
