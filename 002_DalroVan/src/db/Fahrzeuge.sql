@@ -56,6 +56,26 @@ CREATE TABLE Lizenzdaten ([Key] TEXT, [Anz] INTEGER, Edition TEXT, Zahlung TEXT,
 CREATE TABLE Sprachen (ID INTEGER PRIMARY KEY, Deutsch TEXT, Englisch TEXT);
 -- Reports: the Access stand-in shows a report named R as the rows of the view R.
 CREATE VIEW Lizenzinfos AS SELECT [Key], Anz, Edition, Zahlung, Datum FROM Lizenzdaten;
+-- frmMain's print and preview buttons open these, filtered on FahrzeugID to the current vehicle.
+CREATE VIEW Gesamtauswertung AS SELECT f.ID AS FahrzeugID, f.Hersteller, f.Baureihe, f.Kennzeichen,
+  (SELECT Count(*) FROM Tankdaten t WHERE t.FahrzeugID = f.ID) AS Tankungen,
+  (SELECT Total(t.Liter) FROM Tankdaten t WHERE t.FahrzeugID = f.ID) AS Liter,
+  (SELECT Total(t.Total) FROM Tankdaten t WHERE t.FahrzeugID = f.ID) AS Tankkosten,
+  (SELECT Total(k.Total) FROM Übrigekosten k WHERE k.FahrzeugID = f.ID) AS ÜbrigeKosten,
+  (SELECT Total(r.Total) FROM Reparaturen r WHERE r.FahrzeugID = f.ID) AS Reparaturkosten,
+  (SELECT Count(*) FROM Schäden s WHERE s.FahrzeugID = f.ID) AS Schäden,
+  (SELECT Total(s.Betrag) FROM Schäden s WHERE s.FahrzeugID = f.ID) AS Schadenbetrag,
+  (SELECT Total(t.Total) FROM Tankdaten t WHERE t.FahrzeugID = f.ID) + (SELECT Total(k.Total) FROM Übrigekosten k WHERE k.FahrzeugID = f.ID)
+    + (SELECT Total(r.Total) FROM Reparaturen r WHERE r.FahrzeugID = f.ID) AS Gesamtkosten
+  FROM Fahrzeuge f;
+CREATE VIEW Tankdatenliste AS SELECT FahrzeugID, Nr, DatumZeit, KmStand, Liter, Literpreis, Rabatt, Total, MwStBeleg, Tankstelle,
+  TankOrt, Treibstoffart, Kartennummer, Bemerkungen FROM Tankdaten ORDER BY DatumZeit;
+CREATE VIEW Kontaktliste AS SELECT FahrzeugID, Gruppe, Firma, Anrede, Vorname, Nachname, Strasse, PLZ, Ort, Land, Tel1, Tel2, Mail,
+  Homepage, Aktiv FROM Kontakte ORDER BY Nachname, Vorname;
+CREATE VIEW Reparaturliste AS SELECT FahrzeugID, Nr, Datum, Beleg, KmStand, Garage, Bezeichnung, Kosten, MwSt, Total FROM Reparaturen
+  ORDER BY Datum;
+CREATE VIEW Schadenliste AS SELECT FahrzeugID, Nr, Datum, Zeit, Ort, Fahrer, KmStand, SchadenNr, Betrag, Behoben, BehobenAm, Bemerkungen
+  FROM Schäden ORDER BY Datum;
 -- Label texts (MyNSLabels.GetItem(id, SprachID)): one row for each id the code uses, German from the designer, English its translation.
 INSERT INTO Sprachen (ID, Deutsch, Englisch) VALUES
 (1, 'Einstellungen', 'Settings'),
