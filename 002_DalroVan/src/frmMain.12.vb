@@ -1,5 +1,3 @@
-Imports System.Windows.Forms.DataVisualization.Charting
-
 Partial Public Class frmMain
 
     '------------------------------------------------------------------------------------------
@@ -169,39 +167,20 @@ Partial Public Class frmMain
     ' Tankdaten Verlaufs-Diagramm
 
     ''' <summary>
-    ''' The fuel entries of the list (date, litres and price per litre) as two lines over the date, the
-    ''' price on the second axis.
+    ''' The fuel entries of the list (date, litres and price per litre) in the diagram window.
     ''' </summary>
     Private Sub cmdTankenDiagram_Click(sender As Object, e As EventArgs) Handles cmdTankenDiagram.Click
-        Dim frm As New Form, Diagramm As New Chart, Liter As New Series, Preis As New Series, Datum As Date
+        Dim frm As New frmTankDiagramm
 
         frm.Text = MyNSLabels.GetItem(44, cSettings.SprachID) & " - " & txtKennzeichen.Text
-        frm.Size = New Size(800, 500)
-        frm.StartPosition = FormStartPosition.CenterParent
-
-        Diagramm.Dock = DockStyle.Fill
-        Diagramm.ChartAreas.Add(New ChartArea("Tankdaten"))
-        Diagramm.Legends.Add(New Legend("Legende"))
-
-        Liter.Name = MyNSLabels.GetItem(114, cSettings.SprachID)
-        Preis.Name = MyNSLabels.GetItem(115, cSettings.SprachID)
-        For Each s As Series In {Liter, Preis}
-            s.ChartType = SeriesChartType.Line
-            s.XValueType = ChartValueType.DateTime
-            s.ChartArea = "Tankdaten"
-            s.Legend = "Legende"
-            Diagramm.Series.Add(s)
-        Next
-        Preis.YAxisType = AxisType.Secondary
+        frm.LiterText = MyNSLabels.GetItem(114, cSettings.SprachID)
+        frm.PreisText = MyNSLabels.GetItem(115, cSettings.SprachID)
 
         ' Columns of lvTankdaten: 2 date and time, 4 litres, 5 price per litre.
         For Each itm As ListViewItem In lvTankdaten.Items
-            Datum = CDate(itm.SubItems(2).Text)
-            Liter.Points.Add(New DataPoint(Datum.ToOADate, Zahl(itm.SubItems(4).Text)))
-            Preis.Points.Add(New DataPoint(Datum.ToOADate, Zahl(itm.SubItems(5).Text)))
+            frm.AddPunkt(CDate(itm.SubItems(2).Text), Zahl(itm.SubItems(4).Text), Zahl(itm.SubItems(5).Text))
         Next
 
-        frm.Controls.Add(Diagramm)
         frm.Show(Me)
     End Sub
 

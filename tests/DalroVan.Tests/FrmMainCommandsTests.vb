@@ -1,6 +1,5 @@
 Imports System.Data
 Imports System.IO
-Imports System.Windows.Forms.DataVisualization.Charting
 Imports DalroVan
 
 ''' <summary>
@@ -48,6 +47,8 @@ Public Class FrmMainCommandsTests
         If Vorbereiten IsNot Nothing Then Vorbereiten()
         SaveSetting("Cars-Management", "Settings", "Installationsdatum", Date.Today.ToString("yyyy-MM-dd"))
         SaveSetting("Cars-Management", "Settings", "DBCopy", "0")
+        ' The module state of a fresh process: no frmMain made yet, no labels read, nothing loaded yet.
+        Global.DalroVan.My.MyProject.Forms.frmMain = Nothing
         modMain.dict.Clear()
         modMain.LoadMain = False
         modMain.BS.DataSource = Nothing
@@ -119,6 +120,9 @@ Public Class FrmMainCommandsTests
             Assert.Equal(ConnectionState.Open, CType(modMain.Conn.State, ConnectionState))
         Finally
             If Gemacht Then Directory.Delete(Path.GetDirectoryName(Vorlage), True)
+            ' modDB keeps the template's structure it read; a fresh process has none.
+            modDB.collTables = New clsTables
+            modDB.collRelations = New clsRelations
         End Try
     End Sub
 
@@ -175,10 +179,9 @@ Public Class FrmMainCommandsTests
 
         fm.cmdTankenDiagram.PerformClick()
 
-        Dim Diagramm As Chart = Application.OpenForms.Cast(Of Form)().SelectMany(Function(f) f.Controls.OfType(Of Chart)()).Single()
-        Assert.Equal({"Liter", "Literpreis"}, Diagramm.Series.Select(Function(s) s.Name))
-        Assert.Equal({40.0, 41.0}, Diagramm.Series(0).Points.Select(Function(p) p.YValues(0)))
-        Assert.Equal({1.9, 1.9}, Diagramm.Series(1).Points.Select(Function(p) p.YValues(0)))
-        Assert.Equal(Date.Today.AddHours(1), Date.FromOADate(Diagramm.Series(0).Points(1).XValue))
+        Dim Diagramm As frmTankDiagramm = Application.OpenForms.OfType(Of frmTankDiagramm)().Single()
+        Assert.Equal({Date.Today, Date.Today.AddHours(1)}, Diagramm.Datum)
+        Assert.Equal({40.0, 41.0}, Diagramm.Liter)
+        Assert.Equal({1.9, 1.9}, Diagramm.Preis)
     End Sub
 End Class
