@@ -11,7 +11,7 @@ Public Class frmSchadenDetails
     ''' </summary>
     Public Property bUpdate As Boolean
 
-    ' The mark's position in picSkizze, which has the size of frmMain's sketch picMainSkizzen; -1 = no mark.
+    ' The mark's position in pixels of the sketch image, as clsMain.ShowSchädenMarkierungen draws it; -1 = no mark.
     Private MarkX As Integer = -1
     Private MarkY As Integer = -1
 
@@ -19,7 +19,8 @@ Public Class frmSchadenDetails
         Dim MyForm As frmMain = frmMain
         FelderLeeren(Me)
         MainCLS.LoadFahrerCombo(FahrzeugID, cmbFahrer)
-        picSkizze.Image = MyForm.picMainSkizzen.Image
+        ' ShowSchädenMarkierungen keeps the clean sketch in Tag and shows a marked copy.
+        picSkizze.Image = If(MyForm.picMainSkizzen.Tag, MyForm.picMainSkizzen.Image)
         MarkX = -1
         MarkY = -1
         dtpBehobenAm.Checked = False
@@ -121,18 +122,28 @@ Public Class frmSchadenDetails
     End Sub
 
     ''' <summary>
+    ''' The size of the sketch image that picSkizze shows stretched (its own size without an image).
+    ''' </summary>
+    Private Function BildGrösse() As Size
+        If picSkizze.Image Is Nothing Then Return picSkizze.ClientSize
+        Return picSkizze.Image.Size
+    End Function
+
+    ''' <summary>
     ''' A click on the sketch places the damage mark there.
     ''' </summary>
     Private Sub picSkizze_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles picSkizze.MouseClick
-        MarkX = e.X
-        MarkY = e.Y
+        MarkX = e.X * BildGrösse().Width \ picSkizze.ClientSize.Width
+        MarkY = e.Y * BildGrösse().Height \ picSkizze.ClientSize.Height
         picSkizze.Invalidate()
     End Sub
 
     Private Sub picSkizze_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles picSkizze.Paint
         If MarkX >= 0 Then
+            Dim x As Integer = MarkX * picSkizze.ClientSize.Width \ BildGrösse().Width
+            Dim y As Integer = MarkY * picSkizze.ClientSize.Height \ BildGrösse().Height
             Using MyPen As New Pen(Color.Red, 2)
-                e.Graphics.DrawEllipse(MyPen, MarkX - 6, MarkY - 6, 12, 12)
+                e.Graphics.DrawEllipse(MyPen, x - 6, y - 6, 12, 12)
             End Using
         End If
     End Sub

@@ -102,7 +102,7 @@ Public Class frmTankdatenDetails
 
             ' The fuel list and its totals are refreshed as frmMain refreshes them for a new date range.
             Dim MyForm As frmMain = frmMain
-            MainCLS.UpdateTankdaten(MyForm.lvTankdaten, CDate(MyForm.dtpTankenDatumAb.Text), CDate(MyForm.dtpTankenDatumBis.Text))
+            MainCLS.UpdateTankdaten(MyForm.lvTankdaten, MyForm.dtpTankenDatumAb.Value, MyForm.dtpTankenDatumBis.Value)
             MainCLS.ViewTankenTotal(MyForm.lvTankdaten, MyForm.txtTankenTotalLiter, MyForm.txtTankenTotalPreis, MyForm.txtTankenTotalRabatt, MyForm.txtTankenTotalPreisTotal, MyForm.txtTankenVerbrauch)
             Me.Close()
         Catch ex As Exception

@@ -104,7 +104,7 @@ Public Class frmÜbrigeKostenDetails
 
             ' The cost list is refreshed for the date range that frmMain shows.
             Dim MyForm As frmMain = frmMain
-            MainCLS.UpdateÜbrigeKosten(MyForm.lvÜbrigeKosten, CDate(MyForm.dtpStartDatum.Text), CDate(MyForm.dtpBisDatum.Text))
+            MainCLS.UpdateÜbrigeKosten(MyForm.lvÜbrigeKosten, MyForm.dtpStartDatum.Value, MyForm.dtpBisDatum.Value)
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Fehler")

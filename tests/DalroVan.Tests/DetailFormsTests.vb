@@ -1,0 +1,183 @@
+Imports DalroVan
+
+''' <summary>
+''' The detail dialogs that frmMain opens, each through its own Load and Save on a fresh database; the
+''' saved rows are read back through the clsMain list that frmMain shows them in.
+''' </summary>
+Public Class DetailFormsTests
+
+    ''' <summary>
+    ''' A fresh database and frmMain (the default instance the dialogs refresh), with vehicle 1 as BS.Current.
+    ''' </summary>
+    Private Shared Function NeuesFahrzeug() As frmMain
+        Dim fm As frmMain
+        TestDb.Create()
+        ' frmMain's constructor reads the labels into modMain.dict, which must then be empty
+        modMain.dict.Clear()
+        fm = DalroVan.My.MyProject.Forms.frmMain
+        If modMain.dict.Count = 0 Then modSettings.ReadAllLabelText()
+        ' The fuel and cost lists show this range; the pickers' handlers wait for BS to have a source
+        modMain.BS.DataSource = Nothing
+        fm.dtpTankenDatumAb.Value = #1/1/2000#
+        fm.dtpTankenDatumBis.Value = #12/31/2099#
+        fm.dtpStartDatum.Value = #1/1/2000#
+        fm.dtpBisDatum.Value = #12/31/2099#
+        Dim dt As New DataTable
+        dt.Columns.Add("ID", GetType(Long))
+        dt.Columns.Add("Kennzeichen")
+        dt.Rows.Add(1L, "ZH 1")
+        modMain.BS.DataSource = dt
+        Return fm
+    End Function
+
+    Private Shared Function Zeile(ByVal lv As ListView, ByVal ParamArray Spalten() As Integer) As String
+        Return String.Join("|", Spalten.Select(Function(i) lv.Items(0).SubItems(i).Text))
+    End Function
+
+    <Fact>
+    Public Sub TerminIsAddedAndEditedAndItsIdHandedToFrmMain()
+        Dim fm As frmMain = NeuesFahrzeug()
+        Dim f As New frmTermine With {.FahrzeugID = 1, .Sprache = 1}
+        MainCLS.LoadTerminart(f.cmbTerminart)
+        f.Show()
+        f.cmbTerminart.Text = "Service"
+        f.txtOrt.Text = "Garage Muster"
+        f.dtpDatum.Value = #3/12/2024#
+        f.dtpZeit.Value = #3/12/2024 9:05:00 AM#
+        f.cmdSpeichern.PerformClick()
+        Assert.Equal("Service|Garage Muster|12.03.2024|09:05", Zeile(fm.lvTermine, 1, 2, 3, 4))
+        Dim ID As Long = CLng(fm.lvTermine.Items(0).Text)
+        Assert.Equal(ID, fm.TerminID)
+
+        fm.TerminID = 0
+        f = New frmTermine With {.TerminID = ID, .FahrzeugID = 1, .IfLoadSelectedAppointment = True, .bUpdate = True, .Sprache = 1}
+        f.Show()
+        Assert.Equal("Garage Muster", f.txtOrt.Text)
+        f.dtpZeit.Value = #3/12/2024 2:30:00 PM#
+        f.cmdSpeichern.PerformClick()
+        Assert.Equal("Service|Garage Muster|12.03.2024|14:30", Zeile(fm.lvTermine, 1, 2, 3, 4))
+        Assert.Equal(ID, fm.TerminID)
+    End Sub
+
+    <Fact>
+    Public Sub TankdatenAreAddedAndEditedInTheFuelList()
+        Dim fm As frmMain = NeuesFahrzeug()
+        Dim f As New frmTankdatenDetails With {.FahrzeugID = 1, .Kennzeichen = "ZH 1", .bUpdate = False}
+        f.Show()
+        f.dtpDatumZeit.Value = #3/5/2024 2:30:00 PM#
+        f.txtKmStand.Text = "12000"
+        f.txtLiter.Text = "45.5"
+        f.txtLiterpreis.Text = "1.899"
+        f.txtTotal.Text = "86.40"
+        f.chkMwStBeleg.Checked = True
+        f.txtTankstelle.Text = "Tankstelle A"
+        f.cmdSpeichern.PerformClick()
+        Assert.Equal("1|05.03.2024 14:30|12000|45.50|1.899||86.40|Ja|Tankstelle A", Zeile(fm.lvTankdaten, 1, 2, 3, 4, 5, 6, 7, 8, 9))
+
+        f = New frmTankdatenDetails With {.FahrzeugID = 1, .bUpdate = True, .TankenID = CLng(fm.lvTankdaten.Items(0).Text)}
+        f.Show()
+        Assert.Equal("45.5", f.txtLiter.Text)
+        f.txtLiter.Text = "50"
+        f.txtRabatt.Text = "2"
+        f.cmdSpeichern.PerformClick()
+        Assert.Equal(1, fm.lvTankdaten.Items.Count)
+        Assert.Equal("1|05.03.2024 14:30|50.00|2.00|Tankstelle A", Zeile(fm.lvTankdaten, 1, 2, 4, 6, 9))
+    End Sub
+
+    <Fact>
+    Public Sub ANumberBoxRefusesTextAndTheRowIsSavedWithoutIt()
+        Dim fm As frmMain = NeuesFahrzeug()
+        Dim f As New frmTankdatenDetails With {.FahrzeugID = 1, .bUpdate = False}
+        f.Show()
+        f.txtLiter.Text = "viel"
+        Assert.Equal("", f.txtLiter.Text)
+        f.cmdSpeichern.PerformClick()
+        Assert.Equal("", fm.lvTankdaten.Items(0).SubItems(4).Text)
+    End Sub
+
+    <Fact>
+    Public Sub ÜbrigeKostenAreAddedAndEditedInTheCostList()
+        Dim fm As frmMain = NeuesFahrzeug()
+        Dim f As New frmÜbrigeKostenDetails With {.FahrzeugID = 1, .Kennzeichen = "ZH 1", .bUpdate = False}
+        f.Show()
+        f.dtpDatum.Value = #4/1/2024#
+        f.cmbKostenart.Text = "Versicherung"
+        f.txtKosten.Text = "800"
+        f.txtMwSt.Text = "61.6"
+        f.txtTotal.Text = "861.6"
+        f.cmbIntervall.Text = "jährlich"
+        f.dtpIntervallBis.Value = #3/31/2025#
+        f.dtpIntervallBis.Checked = True
+        f.cmdSpeichern.PerformClick()
+        Assert.Equal("1|01.04.2024|Versicherung|800.00|61.60|861.60|jährlich|31.03.2025", Zeile(fm.lvÜbrigeKosten, 1, 2, 3, 4, 5, 6, 7, 8))
+
+        f = New frmÜbrigeKostenDetails With {.FahrzeugID = 1, .bUpdate = True, .ÜbrigeKostenID = CLng(Split(fm.lvÜbrigeKosten.Items(0).Tag, ";")(0))}
+        f.Show()
+        Assert.Equal("Versicherung", f.cmbKostenart.Text)
+        f.dtpIntervallBis.Checked = False
+        f.txtBemerkungen.Text = "gekündigt"
+        f.cmdSpeichern.PerformClick()
+        Assert.Equal(1, fm.lvÜbrigeKosten.Items.Count)
+        Assert.Equal("Versicherung||gekündigt", Zeile(fm.lvÜbrigeKosten, 3, 8, 9))
+    End Sub
+
+    <Fact>
+    Public Sub ReparaturIsAddedAndEditedWithItsDocuments()
+        Dim fm As frmMain = NeuesFahrzeug()
+        Dim Dokument1 As String = IO.Path.Combine(IO.Path.GetTempPath(), "Rechnung.pdf")
+        Dim Dokument2 As String = IO.Path.Combine(IO.Path.GetTempPath(), "Offerte.pdf")
+        Dim f As New frmReparaturen With {.FahrzeugID = 1, .bUpdate = False}
+        f.Show()
+        f.dtpDatum.Value = #6/10/2024#
+        f.txtBeleg.Text = "R-17"
+        f.txtKosten.Text = "300"
+        f.txtMwSt.Text = "23.1"
+        f.txtTotal.Text = "323.1"
+        f.txtGarage.Text = "Garage Muster"
+        f.lstDokumente.Items.Add(Dokument1)
+        f.lstDokumente.Items.Add(Dokument2)
+        f.cmdSpeichern.PerformClick()
+        Assert.Equal("1|10.06.2024|R-17|300.00|23.10|323.10|Garage Muster", Zeile(fm.lvReparaturen, 1, 2, 3, 5, 6, 7, 8))
+        Assert.Equal("323.10", fm.txtRepTotal.Text)
+
+        f = New frmReparaturen With {.FahrzeugID = 1, .bUpdate = True, .ReparaturID = CLng(fm.lvReparaturen.Items(0).SubItems(0).Text)}
+        f.Show()
+        Assert.Equal({Dokument1, Dokument2}, f.lstDokumente.Items.Cast(Of String)().ToArray())
+        f.lstDokumente.SelectedIndex = 0
+        f.cmdDokumentDelete.PerformClick()
+        f.txtBezeichnung.Text = "Bremsen"
+        f.cmdSpeichern.PerformClick()
+        Assert.Equal("R-17|Bremsen", Zeile(fm.lvReparaturen, 3, 9))
+
+        f = New frmReparaturen With {.FahrzeugID = 1, .bUpdate = True, .ReparaturID = CLng(fm.lvReparaturen.Items(0).SubItems(0).Text)}
+        f.Show()
+        Assert.Equal({Dokument2}, f.lstDokumente.Items.Cast(Of String)().ToArray())
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SchadenIsAddedAndEditedInTheDamageList()
+        Dim fm As frmMain = NeuesFahrzeug()
+        TestDb.Scalar(GetSetting("Cars-Management", "Settings", "DBPfad"), "Insert Into Kontakte (FahrzeugID, Vorname, Nachname) Values (1, 'Anna', 'Muster')")
+        Dim f As New frmSchadenDetails With {.FahrzeugID = 1, .bUpdate = False}
+        f.Show()
+        f.dtpDatum.Value = #7/2/2024#
+        f.dtpZeit.Value = #7/2/2024 4:15:00 PM#
+        f.txtOrt.Text = "Parkplatz"
+        f.cmbFahrer.SelectedIndex = 0
+        f.txtSchadenNr.Text = "S-1"
+        f.txtBetrag.Text = "1200"
+        f.cmdSpeichern.PerformClick()
+        Assert.Equal("1|02.07.2024|16:15|Parkplatz|Anna Muster|S-1|1200.00|Nein|", Zeile(fm.lvSchäden, 1, 2, 3, 4, 5, 7, 8, 9, 10))
+
+        f = New frmSchadenDetails With {.FahrzeugID = 1, .bUpdate = True, .SchadenID = CLng(fm.lvSchäden.Items(0).SubItems(0).Text)}
+        f.Show()
+        Assert.Equal("Anna Muster", f.cmbFahrer.Text)
+        f.chkBehoben.Checked = True
+        f.dtpBehobenAm.Value = #7/20/2024#
+        f.dtpBehobenAm.Checked = True
+        f.cmdSpeichern.PerformClick()
+        Assert.Equal(1, fm.lvSchäden.Items.Count)
+        Assert.Equal("S-1|Ja|20.07.2024", Zeile(fm.lvSchäden, 7, 9, 10))
+    End Sub
+End Class
