@@ -5,19 +5,25 @@ Imports DalroVan
 ''' saved rows are read back through the clsMain list that frmMain shows them in.
 ''' </summary>
 Public Class DetailFormsTests
+    Implements IDisposable
+
+    Private fm As frmMain
 
     ''' <summary>
-    ''' A fresh database and frmMain (the default instance the dialogs refresh), with vehicle 1 as BS.Current.
+    ''' A fresh database and frmMain (the default instance the dialogs refresh), with vehicle 7 as BS.Current.
     ''' </summary>
-    Private Shared Function NeuesFahrzeug() As frmMain
-        Dim fm As frmMain
+    Private Sub NeuesFahrzeug()
         TestDb.Create()
-        ' frmMain's constructor reads the labels into modMain.dict, which must then be empty
+        ' A trial begun today, so that Save is on
+        SaveSetting("Cars-Management", "Settings", "Installationsdatum", Today.ToString("yyyy-MM-dd"))
+        modMain.LoadMain = False
+        ' frmMain's constructor reads the labels into modMain.dict, which must then be empty; BS's
+        ' PositionChanged handler makes frmMain when there is none
         modMain.dict.Clear()
+        modMain.BS.DataSource = Nothing
         fm = DalroVan.My.MyProject.Forms.frmMain
         If modMain.dict.Count = 0 Then modSettings.ReadAllLabelText()
-        ' The fuel and cost lists show this range; the pickers' handlers wait for BS to have a source
-        modMain.BS.DataSource = Nothing
+        ' The fuel and cost lists show this range
         fm.dtpTankenDatumAb.Value = #1/1/2000#
         fm.dtpTankenDatumBis.Value = #12/31/2099#
         fm.dtpStartDatum.Value = #1/1/2000#
@@ -25,10 +31,22 @@ Public Class DetailFormsTests
         Dim dt As New DataTable
         dt.Columns.Add("ID", GetType(Long))
         dt.Columns.Add("Kennzeichen")
-        dt.Rows.Add(1L, "ZH 1")
+        dt.Rows.Add(7L, "ZH 1")
         modMain.BS.DataSource = dt
-        Return fm
-    End Function
+    End Sub
+
+    ''' <summary>
+    ''' frmMain is disposed here rather than by the finalizer. The next frmMain is made as at a start: no
+    ''' vehicle bound, no labels read, the licence settings of a fresh start.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        modMain.BS.DataSource = Nothing
+        If fm IsNot Nothing AndAlso Not fm.IsDisposed Then fm.Dispose()
+        modMain.dict.Clear()
+        For Each Key As String In {"Installationsdatum", "Zahlung"}
+            If GetSetting("Cars-Management", "Settings", Key) <> "" Then DeleteSetting("Cars-Management", "Settings", Key)
+        Next
+    End Sub
 
     Private Shared Function Zeile(ByVal lv As ListView, ByVal ParamArray Spalten() As Integer) As String
         Return String.Join("|", Spalten.Select(Function(i) lv.Items(0).SubItems(i).Text))
@@ -36,8 +54,8 @@ Public Class DetailFormsTests
 
     <Fact>
     Public Sub TerminIsAddedAndEditedAndItsIdHandedToFrmMain()
-        Dim fm As frmMain = NeuesFahrzeug()
-        Dim f As New frmTermine With {.FahrzeugID = 1, .Sprache = 1}
+        NeuesFahrzeug()
+        Dim f As New frmTermine With {.FahrzeugID = 7, .Sprache = 1}
         MainCLS.LoadTerminart(f.cmbTerminart)
         f.Show()
         f.cmbTerminart.Text = "Service"
@@ -50,7 +68,7 @@ Public Class DetailFormsTests
         Assert.Equal(ID, fm.TerminID)
 
         fm.TerminID = 0
-        f = New frmTermine With {.TerminID = ID, .FahrzeugID = 1, .IfLoadSelectedAppointment = True, .bUpdate = True, .Sprache = 1}
+        f = New frmTermine With {.TerminID = ID, .FahrzeugID = 7, .IfLoadSelectedAppointment = True, .bUpdate = True, .Sprache = 1}
         f.Show()
         Assert.Equal("Garage Muster", f.txtOrt.Text)
         f.dtpZeit.Value = #3/12/2024 2:30:00 PM#
@@ -61,8 +79,8 @@ Public Class DetailFormsTests
 
     <Fact>
     Public Sub TankdatenAreAddedAndEditedInTheFuelList()
-        Dim fm As frmMain = NeuesFahrzeug()
-        Dim f As New frmTankdatenDetails With {.FahrzeugID = 1, .Kennzeichen = "ZH 1", .bUpdate = False}
+        NeuesFahrzeug()
+        Dim f As New frmTankdatenDetails With {.FahrzeugID = 7, .Kennzeichen = "ZH 1", .bUpdate = False}
         f.Show()
         f.dtpDatumZeit.Value = #3/5/2024 2:30:00 PM#
         f.txtKmStand.Text = "12000"
@@ -74,7 +92,7 @@ Public Class DetailFormsTests
         f.cmdSpeichern.PerformClick()
         Assert.Equal("1|05.03.2024 14:30|12000|45.50|1.899||86.40|Ja|Tankstelle A", Zeile(fm.lvTankdaten, 1, 2, 3, 4, 5, 6, 7, 8, 9))
 
-        f = New frmTankdatenDetails With {.FahrzeugID = 1, .bUpdate = True, .TankenID = CLng(fm.lvTankdaten.Items(0).Text)}
+        f = New frmTankdatenDetails With {.FahrzeugID = 7, .bUpdate = True, .TankenID = CLng(fm.lvTankdaten.Items(0).Text)}
         f.Show()
         Assert.Equal("45.5", f.txtLiter.Text)
         f.txtLiter.Text = "50"
@@ -86,8 +104,8 @@ Public Class DetailFormsTests
 
     <Fact>
     Public Sub ANumberBoxRefusesTextAndTheRowIsSavedWithoutIt()
-        Dim fm As frmMain = NeuesFahrzeug()
-        Dim f As New frmTankdatenDetails With {.FahrzeugID = 1, .bUpdate = False}
+        NeuesFahrzeug()
+        Dim f As New frmTankdatenDetails With {.FahrzeugID = 7, .bUpdate = False}
         f.Show()
         f.txtLiter.Text = "viel"
         Assert.Equal("", f.txtLiter.Text)
@@ -96,9 +114,20 @@ Public Class DetailFormsTests
     End Sub
 
     <Fact>
+    Public Sub SaveIsOffWhenTheTrialIsOverAndNothingIsPaid()
+        NeuesFahrzeug()
+        SaveSetting("Cars-Management", "Settings", "Installationsdatum", Today.AddDays(-31).ToString("yyyy-MM-dd"))
+        SaveSetting("Cars-Management", "Settings", "Zahlung", "0")
+        Dim f As New frmÜbrigeKostenDetails With {.FahrzeugID = 7, .bUpdate = False}
+        f.Show()
+        Assert.False(f.cmdSpeichern.Enabled)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ÜbrigeKostenAreAddedAndEditedInTheCostList()
-        Dim fm As frmMain = NeuesFahrzeug()
-        Dim f As New frmÜbrigeKostenDetails With {.FahrzeugID = 1, .Kennzeichen = "ZH 1", .bUpdate = False}
+        NeuesFahrzeug()
+        Dim f As New frmÜbrigeKostenDetails With {.FahrzeugID = 7, .Kennzeichen = "ZH 1", .bUpdate = False}
         f.Show()
         f.dtpDatum.Value = #4/1/2024#
         f.cmbKostenart.Text = "Versicherung"
@@ -111,7 +140,7 @@ Public Class DetailFormsTests
         f.cmdSpeichern.PerformClick()
         Assert.Equal("1|01.04.2024|Versicherung|800.00|61.60|861.60|jährlich|31.03.2025", Zeile(fm.lvÜbrigeKosten, 1, 2, 3, 4, 5, 6, 7, 8))
 
-        f = New frmÜbrigeKostenDetails With {.FahrzeugID = 1, .bUpdate = True, .ÜbrigeKostenID = CLng(Split(fm.lvÜbrigeKosten.Items(0).Tag, ";")(0))}
+        f = New frmÜbrigeKostenDetails With {.FahrzeugID = 7, .bUpdate = True, .ÜbrigeKostenID = CLng(Split(fm.lvÜbrigeKosten.Items(0).Tag, ";")(0))}
         f.Show()
         Assert.Equal("Versicherung", f.cmbKostenart.Text)
         f.dtpIntervallBis.Checked = False
@@ -123,10 +152,10 @@ Public Class DetailFormsTests
 
     <Fact>
     Public Sub ReparaturIsAddedAndEditedWithItsDocuments()
-        Dim fm As frmMain = NeuesFahrzeug()
+        NeuesFahrzeug()
         Dim Dokument1 As String = IO.Path.Combine(IO.Path.GetTempPath(), "Rechnung.pdf")
         Dim Dokument2 As String = IO.Path.Combine(IO.Path.GetTempPath(), "Offerte.pdf")
-        Dim f As New frmReparaturen With {.FahrzeugID = 1, .bUpdate = False}
+        Dim f As New frmReparaturen With {.FahrzeugID = 7, .bUpdate = False}
         f.Show()
         f.dtpDatum.Value = #6/10/2024#
         f.txtBeleg.Text = "R-17"
@@ -140,7 +169,7 @@ Public Class DetailFormsTests
         Assert.Equal("1|10.06.2024|R-17|300.00|23.10|323.10|Garage Muster", Zeile(fm.lvReparaturen, 1, 2, 3, 5, 6, 7, 8))
         Assert.Equal("323.10", fm.txtRepTotal.Text)
 
-        f = New frmReparaturen With {.FahrzeugID = 1, .bUpdate = True, .ReparaturID = CLng(fm.lvReparaturen.Items(0).SubItems(0).Text)}
+        f = New frmReparaturen With {.FahrzeugID = 7, .bUpdate = True, .ReparaturID = CLng(fm.lvReparaturen.Items(0).SubItems(0).Text)}
         f.Show()
         Assert.Equal({Dokument1, Dokument2}, f.lstDokumente.Items.Cast(Of String)().ToArray())
         f.lstDokumente.SelectedIndex = 0
@@ -149,7 +178,7 @@ Public Class DetailFormsTests
         f.cmdSpeichern.PerformClick()
         Assert.Equal("R-17|Bremsen", Zeile(fm.lvReparaturen, 3, 9))
 
-        f = New frmReparaturen With {.FahrzeugID = 1, .bUpdate = True, .ReparaturID = CLng(fm.lvReparaturen.Items(0).SubItems(0).Text)}
+        f = New frmReparaturen With {.FahrzeugID = 7, .bUpdate = True, .ReparaturID = CLng(fm.lvReparaturen.Items(0).SubItems(0).Text)}
         f.Show()
         Assert.Equal({Dokument2}, f.lstDokumente.Items.Cast(Of String)().ToArray())
         f.Close()
@@ -157,9 +186,9 @@ Public Class DetailFormsTests
 
     <Fact>
     Public Sub SchadenIsAddedAndEditedInTheDamageList()
-        Dim fm As frmMain = NeuesFahrzeug()
-        TestDb.Scalar(GetSetting("Cars-Management", "Settings", "DBPfad"), "Insert Into Kontakte (FahrzeugID, Vorname, Nachname) Values (1, 'Anna', 'Muster')")
-        Dim f As New frmSchadenDetails With {.FahrzeugID = 1, .bUpdate = False}
+        NeuesFahrzeug()
+        TestDb.Scalar(GetSetting("Cars-Management", "Settings", "DBPfad"), "Insert Into Kontakte (FahrzeugID, Vorname, Nachname) Values (7, 'Anna', 'Muster')")
+        Dim f As New frmSchadenDetails With {.FahrzeugID = 7, .bUpdate = False}
         f.Show()
         f.dtpDatum.Value = #7/2/2024#
         f.dtpZeit.Value = #7/2/2024 4:15:00 PM#
@@ -170,7 +199,7 @@ Public Class DetailFormsTests
         f.cmdSpeichern.PerformClick()
         Assert.Equal("1|02.07.2024|16:15|Parkplatz|Anna Muster|S-1|1200.00|Nein|", Zeile(fm.lvSchäden, 1, 2, 3, 4, 5, 7, 8, 9, 10))
 
-        f = New frmSchadenDetails With {.FahrzeugID = 1, .bUpdate = True, .SchadenID = CLng(fm.lvSchäden.Items(0).SubItems(0).Text)}
+        f = New frmSchadenDetails With {.FahrzeugID = 7, .bUpdate = True, .SchadenID = CLng(fm.lvSchäden.Items(0).SubItems(0).Text)}
         f.Show()
         Assert.Equal("Anna Muster", f.cmbFahrer.Text)
         f.chkBehoben.Checked = True
