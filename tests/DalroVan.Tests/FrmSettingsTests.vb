@@ -123,6 +123,8 @@ Public Class FrmSettingsTests
             Assert.Equal(0L, Anzahl(file, "Select Count(*) From Baureihe"))
         Finally
             frm.Close()
+            ' frmMain's constructor reads the labels into dict again.
+            modMain.dict.Clear()
         End Try
     End Sub
 
