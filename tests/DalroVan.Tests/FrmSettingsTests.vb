@@ -162,6 +162,7 @@ Public Class FrmSettingsTests
         Assert.Equal(Color.LightGreen.ToArgb.ToString, GetSetting("Cars-Management", "Settings", "Stephanstag"))
         SaveSetting("Cars-Management", "Settings", "SprachID", "1")
         SaveSetting("Cars-Management", "Settings", "WährungID", "1")
+        modSettings.ReadSettings()
     End Sub
 
     <Fact>
