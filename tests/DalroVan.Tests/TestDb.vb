@@ -10,7 +10,7 @@ Public Class TestDb
         Dim folder As String = Path.Combine(Path.GetTempPath(), "dalrovan-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Dim file As String = Path.Combine(folder, "Fahrzeuge.accdb")
-        Dim script As String = IO.File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Fahrzeuge.sql"))
+        Dim script As String = IO.File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(TestDb).Assembly.Location), "Fahrzeuge.sql"))
         Using con As New SqliteConnection("Data Source=" & file)
             con.Open()
             Using cmd As New SqliteCommand(script, con)
