@@ -9,7 +9,7 @@ runner=$(ls ${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/
 rc=0; passed=0; failed=0
 for dll in tests/*/bin/Debug/net48/*.Tests.dll; do
   # The runner's summary decides: Mono may still fail in a form's finalizer once the tests are over.
-  out=$(mono "$runner" "$dll" -parallel none -noappdomain 2>&1)
+  out=$(timeout 1800 mono "$runner" "$dll" -parallel none -noappdomain 2>&1)
   echo "$out"
   line=$(echo "$out" | grep -E "Total: [0-9]+" | tail -1)
   t=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/'); f=$(echo "$line" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
