@@ -3,7 +3,7 @@
 # Needs an X display (DISPLAY) for the forms; prints 'N passed, N failed' last.
 set -u
 cd "$(dirname "$0")"
-export MONO_IOMAP=all LANG=${LANG:-de_CH.UTF-8}
+export MONO_IOMAP=all LANG=de_CH.UTF-8
 dotnet build DalroVan.slnx -nologo -v q || exit 1
 runner=$(ls ${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 rc=0; passed=0; failed=0

@@ -108,9 +108,6 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub picMainSkizzen_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles picMainSkizzen.Paint
-    End Sub
-
     ''' <summary>
     ''' Choosing an image from the menu sets the vehicle photo, as the photo button does.
     ''' </summary>

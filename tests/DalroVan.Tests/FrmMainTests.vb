@@ -31,11 +31,7 @@ Public Class FrmMainTests
         Setze("Installationsdatum", If(Installationsdatum, Date.Today.ToString("yyyy-MM-dd")))
         Setze("Zahlung", Zahlung)
         Setze("DBCopy", "")
-        ' The module state of a fresh process: no labels read, no vehicle bound, nothing loaded yet.
-        modMain.dict.Clear()
-        modMain.LoadMain = False
-        modMain.BS.DataSource = Nothing
-        modMain.FahrzeugID = 0
+        NeuerProzess()
         fm = Global.DalroVan.My.MyProject.Forms.frmMain
         Assert.Empty(Modal(Sub()
                                fm.Show()
@@ -77,6 +73,14 @@ Public Class FrmMainTests
         Return Meldungen
     End Function
 
+    ''' <summary>The module state of a fresh process: no labels read, no vehicle bound or shown.</summary>
+    Private Shared Sub NeuerProzess()
+        modMain.dict.Clear()
+        modMain.LoadMain = False
+        modMain.BS = New BindingSource
+        modMain.FahrzeugID = 0
+    End Sub
+
     ''' <summary>A control of frmMain by its name.</summary>
     Private Function Teil(Of T)(ByVal Name As String) As T
         Return CType(GetType(frmMain).GetProperty(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(fm), T)
@@ -84,6 +88,7 @@ Public Class FrmMainTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If fm IsNot Nothing AndAlso Not fm.IsDisposed Then fm.Close()
+        NeuerProzess()
     End Sub
 
     <Fact>
@@ -220,11 +225,10 @@ Public Class FrmMainTests
         Assert.Equal(CLng(Sql("Select ID From Termine")), Eintrag.ExtID)
 
         fm.lvFahrzeuge.Items(1).Selected = True
+        Assert.True(IO.File.Exists(IO.Path.ChangeExtension(file, Nothing) & "_1_items.xml"))
         Assert.Empty(fm.Calendar.Items)
         fm.lvFahrzeuge.Items(0).Selected = True
         Assert.Equal("Service Garage", Assert.Single(fm.Calendar.Items).Text)
-        fm.Close()
-        Assert.True(IO.File.Exists(IO.Path.ChangeExtension(file, Nothing) & "_1_items.xml"))
     End Sub
 
     ''' <summary>Each panel, shown by its ribbon button, deletes its selected row after asking.</summary>
