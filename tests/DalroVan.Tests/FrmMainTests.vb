@@ -110,6 +110,7 @@ Public Class FrmMainTests
     <Fact>
     Public Sub SelectingAnotherVehicleRefreshesThePanels()
         NeueDb("VW;Golf;ZH 1", "Opel;Astra;ZH 2", "Fiat;Panda;ZH 3")
+        Sql("Update Fahrzeuge Set Zulassung = '01.03.2020' Where ID = 1")
         Sql("Insert Into Termine (FahrzeugID, Terminart, Ort, Datum, Zeit, Erledigt) Values (2, 'Service', 'Garage', '" & Date.Today.AddDays(3).ToString("dd.MM.yyyy") & "', '10:00', 0)")
         Sql("Insert Into Kontakte (FahrzeugID, Vorname, Nachname, Aktiv) Values (2, 'Anna', 'Muster', -1)")
         Sql("Insert Into Reifen (FahrzeugID, Hersteller, Eingebaut, Ausgebaut) Values (2, 'Pirelli', -1, 0)")
@@ -118,6 +119,7 @@ Public Class FrmMainTests
         fm.lvFahrzeuge.Items(1).Selected = True
         Assert.Equal(1, modMain.BS.Position)
         Assert.Equal("ZH 2", fm.txtKennzeichen.Text)
+        Assert.Equal(Date.Today.ToString("dd.MM.yyyy"), fm.DTPickerZulassung.Text)
         Assert.Equal(2L, modMain.FahrzeugID)
         Assert.Equal(2L, CLng(modMain.FahrzeugRec.Fields("ID").Value))
         Assert.Equal({1, 1, 1}, {fm.lvTermine.Items.Count, fm.lvKontakte.Items.Count, fm.lvReifen.Items.Count})
