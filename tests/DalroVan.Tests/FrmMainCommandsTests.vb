@@ -47,8 +47,11 @@ Public Class FrmMainCommandsTests
         If Vorbereiten IsNot Nothing Then Vorbereiten()
         SaveSetting("Cars-Management", "Settings", "Installationsdatum", Date.Today.ToString("yyyy-MM-dd"))
         SaveSetting("Cars-Management", "Settings", "DBCopy", "0")
-        ' The module state of a fresh process: no frmMain made yet, no labels read, nothing loaded yet.
+        ' Without a key the background edition check at Shown asks no server (another test may have left one).
+        If GetSetting("Cars-Management", "Settings", "Key") <> "" Then DeleteSetting("Cars-Management", "Settings", "Key")
+        ' The module state of a fresh process: no frmMain made yet, no log open, no labels read, nothing loaded yet.
         Global.DalroVan.My.MyProject.Forms.frmMain = Nothing
+        If modLog.sw IsNot Nothing Then modLog.CloseGlobalLogFile()
         modMain.dict.Clear()
         modMain.LoadMain = False
         modMain.BS.DataSource = Nothing
