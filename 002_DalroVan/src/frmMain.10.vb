@@ -53,12 +53,13 @@ Partial Public Class frmMain
         BS.DataSource = Nothing
         BS.DataSource = Tabelle
         For Each ctl As Control In FahrzeugControls()
-            If ctl.DataBindings.Count > 0 Then
-            ElseIf TypeOf ctl Is DateTimePicker Then
-                ' Without a date the picker shows today, as it does for an empty text.
-                ctl.DataBindings.Add("Text", BS, FeldName(ctl), True, DataSourceUpdateMode.OnValidation, Date.Today.ToString("dd.MM.yyyy"))
-            Else
-                ctl.DataBindings.Add("Text", BS, FeldName(ctl))
+            If ctl.DataBindings.Count = 0 Then
+                If TypeOf ctl Is DateTimePicker Then
+                    ' Without a date the picker shows today, as it does for an empty text.
+                    ctl.DataBindings.Add("Text", BS, FeldName(ctl), True, DataSourceUpdateMode.OnValidation, Date.Today.ToString("dd.MM.yyyy"))
+                Else
+                    ctl.DataBindings.Add("Text", BS, FeldName(ctl))
+                End If
             End If
         Next
 
