@@ -25,10 +25,12 @@ Public Class FrmMainTests
 
     ''' <summary>
     ''' Shows frmMain as the program does, without any message; the first start was on Installationsdatum
-    ''' ("" = none yet). No licence is paid unless Zahlung says so; no backup copy is set up.
+    ''' ("" = none yet). No key is registered and no licence paid unless Zahlung says so; no backup copy
+    ''' is set up.
     ''' </summary>
     Private Sub Starte(Optional ByVal Installationsdatum As String = Nothing, Optional ByVal Zahlung As String = "")
         Setze("Installationsdatum", If(Installationsdatum, Date.Today.ToString("yyyy-MM-dd")))
+        Setze("Key", "")
         Setze("Zahlung", Zahlung)
         Setze("DBCopy", "")
         NeuerProzess()
