@@ -107,17 +107,17 @@ Public Class frmKontakt
     myData = dlgFileOpen.FileName
     If myData <> "" Then
       If myFSO.FileExists(myData) = True Then
-        myArray = myData.Split("\")
+        myArray = myData.Split("\"c, "/"c)
         myFile = myArray(UBound(myArray))
         myPath = Application.StartupPath
-        If myPath.EndsWith("\") = False Then myPath &= "\"
+        If myPath.EndsWith(IO.Path.DirectorySeparatorChar) = False Then myPath &= IO.Path.DirectorySeparatorChar
         ' The picture is resized into the startup folder under its own file name. If a file of
         ' that name already exists there, it is reused as is. For example, C:\Bilder\a.jpg becomes
         ' <StartupPath>\a.jpg.
         If myFSO.FileExists(myPath & myFile) = False Then
           resize_image(myData, myPath & myFile)
           If myData <> myPath & myFile Then
-            If myPath.EndsWith("\") = False Then myPath &= "\"
+            If myPath.EndsWith(IO.Path.DirectorySeparatorChar) = False Then myPath &= IO.Path.DirectorySeparatorChar
           End If
         End If
         PicPerson.Image = Nothing
@@ -296,11 +296,11 @@ Public Class frmKontakt
     Datei = dlgFileOpen.FileName
     If myFSO.FileExists(Datei) = True Then
 
-      myArray = Datei.Split("\")
+      myArray = Datei.Split("\"c, "/"c)
       myData = myArray(UBound(myArray))
       ' Pfad is stored without a trailing backslash; cmdDokumentOpen adds it back before joining
       ' the file name.
-      myPath = Datei.Substring(0, Datei.LastIndexOf("\"))
+      myPath = Datei.Substring(0, Datei.LastIndexOfAny({"\"c, "/"c}))
 
       ' The extension is the text after the last dot. A name without a dot yields the whole name,
       ' which falls into Case Else.
@@ -337,7 +337,7 @@ Public Class frmKontakt
         ' Each entry adds its icon again to the shared image list, and the index returned by Add
         ' becomes the item's ImageIndex. The icon files must exist in DateiImg under the startup
         ' folder, or Image.FromFile throws.
-        lstviewItem.ImageIndex = lstviewItemImageList.Images.Add(Image.FromFile(Application.StartupPath & "\DateiImg\" & Dateityp), Color.Transparent)
+        lstviewItem.ImageIndex = lstviewItemImageList.Images.Add(Image.FromFile((Application.StartupPath & "\DateiImg\" & Dateityp).Replace("\"c, IO.Path.DirectorySeparatorChar)), Color.Transparent)
         lstviewItem.SubItems.Add(myData)
         lstviewItem.Tag = OpenKontaktID
         lvKontaktDokumente.Items.Add(lstviewItem)
@@ -403,7 +403,7 @@ Public Class frmKontakt
         lstviewItemImageList.ImageSize = New Size(20, 24)
         lvKontaktDokumente.SmallImageList = lstviewItemImageList
         lvKontaktDokumente.Alignment = ListViewAlignment.Left
-        lstviewItem.ImageIndex = lstviewItemImageList.Images.Add(Image.FromFile(Application.StartupPath & "\DateiImg\" & Dateityp), Color.Transparent)
+        lstviewItem.ImageIndex = lstviewItemImageList.Images.Add(Image.FromFile((Application.StartupPath & "\DateiImg\" & Dateityp).Replace("\"c, IO.Path.DirectorySeparatorChar)), Color.Transparent)
         lstviewItem.SubItems.Add(Datei)
         ' The Tag holds the contact ID and the Dokumente ID, separated by ";".
         lstviewItem.Tag = OpenKontaktID & ";" & myRS("ID").Value
@@ -433,7 +433,7 @@ Public Class frmKontakt
       dlgFileOpen.Title = myText
       ' The file dialog is opened in the stored folder; its result is not used.
       dlgFileOpen.InitialDirectory = Pfad
-      myArray = Pfad.Split("\")
+      myArray = Pfad.Split("\"c, "/"c)
       Datei = myArray(UBound(myArray))
       dlgFileOpen.FileName = Datei
       dlgFileOpen.ShowDialog()

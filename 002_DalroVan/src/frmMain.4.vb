@@ -35,7 +35,7 @@ Partial Public Class frmMain
                 lvFahrzeuge.Alignment = ListViewAlignment.Left
                 ' Images.Add returns the new image's index, so every vehicle adds its own copy of
                 ' the logo even when several share a manufacturer.
-                lstviewItem.ImageIndex = lstviewItemImageList.Images.Add(System.Drawing.Image.FromFile(lstviewItem.Text), Color.Transparent)
+                lstviewItem.ImageIndex = lstviewItemImageList.Images.Add(System.Drawing.Image.FromFile(lstviewItem.Text.Replace("\"c, IO.Path.DirectorySeparatorChar)), Color.Transparent)
                 lstviewItem.Text = rstHersteller.Fields("Hersteller").Value & vbCrLf & rs.Fields("Baureihe").Value
                 ' The tag packs manufacturer, series and plate separated by semicolons, so none of
                 ' these values may contain a semicolon if the tag is split later.

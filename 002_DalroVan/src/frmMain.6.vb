@@ -310,7 +310,7 @@ Partial Public Class frmMain
                 ' A new image is added for every row, even when the icon repeats, and ImageIndex
                 ' takes the index returned by Add. The icon file must exist in DateiImg below the
                 ' startup folder.
-                lstviewItem.ImageIndex = lvitemImageListDocuments.Images.Add(Image.FromFile(System.Windows.Forms.Application.StartupPath & "\DateiImg\" & strImage), Color.Transparent)
+                lstviewItem.ImageIndex = lvitemImageListDocuments.Images.Add(Image.FromFile((System.Windows.Forms.Application.StartupPath & "\DateiImg\" & strImage).Replace("\"c, IO.Path.DirectorySeparatorChar)), Color.Transparent)
                 lstviewItem.SubItems.Add(strName)
                 ' The Tag holds "Pfad;ID". The delete handler reads index 1 of this split as the
                 ' database ID, so both sides must keep this order.
@@ -361,11 +361,11 @@ Partial Public Class frmMain
 
         If fs.FileExists(strFileName) Then
 
-            ' The name is the last "\" segment and the path is everything before the last "\". For
+            ' The name is the last "\" or "/" segment and the path is everything before it. For
             ' example, "C:\Docs\Bericht.pdf" gives "Bericht.pdf" and "C:\Docs".
-            strVergleich = strFileName.Split("\")
+            strVergleich = strFileName.Split("\"c, "/"c)
             strName = strVergleich(UBound(strVergleich))
-            strPfad = strFileName.Substring(0, strFileName.LastIndexOf("\"))
+            strPfad = strFileName.Substring(0, strFileName.LastIndexOfAny({"\"c, "/"c}))
 
             ' LoadDokumente takes the text after the first dot as the extension, so a name without
             ' a dot is rejected here before any row is written.
