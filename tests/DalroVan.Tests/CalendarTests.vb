@@ -19,18 +19,6 @@ Public Class CalendarTests
         TestDb.Scalar(file, "Insert Into Fahrzeuge (Hersteller, Baureihe, Kennzeichen) Values ('VW', 'Golf', 'ZH 1')")
         SaveSetting("Cars-Management", "Settings", "Installationsdatum", Date.Today.ToString("yyyy-MM-dd"))
         SaveSetting("Cars-Management", "Settings", "DBCopy", "0")
-        ' Without a licence key the start asks no licence server.
-        If GetSetting("Cars-Management", "Settings", "Key") <> "" Then DeleteSetting("Cars-Management", "Settings", "Key")
-        ' A fresh default instance on a fresh BS: one that another test left open closes as at the program's
-        ' end (with its log file), one left unshown is dropped; the new one reads the labels into dict.
-        For Each f As frmMain In Application.OpenForms.OfType(Of frmMain).Where(Function(x) Not x.IsDisposed).ToList()
-            f.Close()
-        Next
-        modMain.LoadMain = False
-        modMain.BS = New BindingSource
-        modMain._items.Clear()
-        Global.DalroVan.My.MyProject.Forms.frmMain = Nothing
-        modMain.dict.Clear()
         fm = Global.DalroVan.My.MyProject.Forms.frmMain
         fm.Show()
         Application.DoEvents()
@@ -39,8 +27,8 @@ Public Class CalendarTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' The next test finds the state of a start: no frmMain, a BS without the closed form's bindings, no
-        ' vehicle, no labels read.
+        ' The next test's frmMain finds the state of a start: a BS without this form's bindings, no vehicle,
+        ' no labels read.
         modMain.LoadMain = False
         For Each f As Form In Erinnerungen()
             f.Close()
