@@ -225,6 +225,7 @@ Partial Public Class frmMain
             Dim ci As New CalendarItem(Calendar)
             ci.Tag = FahrzeugID
             ci.ExtID = TerminID
+            ci.id = NeueKalenderID()
             ci.StartDate = Datum
             ci.EndDate = DateAdd(DateInterval.Minute, 30, Datum)
             ci.Text = rsTermine.Fields("Terminart").Value & " " & rsTermine.Fields("Ort").Value
@@ -263,6 +264,7 @@ Partial Public Class frmMain
             ci.Reminded = Info.Reminded
             ' A = 0: the item had no colour of its own (Color.Empty).
             If Info.A <> 0 Then ci.BackgroundColor = Color.FromArgb(Info.A, Info.R, Info.G, Info.B)
+            If Info.patternColor <> 0 Then ci.Pattern = Info.pattern : ci.PatternColor = Color.FromArgb(Info.patternColor)
             _items.Add(ci)
         Next
         PlaceItems()
@@ -287,6 +289,8 @@ Partial Public Class frmMain
             Info.RemindIn = ci.RemindIn
             Info.RemindAt = ci.RemindAt
             Info.Reminded = ci.Reminded
+            Info.pattern = ci.Pattern
+            Info.patternColor = ci.PatternColor.ToArgb()
             CalLst.Add(Info)
         Next
         Using Writer As New StreamWriter(ItemsFile.FullName)

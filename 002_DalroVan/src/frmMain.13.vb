@@ -124,21 +124,26 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
+    ''' An id for a new calendar item, one above those in Termine (CalenderID) and in the calendar, so
+    ''' that frmErinnerung tells the items apart.
+    ''' </summary>
+    Private Function NeueKalenderID() As Long
+        Dim rs As New ADODB.Recordset
+        rs.Open("Select Max(CalenderID) As MaxID From Termine", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+        NeueKalenderID = Math.Max(If(IsDBNull(rs.Fields("MaxID").Value), 0, CLng(rs.Fields("MaxID").Value)), _items.Select(Function(ci) ci.id).DefaultIfEmpty(0).Max()) + 1
+        rs.Close()
+    End Function
+
+    ''' <summary>
     ''' A moved start goes to Termine: a new private appointment linked by the item's id
     ''' (CalenderID), or the new date and time of the one already linked. An item gets its id here,
     ''' one above those in use.
     ''' </summary>
     Private Sub WriteKalenderTermin()
-        Dim rs As New ADODB.Recordset
-
         If contextItem Is Nothing Then Exit Sub
         If contextItem.StartDate = KalenderStartVorher Then Exit Sub
 
-        If contextItem.id = 0 Then
-            rs.Open("Select Max(CalenderID) As MaxID From Termine", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-            contextItem.id = Math.Max(If(IsDBNull(rs.Fields("MaxID").Value), 0, CLng(rs.Fields("MaxID").Value)), _items.Select(Function(ci) ci.id).DefaultIfEmpty(0).Max()) + 1
-            rs.Close()
-        End If
+        If contextItem.id = 0 Then contextItem.id = NeueKalenderID()
         CalItemHandler = contextItem.id
         TermineAdd(contextItem.StartDate, contextItem.StartDate, contextItem.Text, CalItemHandler, lvTermine, lvDashboardTermine)
         KalenderStartVorher = contextItem.StartDate

@@ -293,6 +293,7 @@ Partial Public Class frmMain
                         ' The delete handler matches on ExtID.
                         ci.Tag = FahrzeugID
                         ci.ExtID = TerminID
+                        ci.id = NeueKalenderID()
                         ci.StartDate = Datum
                         If Diff <> 0 Then
                             ci.EndDate = DateAdd(DateInterval.Minute, Diff, Datum)

@@ -120,7 +120,7 @@ Public Class CalendarTests
         Assert.Equal("Reifenwechsel", ci.Text)
     End Sub
 
-    <Fact(Skip:="Until SaveCalendarItems and RefreshKalender (frmMain.10.vb) carry ItemInfo.pattern and patternColor")>
+    <Fact>
     Public Sub PatternComesBackFromTheItemsFile()
         KlickeNeuesItem(Date.Today)
         fm.hatchToolStripMenuItem.PerformClick()

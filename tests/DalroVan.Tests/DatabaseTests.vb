@@ -26,7 +26,7 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
-    Public Sub TermineAddInsertsAPrivateAppointmentOnlyOncePerDateAndTime()
+    Public Sub TermineAddInsertsAPrivateAppointmentOnlyOncePerCalendarItem()
         Dim file As String = TestDb.Create()
         modMain.FahrzeugID = 7
         For i As Integer = 1 To 2
