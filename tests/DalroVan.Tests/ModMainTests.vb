@@ -1,7 +1,22 @@
+Imports System.IO
+
 Public Class ModMainTests
     <Fact>
     Public Sub RundeAuf5RappenRoundsToTheNearestFiveRappenMidpointsUp()
         Assert.Equal(12.35D, DalroVan.modMain.RundeAuf5Rappen(12.37D))
         Assert.Equal(12.4D, DalroVan.modMain.RundeAuf5Rappen(12.375D))
+    End Sub
+
+    <Fact>
+    Public Sub TheLogCollectsItsTextsIntoTodaysFileBesideTheProgram()
+        Dim Datei As String = Path.Combine(Path.GetDirectoryName(GetType(DalroVan.modLog).Assembly.Location), "Log", Replace(Date.Today, ".", "_") & "__PW-Soft.log")
+        If File.Exists(Datei) Then File.Delete(Datei)
+        DalroVan.modLog.LogText = ""
+        DalroVan.modLog.OpenGlobalLogFile()
+        DalroVan.modLog.WriteGlobalLogText("erste Zeile")
+        DalroVan.modLog.WriteGlobalLogText("zweite Zeile")
+        DalroVan.modLog.WriteIntoGlobalLogFile()
+        DalroVan.modLog.CloseGlobalLogFile()
+        Assert.Equal({"erste Zeile", "zweite Zeile", ""}, File.ReadAllLines(Datei, System.Text.Encoding.Default))
     End Sub
 End Class

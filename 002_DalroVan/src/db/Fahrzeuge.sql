@@ -228,7 +228,7 @@ INSERT INTO Sprachen (ID, Deutsch, Englisch) VALUES
 (179, 'Behoben am', 'Repaired on'),
 (180, 'Schaden', 'Damage'),
 (181, '', ''),
-(182, 'Willkommen bei PW-Soft', 'Welcome to PW-Soft'),
+(182, 'Willkommen', 'Welcome'),
 (183, 'Verwalten Sie Ihre Fahrzeuge mit Fahrtenbuch, Tankdaten, Kosten, Schlüsseln, Dokumenten, Kontakten, Reifen, Reparaturen, Schäden und Terminen an einem Ort.', 'Manage your vehicles with trip log, fuel data, costs, keys, documents, contacts, tyres, repairs, damage and appointments in one place.');
 INSERT INTO Sprachen (ID, Deutsch, Englisch) VALUES
 (184, 'Die Testphase beträgt noch [$] Tage', 'The trial period has [$] days left'),
@@ -408,11 +408,11 @@ INSERT INTO Sprachen (ID, Deutsch, Englisch) VALUES
 (465, 'Ausgebaut:', 'Removed:'),
 (466, 'Wollen Sie den Reifen-Eintrag Nr.', 'Do you really want to delete tyre entry no.'),
 (467, 'Wollen Sie den Reparatur-Eintrag Nr.', 'Do you really want to delete repair entry no.'),
-(468, 'Status Ihrer PW-Soft Edition ausdrucken', 'Print the status of your PW-Soft edition'),
+(468, 'Status Ihrer Edition ausdrucken', 'Print the status of your edition'),
 (469, 'Informationen', 'Information'),
 (470, 'Es ist kein Registrierungs-Schlüssel vorhanden.', 'There is no registration key.'),
 (472, 'Der Kontakt wurde gespeichert.', 'The contact has been saved.'),
-(473, 'Mit der Registration und Zahlung der Lizenz(en) wird das Programm PW-Soft.exe freigeschaltet.', 'Registering and paying for the licence(s) unlocks the program PW-Soft.exe.'),
+(473, 'Mit der Registration und Zahlung der Lizenz(en) wird das Programm freigeschaltet.', 'Registering and paying for the licence(s) unlocks the program.'),
 (474, 'Sie erhalten über diese Schaltfläche Ihren Registrierungscode, der Online von unserem Website generiert wird.', 'This button gets you your registration code, which is generated online by our website.'),
 (476, 'Hilfe zur Lizenzierung', 'Help on licensing'),
 (520, 'Der Termin konnte im Kalender nicht aktualisiert werden.', 'The appointment could not be updated in the calendar.'),
