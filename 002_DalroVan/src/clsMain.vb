@@ -530,21 +530,19 @@ Public Class clsMain
     ''' order (Strings as text, the rest as numbers).
     ''' </summary>
     Private Function OpenRecordset(ByVal strSQL As String, ByVal ParamArray Werte() As Object) As ADODB.Recordset
-        Dim rs As New ADODB.Recordset, cmd As New ADODB.Command
+        Dim rs As New ADODB.Recordset, cmd As ADODB.Command
 
         If Werte.Length = 0 Then
             rs.Open(strSQL, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             Return rs
         End If
 
-        cmd.ActiveConnection = Conn
-        cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-        cmd.CommandText = strSQL
+        cmd = NeuerBefehl(strSQL)
         For Each Wert As Object In Werte
             If TypeOf Wert Is String Then
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(Wert)), Wert))
+                AddTextParameter(cmd, Wert)
             Else
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 0, Wert))
+                AddParameter(cmd, ADODB.DataTypeEnum.adInteger, Wert)
             End If
         Next
         Return cmd.Execute()

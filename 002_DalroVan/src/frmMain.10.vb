@@ -81,14 +81,10 @@ Partial Public Class frmMain
     ''' FahrzeugRec holds the current vehicle's row; the document upload takes the vehicle from it.
     ''' </summary>
     Private Sub OpenFahrzeugRec()
-        Dim cmd As New ADODB.Command
-
         If BS.Count = 0 Then Exit Sub
         If IsDBNull(BS.Current("ID")) Then Exit Sub
-        cmd.ActiveConnection = Conn
-        cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-        cmd.CommandText = "Select * From Fahrzeuge Where ID = ?"
-        cmd.Parameters.Append(cmd.CreateParameter("ID", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 0, BS.Current("ID")))
+        Dim cmd As ADODB.Command = NeuerBefehl("Select * From Fahrzeuge Where ID = ?")
+        AddParameter(cmd, ADODB.DataTypeEnum.adInteger, BS.Current("ID"))
         FahrzeugRec = cmd.Execute()
     End Sub
 
@@ -135,7 +131,7 @@ Partial Public Class frmMain
     ''' detail dialogs disable their Save then.
     ''' </summary>
     Private Sub Save_data()
-        Dim cmd As New ADODB.Command
+        Dim cmd As ADODB.Command
         Dim Felder As New List(Of String)
         Dim Position As Integer
 
@@ -145,22 +141,18 @@ Partial Public Class frmMain
         For Each ctl As Control In FahrzeugControls()
             Felder.Add(FeldName(ctl))
         Next
-        cmd.ActiveConnection = Conn
-        cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
         If NeuesFahrzeug Then
-            cmd.CommandText = "Insert Into Fahrzeuge (" & String.Join(", ", Felder) & ") Values (" & String.Join(", ", Felder.Select(Function(f) "?")) & ")"
+            cmd = NeuerBefehl("Insert Into Fahrzeuge (" & String.Join(", ", Felder) & ") Values (" & String.Join(", ", Felder.Select(Function(f) "?")) & ")")
             ' The new vehicle is read back last.
             Position = lvFahrzeuge.Items.Count
         Else
-            cmd.CommandText = "Update Fahrzeuge Set " & String.Join(" = ?, ", Felder) & " = ? Where ID = ?"
+            cmd = NeuerBefehl("Update Fahrzeuge Set " & String.Join(" = ?, ", Felder) & " = ? Where ID = ?")
             Position = BS.Position
         End If
         For Each ctl As Control In FahrzeugControls()
             AddTextParameter(cmd, ctl.Text)
         Next
-        If Not NeuesFahrzeug Then
-            cmd.Parameters.Append(cmd.CreateParameter("ID", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 0, BS.Current("ID")))
-        End If
+        If Not NeuesFahrzeug Then AddParameter(cmd, ADODB.DataTypeEnum.adInteger, BS.Current("ID"))
         cmd.Execute()
 
         NeuesFahrzeug = False
@@ -172,27 +164,18 @@ Partial Public Class frmMain
     ''' Deletes the current vehicle (a new one not yet saved is only dropped) and reads the list again.
     ''' </summary>
     Private Sub Delete_Data()
-        Dim cmd As New ADODB.Command
         Dim Position As Integer = BS.Position
 
         If BS.Count = 0 Then Exit Sub
         If Not IsDBNull(BS.Current("ID")) Then
-            cmd.ActiveConnection = Conn
-            cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-            cmd.CommandText = "Delete From Fahrzeuge Where ID = ?"
-            cmd.Parameters.Append(cmd.CreateParameter("ID", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 0, BS.Current("ID")))
+            Dim cmd As ADODB.Command = NeuerBefehl("Delete From Fahrzeuge Where ID = ?")
+            AddParameter(cmd, ADODB.DataTypeEnum.adInteger, BS.Current("ID"))
             cmd.Execute()
         End If
 
         NeuesFahrzeug = False
         LoadFahrzeuge(Position)
         If BS.Count = 0 Then SetControlsEnabled(False)
-    End Sub
-
-    Private Sub AddTextParameter(ByVal cmd As ADODB.Command, ByVal strValue As String)
-        If strValue Is Nothing Then strValue = ""
-        Dim ParamType As ADODB.DataTypeEnum = If(strValue.Length > 255, ADODB.DataTypeEnum.adLongVarWChar, ADODB.DataTypeEnum.adVarWChar)
-        cmd.Parameters.Append(cmd.CreateParameter("", ParamType, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, strValue.Length), strValue))
     End Sub
 
     ''' <summary>
@@ -210,15 +193,13 @@ Partial Public Class frmMain
     ''' calendar: 30 minutes from its date and time, with its kind and place as text.
     ''' </summary>
     Private Sub AdAppointToKalender()
-        Dim cmd As New ADODB.Command
+        Dim cmd As ADODB.Command
         Dim rsTermine As ADODB.Recordset
         Dim Datum As Date
 
         If TerminID = 0 Then Exit Sub
-        cmd.ActiveConnection = Conn
-        cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-        cmd.CommandText = "Select * From Termine Where ID = ?"
-        cmd.Parameters.Append(cmd.CreateParameter("ID", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 0, TerminID))
+        cmd = NeuerBefehl("Select * From Termine Where ID = ?")
+        AddParameter(cmd, ADODB.DataTypeEnum.adInteger, TerminID)
         rsTermine = cmd.Execute()
         If Not rsTermine.EOF Then
             Datum = rsTermine.Fields("Datum").Value & " " & rsTermine.Fields("Zeit").Value

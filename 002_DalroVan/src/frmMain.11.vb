@@ -85,7 +85,7 @@ Partial Public Class frmMain
     Private Sub cmdSchadenDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdSchadenDelete.Click
         Dim msg As String
         Dim answer As MsgBoxResult
-        Dim cmd As New ADODB.Command
+        Dim cmd As ADODB.Command
 
         If lvSchäden.SelectedItems.Count = 0 Then Exit Sub
         Try
@@ -96,10 +96,8 @@ Partial Public Class frmMain
             msg = str1 & " " & lvSchäden.SelectedItems(0).SubItems(1).Text & str2
             answer = MsgBox(msg, MsgBoxStyle.Question + MsgBoxStyle.YesNo, str3)
             If answer = MsgBoxResult.Yes Then
-                cmd.ActiveConnection = Conn
-                cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-                cmd.CommandText = "Delete From Schäden Where ID = ?"
-                cmd.Parameters.Append(cmd.CreateParameter("ID", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 0, lvSchäden.SelectedItems(0).SubItems(0).Text))
+                cmd = NeuerBefehl("Delete From Schäden Where ID = ?")
+                AddParameter(cmd, ADODB.DataTypeEnum.adInteger, lvSchäden.SelectedItems(0).SubItems(0).Text)
                 cmd.Execute()
                 lvSchäden.SelectedItems(0).Remove()
             End If

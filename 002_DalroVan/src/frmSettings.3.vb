@@ -58,12 +58,9 @@ Partial Public Class frmSettings
     End Sub
 
     Private Function EintragCommand(ByVal strSQL As String, ByVal strEintrag As String, ByVal HerstellerID As Long) As ADODB.Command
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = Conn
-        cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-        cmd.CommandText = strSQL
-        cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, strEintrag.Length), strEintrag))
-        If HerstellerID <> 0 Then cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 0, HerstellerID))
+        Dim cmd As ADODB.Command = NeuerBefehl(strSQL)
+        AddTextParameter(cmd, strEintrag)
+        If HerstellerID <> 0 Then AddParameter(cmd, ADODB.DataTypeEnum.adInteger, HerstellerID)
         Return cmd
     End Function
 
@@ -72,11 +69,8 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub DeleteEintrag(ByVal Tabelle As String, ByVal ID As Long)
         If ID = 0 Then Exit Sub
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = Conn
-        cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-        cmd.CommandText = "Delete From " & Tabelle & " Where ID = ?"
-        cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 0, ID))
+        Dim cmd As ADODB.Command = NeuerBefehl("Delete From " & Tabelle & " Where ID = ?")
+        AddParameter(cmd, ADODB.DataTypeEnum.adInteger, ID)
         cmd.Execute()
     End Sub
 

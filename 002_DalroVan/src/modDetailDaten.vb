@@ -3,7 +3,8 @@ Imports System.Globalization
 ''' <summary>
 ''' What the detail dialogs frmTermine, frmTankdatenDetails, frmÜbrigeKostenDetails, frmReparaturen and
 ''' frmSchadenDetails share: their ADO commands with positional "?" parameters (as frmSchlüssel writes
-''' them), the reading of nullable fields, the check of their number boxes and the licence gate of Save.
+''' them; clsMain, frmMain and frmSettings build theirs with them too), the reading of nullable fields,
+''' the check of their number boxes and the licence gate of Save.
 ''' </summary>
 Module modDetailDaten
 
