@@ -72,6 +72,12 @@ Namespace Global.Microsoft.Office.Interop.Access.Dao
             Return Rows(con, "SELECT 1 FROM sqlite_master WHERE type = 'table' AND name = ? COLLATE NOCASE", name).Count > 0
         End Function
 
+        ''' <summary>A collection's member by name (any case) or by position; Nothing where there is none.</summary>
+        Public Function Pick(Of T As Class)(ByVal list As List(Of T), ByVal index As Object, ByVal name As Func(Of T, String)) As T
+            If TypeOf index Is String Then Return list.FirstOrDefault(Function(x) String.Equals(name(x), CStr(index), StringComparison.OrdinalIgnoreCase))
+            Return If(CInt(index) >= 0 AndAlso CInt(index) < list.Count, list(CInt(index)), Nothing)
+        End Function
+
         ''' <summary>Raises a DAO error, so that Err.Number is DAO's number in the caller.</summary>
         Public Sub Fail(ByVal number As Integer, ByVal text As String)
             Err.Raise(number, "DAO", text)
@@ -125,13 +131,7 @@ Namespace Global.Microsoft.Office.Interop.Access.Dao
         End Property
         Default Public ReadOnly Property Item(ByVal index As Object) As TableDef
             Get
-                Dim all As List(Of String) = Names()
-                Dim name As String
-                If TypeOf index Is String Then
-                    name = all.FirstOrDefault(Function(n) String.Equals(n, CStr(index), StringComparison.OrdinalIgnoreCase))
-                Else
-                    name = If(CInt(index) >= 0 AndAlso CInt(index) < all.Count, all(CInt(index)), Nothing)
-                End If
+                Dim name As String = Pick(Names(), index, Function(n) n)
                 If name Is Nothing Then Fail(3265, "Item not found in this collection.")
                 Return New TableDef(Db, name, True)
             End Get
@@ -224,13 +224,7 @@ Namespace Global.Microsoft.Office.Interop.Access.Dao
         End Property
         Default Public ReadOnly Property Item(ByVal index As Object) As Field
             Get
-                Dim list As List(Of Field) = All()
-                Dim fld As Field
-                If TypeOf index Is String Then
-                    fld = list.FirstOrDefault(Function(f) String.Equals(f.Name, CStr(index), StringComparison.OrdinalIgnoreCase))
-                Else
-                    fld = If(CInt(index) >= 0 AndAlso CInt(index) < list.Count, list(CInt(index)), Nothing)
-                End If
+                Dim fld As Field = Pick(All(), index, Function(x) x.Name)
                 If fld Is Nothing Then Fail(3265, "Item not found in this collection.")
                 Return fld
             End Get
@@ -420,9 +414,7 @@ Namespace Global.Microsoft.Office.Interop.Access.Dao
             End Get
         End Property
         Public Function Item(ByVal index As Object) As [Property]
-            Dim list As List(Of [Property]) = All()
-            If TypeOf index Is String Then Return list.FirstOrDefault(Function(p) String.Equals(p.Name, CStr(index), StringComparison.OrdinalIgnoreCase))
-            Return If(CInt(index) >= 0 AndAlso CInt(index) < list.Count, list(CInt(index)), Nothing)
+            Return Pick(All(), index, Function(p) p.Name)
         End Function
         Default Public ReadOnly Property Prop(ByVal index As Object) As [Property]
             Get
@@ -517,13 +509,7 @@ Namespace Global.Microsoft.Office.Interop.Access.Dao
         End Property
         Default Public ReadOnly Property Item(ByVal index As Object) As Index
             Get
-                Dim list As List(Of Index) = All()
-                Dim idx As Index
-                If TypeOf index Is String Then
-                    idx = list.FirstOrDefault(Function(i) String.Equals(i.Name, CStr(index), StringComparison.OrdinalIgnoreCase))
-                Else
-                    idx = If(CInt(index) >= 0 AndAlso CInt(index) < list.Count, list(CInt(index)), Nothing)
-                End If
+                Dim idx As Index = Pick(All(), index, Function(x) x.Name)
                 If idx Is Nothing Then Fail(3265, "Item not found in this collection.")
                 Return idx
             End Get
@@ -587,13 +573,7 @@ Namespace Global.Microsoft.Office.Interop.Access.Dao
         End Property
         Default Public ReadOnly Property Item(ByVal index As Object) As Relation
             Get
-                Dim list As List(Of Relation) = All()
-                Dim rel As Relation
-                If TypeOf index Is String Then
-                    rel = list.FirstOrDefault(Function(x) String.Equals(x.Name, CStr(index), StringComparison.OrdinalIgnoreCase))
-                Else
-                    rel = If(CInt(index) >= 0 AndAlso CInt(index) < list.Count, list(CInt(index)), Nothing)
-                End If
+                Dim rel As Relation = Pick(All(), index, Function(x) x.Name)
                 If rel Is Nothing Then Fail(3265, "Item not found in this collection.")
                 Return rel
             End Get
