@@ -218,6 +218,7 @@ Public Class ClsMainTests
 
     <Fact>
     Public Sub LookupCombosHoldDataRowViewsAfterAnEmptyFirstItem()
+        Sql("Delete From Hersteller")
         Sql("Insert Into Hersteller (ID, Hersteller) Values (7, 'VW'), (8, 'Audi')")
         Sql("Insert Into Baureihe (ID, HerstellerID, Baureihe) Values (1, 7, 'Golf'), (2, 7, 'Polo'), (3, 8, 'A4')")
         Sql("Insert Into Kontakte (ID, FahrzeugID, Vorname, Nachname) Values (3, 1, 'Anna', 'Aebi'), (4, 2, 'Carl', 'Cina')")

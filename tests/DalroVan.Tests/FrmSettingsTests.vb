@@ -56,8 +56,7 @@ Public Class FrmSettingsTests
     <Fact>
     Public Sub EachListSavesRefreshesAndDeletesItsEntries()
         Dim file As String = TestDb.Create()
-        TestDb.Scalar(file, "Insert Into Hersteller (Hersteller) Values ('Volvo'), ('Saab')")
-        TestDb.Scalar(file, "Insert Into Aufbau (Aufbau) Values ('Kombi')")
+        TestDb.Scalar(file, "Insert Into Hersteller (Hersteller) Values ('Saab')")
         Dim Volvo As Long = Anzahl(file, "Select ID From Hersteller Where Hersteller = 'Volvo'")
         Dim frm As frmSettings = ÖffneForm()
         Try
@@ -96,7 +95,7 @@ Public Class FrmSettingsTests
 
             Wähle(frm.cmbAufbau, "Kombi")
             frm.cmdDeleteAufbau.PerformClick()
-            Assert.Equal(0L, Anzahl(file, "Select Count(*) From Aufbau"))
+            Assert.Equal(0L, Anzahl(file, "Select Count(*) From Aufbau Where Aufbau = 'Kombi'"))
         Finally
             frm.Close()
         End Try

@@ -114,14 +114,26 @@ Public Class PathTests
             b.Save(Logo, Imaging.ImageFormat.Png)
         End Using
         Angelegt.Add(Logo)
-        NeueDb("VW;Golf;ZH 1", "Opel;Astra;ZH 2")
+        NeueDb("VW;Golf;ZH 1", "Tata;Nano;ZH 2")
         TestDb.Scalar(file, "Insert Into Hersteller (Hersteller, Logo) Values ('VW', '" & Path.GetFileName(Logo) & "')")
         Starte()
 
-        ' Opel has no Hersteller row and is listed without a logo.
+        ' Tata has no Hersteller row and is listed without a logo.
         Assert.Equal({0, -1}, fm.lvFahrzeuge.Items.Cast(Of ListViewItem)().Select(Function(i) i.ImageIndex))
         Assert.Equal("VW" & vbCrLf & "Golf", fm.lvFahrzeuge.Items(0).Text)
         Assert.Equal(1, fm.lvFahrzeuge.SmallImageList.Images.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AFreshDatabaseListsTheManufacturersAndEachOnesVehicleWithItsLogo()
+        NeueDb()
+        TestDb.Scalar(file, "Insert Into Fahrzeuge (Hersteller, Baureihe, Kennzeichen) Select Hersteller, 'X', 'ZH ' || ID From Hersteller")
+        Dim Anzahl As Integer = CInt(TestDb.Scalar(file, "Select Count(*) From Hersteller"))
+        Starte()
+
+        Assert.True(Anzahl > 10)
+        Assert.Equal(Anzahl + 1, fm.cmbHersteller.Items.Count)
+        Assert.Equal(Enumerable.Range(0, Anzahl), fm.lvFahrzeuge.Items.Cast(Of ListViewItem)().Select(Function(i) i.ImageIndex))
     End Sub
 
     <Fact>

@@ -10,7 +10,14 @@ Public Class TestDb
         Dim folder As String = Path.Combine(Path.GetTempPath(), "dalrovan-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Dim file As String = Path.Combine(folder, "Fahrzeuge.accdb")
-        Dim script As String = IO.File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(TestDb).Assembly.Location), "Fahrzeuge.sql"))
+        Dim Beilagen As String = Path.GetDirectoryName(GetType(TestDb).Assembly.Location)
+        Dim script As String = IO.File.ReadAllText(Path.Combine(Beilagen, "Fahrzeuge.sql"))
+        ' The logos that the shipped Hersteller rows name lie beside the program, as the build puts them there.
+        Dim Logos As String = Path.Combine(Application.StartupPath, "Hersteller")
+        Directory.CreateDirectory(Logos)
+        For Each Logo As String In Directory.GetFiles(Path.Combine(Beilagen, "Hersteller"))
+            If Not IO.File.Exists(Path.Combine(Logos, Path.GetFileName(Logo))) Then IO.File.Copy(Logo, Path.Combine(Logos, Path.GetFileName(Logo)))
+        Next
         Using con As New SqliteConnection("Data Source=" & file)
             con.Open()
             Using cmd As New SqliteCommand(script, con)

@@ -422,3 +422,34 @@ INSERT INTO Sprachen (ID, Deutsch, Englisch) VALUES
 (524, 'Wollen Sie ihn auch aus dem Kalender entfernen?', 'Do you also want to remove it from the calendar?'),
 (525, 'Kalender', 'Calendar'),
 (526, 'Der Termin wurde aus dem Kalender entfernt.', 'The appointment has been removed from the calendar.');
+-- Lookup lists that no screen fills: the manufacturers (Logo: a file under Hersteller\ beside the program, blank
+-- placeholders shipped), trip types, cost types, countries and bodies.
+INSERT INTO Hersteller (Hersteller, Logo) VALUES
+('Alfa Romeo', 'Alfa-Romeo.gif'),
+('Audi', 'Audi.gif'),
+('BMW', 'BMW.gif'),
+('Citroën', 'Citroen.gif'),
+('Dacia', 'Dacia.gif'),
+('Fiat', 'Fiat.gif'),
+('Ford', 'Ford.gif'),
+('Honda', 'Honda.gif'),
+('Hyundai', 'Hyundai.gif'),
+('Kia', 'Kia.gif'),
+('Mazda', 'Mazda.gif'),
+('Mercedes-Benz', 'Mercedes-Benz.gif'),
+('Mitsubishi', 'Mitsubishi.gif'),
+('Nissan', 'Nissan.gif'),
+('Opel', 'Opel.gif'),
+('Peugeot', 'Peugeot.gif'),
+('Renault', 'Renault.gif'),
+('Seat', 'Seat.gif'),
+('Skoda', 'Skoda.gif'),
+('Subaru', 'Subaru.gif'),
+('Suzuki', 'Suzuki.gif'),
+('Toyota', 'Toyota.gif'),
+('Volkswagen', 'Volkswagen.gif'),
+('Volvo', 'Volvo.gif');
+INSERT INTO FahrtenArten (FahrtenArt) VALUES ('Geschäftlich'), ('Privat'), ('Arbeitsweg');
+INSERT INTO KostenArten (KostenArt) VALUES ('Versicherung'), ('Steuer'), ('Service'), ('Parkgebühr'), ('Vignette'), ('Reinigung');
+INSERT INTO Länder (Land) VALUES ('Schweiz'), ('Deutschland'), ('Österreich'), ('Frankreich'), ('Italien'), ('Liechtenstein');
+INSERT INTO Aufbau (Aufbau) VALUES ('Limousine'), ('Kombi'), ('Cabriolet'), ('Coupé'), ('SUV'), ('Van'), ('Kleinbus');
