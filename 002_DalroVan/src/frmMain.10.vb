@@ -73,6 +73,10 @@ Partial Public Class frmMain
         BNNAvigator.MoveNextItem = Nothing
         BNNAvigator.MoveLastItem = Nothing
         BNNAvigator.DeleteItem = Nothing
+        ' Let go, the move buttons keep the state that BS gave them at its first row: all four move again.
+        For Each Knopf As ToolStripItem In {BindingNavigatorMoveFirstItem, BindingNavigatorMovePreviousItem, BindingNavigatorMoveNextItem, BindingNavigatorMoveLastItem}
+            Knopf.Enabled = True
+        Next
 
         OpenFahrzeugRec()
     End Sub

@@ -165,7 +165,7 @@ Partial Public Class frmMain
         lvFahrzeuge.Items(lvFahrzeuge.Items.Count - 1).Selected = True
     End Sub
 
-    Private Sub txtLeergewicht_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtLeergewicht_KeyDown(sender As Object, e As KeyEventArgs) Handles txtLeergewicht.KeyDown
         ' The key code is treated as a character, so only keys whose code is a digit character
         ' count as numeric.
         If Not IsNumeric(Convert.ToChar(e.KeyValue)) Then
@@ -181,7 +181,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub txtGesamtgewicht_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtGesamtgewicht_KeyDown(sender As Object, e As KeyEventArgs) Handles txtGesamtgewicht.KeyDown
         If Not IsNumeric(Convert.ToChar(e.KeyValue)) Then
             Dim sMessageBoxText As String = MyNSLabels.GetItem(189, cSettings.SprachID)
             Dim sMessageBoxCaption As String = MyNSLabels.GetItem(190, cSettings.SprachID)
@@ -190,7 +190,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub txtLänge_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtLänge_KeyDown(sender As Object, e As KeyEventArgs) Handles txtLänge.KeyDown
         If Not IsNumeric(Convert.ToChar(e.KeyValue)) Then
             Dim sMessageBoxText As String = MyNSLabels.GetItem(189, cSettings.SprachID)
             Dim sMessageBoxCaption As String = MyNSLabels.GetItem(190, cSettings.SprachID)
@@ -199,7 +199,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub txtBreite_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtBreite_KeyDown(sender As Object, e As KeyEventArgs) Handles txtBreite.KeyDown
         If Not IsNumeric(Convert.ToChar(e.KeyValue)) Then
             Dim sMessageBoxText As String = MyNSLabels.GetItem(189, cSettings.SprachID)
             Dim sMessageBoxCaption As String = MyNSLabels.GetItem(190, cSettings.SprachID)
@@ -209,7 +209,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub txtHöhe_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtHöhe_KeyDown(sender As Object, e As KeyEventArgs) Handles txtHöhe.KeyDown
         If Not IsNumeric(Convert.ToChar(e.KeyValue)) Then
             Dim sMessageBoxText As String = MyNSLabels.GetItem(189, cSettings.SprachID)
             Dim sMessageBoxCaption As String = MyNSLabels.GetItem(190, cSettings.SprachID)
@@ -232,9 +232,8 @@ Partial Public Class frmMain
         If fso.FileExists(strFileName) Then
             picFahrzeug.Image = Nothing
             Dim img As Image = Image.FromFile(strFileName)
-            ' A picture is rejected only when it is both wider than 600 and taller than 800. For
-            ' example, 700x500 and 500x900 are accepted, but 700x900 is refused.
-            If img.Width > 600 And img.Height > 800 Then
+            ' A picture wider than 600 or taller than 800 is refused: 500x700 is taken, 700x500 is not.
+            If img.Width > 600 Or img.Height > 800 Then
                 Dim sMessageBoxText As String = MyNSLabels.GetItem(191, cSettings.SprachID)
                 Dim sMessageBoxCaption As String = MyNSLabels.GetItem(192, cSettings.SprachID)
                 MsgBox(sMessageBoxText, MsgBoxStyle.Critical, sMessageBoxCaption)
@@ -257,7 +256,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub txtKennzeichen_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtKennzeichen_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtKennzeichen.Leave
         If txtKennzeichen.Text <> "" Then
             ' Re-enables Add once a plate has been typed, which ends the lock set when a new
             ' vehicle was started.

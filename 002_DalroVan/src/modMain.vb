@@ -158,7 +158,8 @@ Module modMain
     Private Function LoadImageFromPath()
         Dim myFahrzeugeEdit As frmMain = frmMain, Result As String
 
-        Result = MainCLS.LoadBild(myFahrzeugeEdit.cmbHersteller.Text, myFahrzeugeEdit.txtKennzeichen.Text)
+        ' From BS.Current: the bound controls take the new row only after PositionChanged.
+        Result = MainCLS.LoadBild(CType(BS.Current, System.Data.DataRowView)("Hersteller") & "", CType(BS.Current, System.Data.DataRowView)("Kennzeichen") & "")
 
         ' Cleared first so a vehicle without a photo does not keep showing the previous vehicle's
         ' image.
@@ -328,7 +329,8 @@ Module modMain
             ' Copies only when DBCopy is 1; a missing setting reads as 0. When the copy fails, the
             ' Catch shows the message and sets DBCopy to 0, turning off later copies.
             If CInt(GetSetting("Cars-Management", "Settings", "DBCopy", "0")) = 1 Then
-                sDbPath = GetSetting("Cars-Management", "Settings", "DBPfad", "")
+                ' The database in use: the setting DBPfad, or the default one beside the program.
+                sDbPath = MainCLS.GetDBPfad()
 
                 If fs.FileExists(sDbPath) Then
                     If fs.FolderExists("C:\TMP") = False Then
