@@ -207,6 +207,7 @@ Partial Public Class frmMain
             ci.Tag = FahrzeugID
             ci.ExtID = TerminID
             ci.id = NeueKalenderID()
+            VerbindeKalenderTermin(ci)
             ci.StartDate = Datum
             ci.EndDate = DateAdd(DateInterval.Minute, 30, Datum)
             ci.Text = rsTermine.Fields("Terminart").Value & " " & rsTermine.Fields("Ort").Value

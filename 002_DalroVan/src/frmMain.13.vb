@@ -135,6 +135,16 @@ Partial Public Class frmMain
     End Function
 
     ''' <summary>
+    ''' Links the appointment (ExtID) to the item made for it: TermineAdd finds it by CalenderID.
+    ''' </summary>
+    Private Sub VerbindeKalenderTermin(ByVal ci As CalendarItem)
+        Dim cmd As ADODB.Command = NeuerBefehl("Update Termine Set CalenderID = ? Where ID = ?")
+        AddParameter(cmd, ADODB.DataTypeEnum.adInteger, ci.id)
+        AddParameter(cmd, ADODB.DataTypeEnum.adInteger, ci.ExtID)
+        cmd.Execute()
+    End Sub
+
+    ''' <summary>
     ''' A moved start goes to Termine: a new private appointment linked by the item's id
     ''' (CalenderID), or the new date and time of the one already linked. An item gets its id here,
     ''' one above those in use.

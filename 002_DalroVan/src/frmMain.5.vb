@@ -294,6 +294,7 @@ Partial Public Class frmMain
                         ci.Tag = FahrzeugID
                         ci.ExtID = TerminID
                         ci.id = NeueKalenderID()
+                        VerbindeKalenderTermin(ci)
                         ci.StartDate = Datum
                         If Diff <> 0 Then
                             ci.EndDate = DateAdd(DateInterval.Minute, Diff, Datum)

@@ -44,7 +44,7 @@ Public Class CalendarTests
         Return Application.OpenForms.OfType(Of frmErinnerung).Where(Function(f) f.Visible).ToList()
     End Function
 
-    Private Shared Sub Raise(ByVal ctl As Object, ByVal OnEvent As String, Optional ByVal e As EventArgs = Nothing)
+    Friend Shared Sub Raise(ByVal ctl As Object, ByVal OnEvent As String, Optional ByVal e As EventArgs = Nothing)
         ctl.GetType().GetMethod(OnEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {If(e, EventArgs.Empty)})
     End Sub
 

@@ -235,6 +235,47 @@ Public Class FrmMainTests
         Assert.Equal("Service Garage", Assert.Single(fm.Calendar.Items).Text)
     End Sub
 
+    ''' <summary>An appointment of the first vehicle on Tag at 00:00, put into the calendar.</summary>
+    Private Function NeuerKalenderTermin(ByVal Tag As Date) As System.Windows.Forms.Calendar.CalendarItem
+        fm.cmdFahrzeugBasisdaten.PerformClick()
+        Modal(Sub() fm.cmdAddTermin.PerformClick(),
+              Sub(d)
+                  Dim t As frmTermine = CType(d, frmTermine)
+                  t.cmbTerminart.Text = "Service"
+                  t.dtpDatum.Value = Tag
+                  t.dtpZeit.Value = Tag
+                  t.cmdSpeichern.PerformClick()
+              End Sub)
+        Return Assert.Single(fm.Calendar.Items)
+    End Function
+
+    <Fact>
+    Public Sub AnAppointmentsItemMovedWithThePickersMovesThatAppointmentAlsoAfterARestart()
+        Dim Tag As Date = Date.Today.AddDays(3)
+        NeueDb("VW;Golf;ZH 1")
+        Starte()
+        Dim ci As System.Windows.Forms.Calendar.CalendarItem = NeuerKalenderTermin(Tag)
+
+        fm.cmdKalender.PerformClick()
+        fm.MonthView.SelectionStart = Tag
+        CalendarTests.Raise(fm.MonthView, "OnClick")
+        fm.cmdTag.PerformClick()
+        CalendarTests.Raise(fm.Calendar, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, fm.Calendar.Width \ 2, fm.Calendar.Font.Height + 13, 0))
+        CalendarTests.Raise(fm.Calendar, "OnClick")
+        Assert.Same(ci, modMain.contextItem)
+        fm.DTPKalenderStartDatum.Value = Tag.AddDays(1)
+        CalendarTests.Raise(fm.DTPKalenderZeit, "OnGotFocus")
+        fm.DTPKalenderZeit.Value = Tag.AddHours(9.5)
+        CalendarTests.Raise(fm.DTPKalenderZeit, "OnLeave")
+        Assert.Equal("1|" & Tag.AddDays(1).ToString("dd.MM.yyyy") & "|09:30", Sql("Select Count(*) || '|' || Datum || '|' || Zeit From Termine"))
+        Assert.Equal("09:30", fm.lvTermine.Items(0).SubItems(4).Text)
+
+        fm.Close()
+        Starte()
+        ci = Assert.Single(fm.Calendar.Items)
+        Assert.Equal(Sql("Select CalenderID || ' ' || Datum || ' ' || Zeit From Termine"), ci.id & " " & ci.StartDate.ToString("dd.MM.yyyy HH:mm"))
+    End Sub
+
     ''' <summary>Each panel, shown by its ribbon button, deletes its selected row after asking.</summary>
     <Theory>
     <InlineData("cmdFahrzeugBasisdaten", "Termine (FahrzeugID, Terminart, Ort, Datum, Zeit, Erledigt) Values (1, 'Service', 'Garage', '01.01.2030', '10:00', 0)", "lvTermine", "cmdDeleteTermin")>
