@@ -472,6 +472,7 @@ Partial Public Class frmMain
                         vbInformation, MyNSLabels.GetItem(220, cSettings.SprachID))
                         End If
                     Next
+                    PlaceItems()
                 End If
             End If
         End If

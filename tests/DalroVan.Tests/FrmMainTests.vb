@@ -276,6 +276,17 @@ Public Class FrmMainTests
         Assert.Equal(Sql("Select CalenderID || ' ' || Datum || ' ' || Zeit From Termine"), ci.id & " " & ci.StartDate.ToString("dd.MM.yyyy HH:mm"))
     End Sub
 
+    <Fact>
+    Public Sub AnAppointmentDeletedWithItsItemLeavesTheCalendarAtOnce()
+        NeueDb("VW;Golf;ZH 1")
+        Starte()
+        NeuerKalenderTermin(Date.Today.AddDays(3))
+
+        fm.lvTermine.Items(0).Selected = True
+        Modal(Sub() fm.cmdDeleteTermin.PerformClick())
+        Assert.Empty(fm.Calendar.Items)
+    End Sub
+
     ''' <summary>Each panel, shown by its ribbon button, deletes its selected row after asking.</summary>
     <Theory>
     <InlineData("cmdFahrzeugBasisdaten", "Termine (FahrzeugID, Terminart, Ort, Datum, Zeit, Erledigt) Values (1, 'Service', 'Garage', '01.01.2030', '10:00', 0)", "lvTermine", "cmdDeleteTermin")>
