@@ -533,6 +533,7 @@ Partial Public Class frmMain
         End If
         ' This reload runs whether or not the user confirmed the delete.
         MainCLS.UpdateTankdaten(lvTankdaten, dtpTankenDatumAb.Text, dtpTankenDatumBis.Text)
+        MainCLS.ViewTankenTotal(lvTankdaten, txtTankenTotalLiter, txtTankenTotalPreis, txtTankenTotalRabatt, txtTankenTotalPreisTotal, txtTankenVerbrauch)
     End Sub
 
 End Class

@@ -79,7 +79,7 @@ Partial Public Class frmMain
                 Conn.Execute(strSQL)
                 strSQL = "Delete From Reparaturen Where ID = " & RepID
                 Conn.Execute(strSQL)
-                lvReparaturen.SelectedItems(0).Remove()
+                MainCLS.ShowReparaturen(lvReparaturen, False, "", "")
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Fehler")

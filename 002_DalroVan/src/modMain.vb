@@ -139,6 +139,7 @@ Module modMain
                 myFahrzeugeEdit.Text = "ZENMEFEN-Soft - " & CType(BS.Current, System.Data.DataRowView)("Hersteller") & " " & CType(BS.Current, System.Data.DataRowView)("Baureihe")
                 MainCLS.UpdateFahrtenbuch(myFahrzeugeEdit.LVFahrtenbuch)
                 MainCLS.UpdateTankdaten(myFahrzeugeEdit.lvTankdaten, CDate(myFahrzeugeEdit.dtpTankenDatumAb.Text), CDate(myFahrzeugeEdit.dtpTankenDatumBis.Text))
+                MainCLS.ViewTankenTotal(myFahrzeugeEdit.lvTankdaten, myFahrzeugeEdit.txtTankenTotalLiter, myFahrzeugeEdit.txtTankenTotalPreis, myFahrzeugeEdit.txtTankenTotalRabatt, myFahrzeugeEdit.txtTankenTotalPreisTotal, myFahrzeugeEdit.txtTankenVerbrauch)
                 MainCLS.UpdateÜbrigeKosten(myFahrzeugeEdit.lvÜbrigeKosten, CDate(myFahrzeugeEdit.dtpStartDatum.Text), CDate(myFahrzeugeEdit.dtpBisDatum.Text))
                 MainCLS.UpdateSchlüssel(myFahrzeugeEdit.lvSchlüssel)
                 myFahrzeugeEdit.LoadDokumente()

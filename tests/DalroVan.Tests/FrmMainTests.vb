@@ -235,6 +235,28 @@ Public Class FrmMainTests
         Assert.Equal("Service Garage", Assert.Single(fm.Calendar.Items).Text)
     End Sub
 
+    <Fact>
+    Public Sub TheTotalsMatchTheListsAfterAVehicleChangeAndADelete()
+        NeueDb("VW;Golf;ZH 1", "Opel;Astra;ZH 2")
+        Dim Heute As String = Date.Today.ToString("yyyy-MM-dd")
+        Sql("Insert Into Tankdaten (FahrzeugID, Nr, DatumZeit, Liter, Total) Values (1, 1, '" & Heute & " 07:00', 50, 90), (2, 1, '" & Heute & " 08:00', 40, 80), (2, 2, '" & Heute & " 09:00', 30, 60)")
+        Sql("Insert Into Reparaturen (FahrzeugID, Nr, Datum, Kosten, MwSt, Total) Values (2, 1, '" & Heute & "', 100, 8, 108), (2, 2, '" & Heute & "', 50, 4, 54)")
+        Starte()
+
+        fm.lvFahrzeuge.Items(1).Selected = True
+        Assert.Equal({Format(70, "0.00"), Format(140, "0.00")}, {fm.txtTankenTotalLiter.Text, fm.txtTankenTotalPreisTotal.Text})
+
+        fm.cmdTanken.PerformClick()
+        fm.lvTankdaten.Items(0).Selected = True
+        Modal(Sub() fm.cmdDeleteTankItem.PerformClick())
+        Assert.Equal({Format(30, "0.00"), Format(60, "0.00")}, {fm.txtTankenTotalLiter.Text, fm.txtTankenTotalPreisTotal.Text})
+
+        fm.cmdReparaturen.PerformClick()
+        fm.lvReparaturen.Items(0).Selected = True
+        Modal(Sub() fm.cmdRepDelete.PerformClick())
+        Assert.Equal({Format(50, "0.00"), Format(4, "0.00"), Format(54, "0.00")}, {fm.txtRepKosten.Text, fm.txtRepMwSt.Text, fm.txtRepTotal.Text})
+    End Sub
+
     ''' <summary>Each panel, shown by its ribbon button, deletes its selected row after asking.</summary>
     <Theory>
     <InlineData("cmdFahrzeugBasisdaten", "Termine (FahrzeugID, Terminart, Ort, Datum, Zeit, Erledigt) Values (1, 'Service', 'Garage', '01.01.2030', '10:00', 0)", "lvTermine", "cmdDeleteTermin")>
