@@ -306,7 +306,7 @@ Public Class clsMain
     End Sub
 
     ''' <summary>
-    ''' The refuellings of the current vehicle for the dashboard, latest first.
+    ''' The five latest refuellings of the current vehicle for the dashboard, latest first.
     ''' </summary>
     Public Sub ShowDashboardTanken(ByVal lv As ListView)
         Dim rs As ADODB.Recordset
@@ -315,7 +315,7 @@ Public Class clsMain
         If AktuellesFahrzeug() = 0 Then Exit Sub
 
         rs = OpenRecordset("Select * From Tankdaten Where FahrzeugID = ? Order By DatumZeit Desc", AktuellesFahrzeug())
-        Do Until rs.EOF
+        Do Until rs.EOF Or lv.Items.Count = 5
             AddItem(lv, rs.Fields("ID").Value, rs.Fields("ID").Value, DatumText(rs.Fields("DatumZeit").Value, "dd.MM.yyyy HH:mm"), Zahl(rs.Fields("KmStand").Value, "0"),
                     Zahl(rs.Fields("Liter").Value, "0.00"), Zahl(rs.Fields("Literpreis").Value, "0.000"), Zahl(rs.Fields("Rabatt").Value, "0.00"),
                     Zahl(rs.Fields("Total").Value, "0.00"), rs.Fields("Treibstoffart").Value)

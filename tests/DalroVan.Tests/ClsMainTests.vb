@@ -128,11 +128,12 @@ Public Class ClsMainTests
     End Sub
 
     <Fact>
-    Public Sub DashboardTankenListsTheVehiclesRefuellingsLatestFirst()
-        Sql("Insert Into Tankdaten (ID, FahrzeugID, DatumZeit, Treibstoffart) Values (50, 1, '2024-01-01 10:00', 'Diesel'), (51, 1, '2024-02-01 10:00', 'Diesel'), (52, 2, '2024-03-01 10:00', 'Benzin')")
+    Public Sub DashboardTankenListsTheVehiclesFiveLatestRefuellingsLatestFirst()
+        Sql("Insert Into Tankdaten (ID, FahrzeugID, DatumZeit, Treibstoffart) Values (50, 1, '2024-01-01 10:00', 'Diesel'), (51, 1, '2024-02-01 10:00', 'Diesel'), (52, 2, '2024-03-01 10:00', 'Benzin'), " &
+            "(53, 1, '2024-03-01 10:00', 'Diesel'), (54, 1, '2024-04-01 10:00', 'Diesel'), (55, 1, '2024-05-01 10:00', 'Diesel'), (56, 1, '2024-06-01 10:00', 'Diesel')")
         Dim lv As ListView = Liste(8)
         Main.ShowDashboardTanken(lv)
-        Assert.Equal({"51", "50"}, Spalte(lv, 0))
+        Assert.Equal({"56", "55", "54", "53", "51"}, Spalte(lv, 0))
         Assert.Equal("Diesel", lv.Items(0).SubItems(7).Text)
     End Sub
 
