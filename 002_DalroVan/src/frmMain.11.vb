@@ -2,6 +2,10 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        ' Scaling the form by its font (InitializeComponent) ran ResizeForm and then scaled the panels it had laid
+        ' out once more, past the window's edge. Laid out again while the panels are still shown: under Mono a
+        ' ListView laid out while hidden leaves no room for its column headers.
+        ResizeForm()
         LoadAndResize()
         ' From here on BS_PositionChanged refreshes every panel when another vehicle is selected.
         LoadMain = True

@@ -257,6 +257,21 @@ Public Class FrmMainTests
         Assert.Equal({Format(50, "0.00"), Format(4, "0.00"), Format(54, "0.00")}, {fm.txtRepKosten.Text, fm.txtRepMwSt.Text, fm.txtRepTotal.Text})
     End Sub
 
+    <Fact>
+    Public Sub SelectingADamageMarksItOnTheSketchBesideTheListInsideTheWindow()
+        NeueDb("VW;Golf;ZH 1")
+        Sql("Insert Into Schäden (FahrzeugID, Nr, Datum, MarkX, MarkY) Values (1, 1, '2024-04-01', 100, 60)")
+        Starte()
+
+        fm.cmdSchäden.PerformClick()
+        fm.lvSchäden.Items(0).Selected = True
+        Dim Skizze As Drawing.Bitmap = CType(fm.picMainSkizzen.Image, Drawing.Bitmap)
+        Assert.Equal(New Drawing.Size(334, 207), Skizze.Size)
+        Assert.True(Enumerable.Range(108, 4).Any(Function(x) Skizze.GetPixel(x, 60).G < 128))
+        Assert.InRange(fm.pnlSchäden.Right, 0, fm.ClientSize.Width)
+        Assert.InRange(fm.ppnlSchadendetails.Right, 0, fm.pnlSchäden.ClientSize.Width)
+    End Sub
+
     ''' <summary>Each panel, shown by its ribbon button, deletes its selected row after asking.</summary>
     <Theory>
     <InlineData("cmdFahrzeugBasisdaten", "Termine (FahrzeugID, Terminart, Ort, Datum, Zeit, Erledigt) Values (1, 'Service', 'Garage', '01.01.2030', '10:00', 0)", "lvTermine", "cmdDeleteTermin")>
