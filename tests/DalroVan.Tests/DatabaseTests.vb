@@ -50,14 +50,25 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
-    Public Sub CopyDBCopiesTheDatabaseIntoTheBackupFolder()
-        Dim file As String = TestDb.Create()
+    Public Sub CopyDBCopiesTheDefaultDatabaseIntoTheBackupFolder()
+        ' The default database is db\Fahrzeuge.accdb beside the program (no DBPfad); under the test runner that is the runner's folder.
+        Dim file As String = Path.Combine(Application.StartupPath, "db", "Fahrzeuge.accdb")
+        Dim made As Boolean = Not IO.File.Exists(file)
+        If made Then
+            Directory.CreateDirectory(Path.GetDirectoryName(file))
+            IO.File.Copy(TestDb.Create(), file)
+        End If
+        DeleteSetting("Cars-Management", "Settings", "DBPfad")
         Dim backup As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "drive_c", "TMP")
         Assert.False(Directory.Exists(backup), "needs a fresh HOME")
         SaveSetting("Cars-Management", "Settings", "DBCopy", "1")
-        modMain.CopyDB()
-        Assert.Equal(IO.File.ReadAllBytes(file), IO.File.ReadAllBytes(Path.Combine(backup, "Fahrzeuge.accdb")))
-        Directory.Delete(backup, True)
+        Try
+            modMain.CopyDB()
+            Assert.Equal(IO.File.ReadAllBytes(file), IO.File.ReadAllBytes(Path.Combine(backup, "Fahrzeuge.accdb")))
+        Finally
+            If made Then IO.File.Delete(file)
+            Directory.Delete(backup, True)
+        End Try
     End Sub
 
     <Fact>

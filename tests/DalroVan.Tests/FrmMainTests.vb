@@ -133,6 +133,52 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
+    Public Sub TheSizeFieldsTakeDigitsOnlyAndAddReturnsOnceAPlateIsLeft()
+        NeueDb("VW;Golf;ZH 1")
+        Starte()
+        fm.cmdFahrzeugBasisdaten.PerformClick()
+
+        fm.txtLeergewicht.Text = "12x"
+        Assert.Single(Modal(Sub() CalendarTests.Raise(fm.txtLeergewicht, "OnKeyDown", New KeyEventArgs(Keys.X))))
+        Assert.Equal("12", fm.txtLeergewicht.Text)
+        Assert.Empty(Modal(Sub() CalendarTests.Raise(fm.txtHöhe, "OnKeyDown", New KeyEventArgs(Keys.D5))))
+
+        fm.BindingNavigatorAddNewItem.PerformClick()
+        Assert.False(fm.BindingNavigatorAddNewItem.Enabled)
+        fm.txtKennzeichen.Text = "ZH 9"
+        CalendarTests.Raise(fm.txtKennzeichen, "OnLeave")
+        Assert.True(fm.BindingNavigatorAddNewItem.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub APictureWithinTheBoundsIsKeptAndEachVehicleShowsItsOwnWhenMoving()
+        NeueDb("VW;Golf;ZH 1", "Opel;Astra;ZH 2")
+        Dim Ordner As String = IO.Path.GetDirectoryName(file)
+        For Each Grösse As Drawing.Size In {New Drawing.Size(700, 500), New Drawing.Size(500, 700), New Drawing.Size(300, 200)}
+            Using b As New Drawing.Bitmap(Grösse.Width, Grösse.Height)
+                b.Save(IO.Path.Combine(Ordner, Grösse.Width & ".png"), Drawing.Imaging.ImageFormat.Png)
+            End Using
+        Next
+        Sql("Update Fahrzeuge Set FahrzeugImagePfad = '" & IO.Path.Combine(Ordner, "300.png") & "' Where ID = 2")
+        Starte()
+        fm.cmdFahrzeugBasisdaten.PerformClick()
+        fm.dlgImageOpen.InitialDirectory = Ordner
+
+        ' 700 wide is refused with message 191, 500 x 700 is stored for the plate.
+        For Each Bild As String In {"700.png", "500.png"}
+            fm.dlgImageOpen.FileName = Bild
+            Modal(Sub() fm.cmdSaveImage.PerformClick(), Sub(d) d.AcceptButton.PerformClick())
+            Assert.Equal(If(Bild = "700.png", "", IO.Path.Combine(Ordner, Bild)), Sql("Select FahrzeugImagePfad From Fahrzeuge Where ID = 1") & "")
+        Next
+
+        fm.BindingNavigatorMoveNextItem.PerformClick()
+        Assert.Equal(New Drawing.Size(300, 200), fm.picFahrzeug.Image.Size)
+        Assert.True(fm.BindingNavigatorMovePreviousItem.Enabled)
+        fm.BindingNavigatorMovePreviousItem.PerformClick()
+        Assert.Equal(New Drawing.Size(500, 700), fm.picFahrzeug.Image.Size)
+    End Sub
+
+    <Fact>
     Public Sub SavingANewVehicleAndThenItsChange()
         NeueDb("VW;Golf;ZH 1")
         Starte()
