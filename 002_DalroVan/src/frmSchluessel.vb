@@ -57,6 +57,9 @@ Public Class frmSchlüssel
 
 
     Private Sub frmSchlüssel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        FelderLeeren(Me)
+        ' FelderLeeren also blanks the count's box; a new key counts 1, as in the Designer.
+        txtAnzahl.Text = "1"
         SaveClicked = False
         ' Without owner drawing, the DrawItem handler below would never paint the driver list.
         Me.cmbFahrer.DrawMode = DrawMode.OwnerDrawVariable
@@ -82,6 +85,8 @@ Public Class frmSchlüssel
         dtpNeuerSchlüsselAm.CustomFormat = " "
         dtpNeuerSchlüsselAm.Value = #12/30/1899#
         dtpNeuerSchlüsselAm.Checked = False
+        ' The first field takes the focus again, not the one the last record left it in.
+        ActiveControl = cmbFahrer
         ' The pickers are blanked first so that stored dates loaded here can overwrite them.
         Call LoadDetailDaten()
         CheckEdition()
@@ -152,26 +157,27 @@ Public Class frmSchlüssel
             Me.cmbFahrer.Text = rs.Fields.Item("Fahrer").Value
             Me.txtAnzahl.Text = rs.Fields.Item("Anzahl").Value
             Me.txtNr.Text = rs.Fields.Item("Nr").Value
-            Me.dtpAbgabeAm.Text = rs.Fields.Item("AbgabeAm").Value
-            Me.dtpRückgabeAm.Text = IIf(rs.Fields.Item("RückgabeAm").Value Is System.DBNull.Value, "", rs.Fields.Item("RückgabeAm").Value)
+            Me.dtpAbgabeAm.Value = rs.Fields.Item("AbgabeAm").Value
             Me.chkbVerloren.Checked = rs.Fields.Item("Verloren").Value
             Me.chkNeuerSchlüssel.Checked = rs.Fields.Item("NeuerSchlüssel").Value
             Dim dat As Date
             ' The picker format is switched back to a visible date only for a stored date, so Text
             ' is no longer " " and the date is written again on save.
+            If rs.Fields.Item("RückgabeAm").Value Is System.DBNull.Value = False Then
+                dtpRückgabeAm.CustomFormat = "dd.MM.yyyy HH:mm"
+                dtpRückgabeAm.Value = rs.Fields.Item("RückgabeAm").Value
+            End If
             If rs.Fields.Item("VerlorenAm").Value Is System.DBNull.Value = False Then
                 dat = rs.Fields.Item("VerlorenAm").Value
                 dtpVerlorenAm.CustomFormat = "dd.MM.yyyy HH:mm"
                 dtpVerlorenAm.Checked = True
                 dtpVerlorenAm.Value = rs.Fields.Item("VerlorenAm").Value
-                dtpVerlorenAm.Text = rs.Fields.Item("VerlorenAm").Value
             End If
             If rs.Fields.Item("ErhaltenAm").Value Is System.DBNull.Value = False Then
                 dat = rs.Fields.Item("ErhaltenAm").Value
                 dtpNeuerSchlüsselAm.CustomFormat = "dd.MM.yyyy HH:mm"
                 dtpNeuerSchlüsselAm.Checked = True
                 dtpNeuerSchlüsselAm.Value = rs.Fields.Item("ErhaltenAm").Value
-                dtpNeuerSchlüsselAm.Text = rs.Fields.Item("ErhaltenAm").Value
             End If
             Me.txtBemerkungen.Text = rs.Fields.Item("Bemerkungen").Value
         End If

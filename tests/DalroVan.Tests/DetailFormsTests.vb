@@ -52,6 +52,36 @@ Public Class DetailFormsTests
         Return String.Join("|", Spalten.Select(Function(i) lv.Items(0).SubItems(i).Text))
     End Function
 
+    ''' <summary>
+    ''' Shows the dialog modally, as frmMain shows its default instance, runs Aktion in it and closes it; a
+    ''' message box gets OK. What the dialog or Aktion throws is thrown here.
+    ''' </summary>
+    Private Shared Sub Dialog(ByVal f As Form, ByVal Aktion As Action)
+        Dim Fehler As Exception = Nothing
+        Dim Abbruch As Threading.ThreadExceptionEventHandler = Sub(s, e)
+                                                                     Fehler = e.Exception
+                                                                     f.Close()
+                                                                 End Sub
+        AddHandler Application.ThreadException, Abbruch
+        Using OK As New Timer With {.Interval = 100}, Start As New Timer With {.Interval = 100}
+            AddHandler OK.Tick, Sub()
+                                    For Each m As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        If m IsNot f AndAlso m.Modal Then m.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")?.PerformClick()
+                                    Next
+                                End Sub
+            AddHandler Start.Tick, Sub()
+                                       Start.Stop()
+                                       If Fehler Is Nothing Then Aktion()
+                                       f.Close()
+                                   End Sub
+            OK.Start()
+            Start.Start()
+            f.ShowDialog()
+        End Using
+        RemoveHandler Application.ThreadException, Abbruch
+        If Fehler IsNot Nothing Then Throw Fehler
+    End Sub
+
     <Fact>
     Public Sub TerminIsAddedAndEditedAndItsIdHandedToFrmMain()
         NeuesFahrzeug()
@@ -208,5 +238,38 @@ Public Class DetailFormsTests
         f.cmdSpeichern.PerformClick()
         Assert.Equal(1, fm.lvSchäden.Items.Count)
         Assert.Equal("S-1|Ja|20.07.2024", Zeile(fm.lvSchäden, 7, 9, 10))
+    End Sub
+
+    <Fact>
+    Public Sub SchlüsselOpensForEditingWithItsDatesAndANewOneStartsEmpty()
+        NeuesFahrzeug()
+        TestDb.Scalar(GetSetting("Cars-Management", "Settings", "DBPfad"), "Insert Into Kontakte (FahrzeugID, Vorname, Nachname) Values (7, 'Anna', 'Muster')")
+        Dim f As frmSchlüssel = DalroVan.My.MyProject.Forms.frmSchlüssel
+        f.FahrzeugID = 7
+        f.bUpdate = False
+        Dialog(f, Sub()
+                      f.cmbFahrer.SelectedIndex = 0
+                      f.txtNr.Text = "K-1"
+                      f.txtAnzahl.Value = 3
+                      f.dtpAbgabeAm.Value = #3/1/2024 8:00:00 AM#
+                      f.chkbVerloren.Checked = True
+                      f.dtpVerlorenAm.Focus()
+                      f.dtpVerlorenAm.Value = #5/2/2024 10:30:00 AM#
+                      f.cmdSpeichern.PerformClick()
+                  End Sub)
+        Dim Daten() As String = Nothing
+        f.bUpdate = True
+        f.SchlüsselID = CLng(fm.lvSchlüssel.Items(0).Text)
+        Dialog(f, Sub()
+                      Daten = {f.cmbFahrer.Text, f.dtpAbgabeAm.Text, f.dtpRückgabeAm.Text, f.dtpVerlorenAm.Text}
+                      f.txtNr.Text = "K-2"
+                      f.cmdSpeichern.PerformClick()
+                  End Sub)
+        Assert.Equal({"Anna Muster", "01.03.2024 08:00", " ", "02.05.2024 10:30"}, Daten)
+        Assert.Equal("Anna Muster|3|K-2|01.03.2024||Ja|02.05.2024", Zeile(fm.lvSchlüssel, 2, 3, 4, 5, 6, 7, 8))
+
+        f.bUpdate = False
+        Dialog(f, Sub() Daten = {f.cmbFahrer.Text, f.txtAnzahl.Text, f.txtNr.Text, f.chkbVerloren.Checked.ToString(), f.dtpVerlorenAm.Text})
+        Assert.Equal({"", "1", "", "False", " "}, Daten)
     End Sub
 End Class
