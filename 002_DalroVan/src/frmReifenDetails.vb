@@ -56,6 +56,7 @@ Public Class frmReifenDetails
     End Property
 
     Private Sub frmReifenDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        FelderLeeren(Me)
         dtpEinbauDatum.Format = DateTimePickerFormat.Custom
         ' A single-space format makes the picker show nothing. The save code tests Text = " " to
         ' tell an unset removal date from a real one, so this string and those checks must stay
@@ -65,6 +66,8 @@ Public Class frmReifenDetails
         dtpAusbauDatum.Format = DateTimePickerFormat.Custom
         dtpAusbauDatum.CustomFormat = " "
         dtpAusbauDatum.Checked = False
+        ' The first field takes the focus again, not the one the last record left it in.
+        ActiveControl = dtpEinbauDatum
 
         ' The maker and storage lists are filled before a record is shown, so the stored texts are
         ' set on top of the filled lists.
@@ -138,18 +141,18 @@ Public Class frmReifenDetails
     End Sub
 
     Private Sub dtpDatum_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpEinbauDatum.GotFocus
-        ' A value in the year 1899 is taken as no date. It is replaced by today's date and the
-        ' picker switches to the visible dd.MM.yyyy format.
-        If dtpEinbauDatum.Value.ToString("yyyy") = "1899" Then
+        ' A blank picker (Text " ", set in Load) gets today's date and switches to the visible
+        ' dd.MM.yyyy format.
+        If dtpEinbauDatum.Text = " " Then
             dtpEinbauDatum.CustomFormat = "dd.MM.yyyy"
             dtpEinbauDatum.Checked = True
             dtpEinbauDatum.Value = DateTime.Now.ToString("dd.MM.yyyy")
         End If
     End Sub
 
-    Private Sub lblAusbauDatum_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblAusbauDatum.GotFocus
+    Private Sub dtpAusbauDatum_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpAusbauDatum.GotFocus
         ' Same rule as for the mounting date, applied to the removal picker.
-        If dtpAusbauDatum.Value.ToString("yyyy") = "1899" Then
+        If dtpAusbauDatum.Text = " " Then
             dtpAusbauDatum.CustomFormat = "dd.MM.yyyy"
             dtpAusbauDatum.Checked = True
             dtpAusbauDatum.Value = DateTime.Now.ToString("dd.MM.yyyy")
@@ -202,18 +205,17 @@ Public Class frmReifenDetails
     End Sub
 
     Private Sub dtpEinbauDatum_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpEinbauDatum.ValueChanged
-        If dtpEinbauDatum.Value.ToString("yyyy") = "1899" Then
+        ' A date picked in the blank picker is shown, and so saved.
+        If dtpEinbauDatum.Text = " " Then
             dtpEinbauDatum.CustomFormat = "dd.MM.yyyy"
             dtpEinbauDatum.Checked = True
-            dtpEinbauDatum.Value = DateTime.Now.ToString("dd.MM.yyyy")
         End If
     End Sub
 
     Private Sub dtpAusbauDatum_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpAusbauDatum.ValueChanged
-        If dtpAusbauDatum.Value.ToString("yyyy") = "1899" Then
+        If dtpAusbauDatum.Text = " " Then
             dtpAusbauDatum.CustomFormat = "dd.MM.yyyy"
             dtpAusbauDatum.Checked = True
-            dtpAusbauDatum.Value = DateTime.Now.ToString("dd.MM.yyyy")
         End If
     End Sub
 
@@ -250,9 +252,9 @@ Public Class frmReifenDetails
             txtLieferant.Text = rs.Fields("Lieferant").Value
             cmbReifentyp.Text = rs.Fields("ReifenTyp").Value
             cmbLagerort.Text = rs.Fields("Lagerort").Value
-            cmbReifenBreite.Text = rs.Fields("Breite").Value
-            cmbReifenHöhe.Text = rs.Fields("Höhe").Value
-            cmbReifenZoll.Text = rs.Fields("Zoll").Value
+            cmbReifenBreite.Text = FeldText(rs.Fields("Breite").Value)
+            cmbReifenHöhe.Text = FeldText(rs.Fields("Höhe").Value)
+            cmbReifenZoll.Text = FeldText(rs.Fields("Zoll").Value)
             cmbZustand.Text = rs.Fields("Alter").Value
 
             ' Mileage and tread columns may be null and are copied only when set. Text put into

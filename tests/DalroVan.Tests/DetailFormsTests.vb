@@ -272,4 +272,41 @@ Public Class DetailFormsTests
         Dialog(f, Sub() Daten = {f.cmbFahrer.Text, f.txtAnzahl.Text, f.txtNr.Text, f.chkbVerloren.Checked.ToString(), f.dtpVerlorenAm.Text})
         Assert.Equal({"", "1", "", "False", " "}, Daten)
     End Sub
+
+    <Fact>
+    Public Sub ReifenKeepTheirDatesAndEachSetShowsOnlyItsOwnValues()
+        NeuesFahrzeug()
+        Dim Db As String = GetSetting("Cars-Management", "Settings", "DBPfad")
+        Dim f As frmReifenDetails = DalroVan.My.MyProject.Forms.frmReifenDetails
+        f.FahrzeugID = 7
+        f.bUpdate = False
+        Dialog(f, Sub()
+                      f.chkEingebaut.Checked = True
+                      f.dtpEinbauDatum.Value = #4/1/2024#
+                      f.dtpAusbauDatum.Focus()
+                      f.dtpAusbauDatum.Value = #10/1/2024#
+                      f.txtKmStandAusbau.Text = "30000"
+                      f.cmdSpeichern.PerformClick()
+                  End Sub)
+        Dim Daten() As String = Nothing
+        f.bUpdate = False
+        Dialog(f, Sub()
+                      Daten = {f.chkEingebaut.Checked.ToString(), f.txtKmStandAusbau.Text, f.dtpAusbauDatum.Text}
+                      f.cmdSpeichern.PerformClick()
+                  End Sub)
+        Assert.Equal({"False", "", " "}, Daten)
+        Assert.Equal("01.04.2024|01.10.2024", TestDb.Scalar(Db, "Select EinbauAm || '|' || AusbauAm From Reifen Where ID = 1"))
+
+        ' Set 2 was saved without removal date, km or dimensions; its unchanged update takes none of set 1's
+        For Each ID As Long In {1, 2}
+            f.bUpdate = True
+            f.ReifenID = ID
+            Dialog(f, Sub()
+                          Daten = {f.dtpEinbauDatum.Text, f.dtpAusbauDatum.Text, f.txtKmStandAusbau.Text, f.cmbReifenBreite.Text}
+                          f.cmdSpeichern.PerformClick()
+                      End Sub)
+            Assert.Equal(If(ID = 1, {"01.04.2024", "01.10.2024", "30000", ""}, {Today.ToString("dd.MM.yyyy"), " ", "", ""}), Daten)
+        Next
+        Assert.Equal(DBNull.Value, TestDb.Scalar(Db, "Select KmStandAusbau From Reifen Where ID = 2"))
+    End Sub
 End Class
