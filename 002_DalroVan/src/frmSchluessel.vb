@@ -155,7 +155,7 @@ Public Class frmSchlüssel
         rs.Open(strSQL, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.EOF = False Then
             Me.cmbFahrer.Text = rs.Fields.Item("Fahrer").Value
-            Me.txtAnzahl.Text = rs.Fields.Item("Anzahl").Value
+            Me.txtAnzahl.Value = rs.Fields.Item("Anzahl").Value
             Me.txtNr.Text = rs.Fields.Item("Nr").Value
             Me.dtpAbgabeAm.Value = rs.Fields.Item("AbgabeAm").Value
             Me.chkbVerloren.Checked = rs.Fields.Item("Verloren").Value
