@@ -12,11 +12,18 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Keeps the language in the setting SprachID, reads it into cSettings and relabels the form; the
-    ''' button of the language now shown is disabled, as LoadAndResize does it.
+    ''' Keeps the language in the setting SprachID and shows it.
     ''' </summary>
     Private Sub SetSprache(ByVal SprachID As Integer)
         SaveSetting("Cars-Management", "Settings", "SprachID", SprachID)
+        ZeigeSprache()
+    End Sub
+
+    ''' <summary>
+    ''' Reads the settings into cSettings and relabels the form in their language; the button of the
+    ''' language now shown is disabled.
+    ''' </summary>
+    Private Sub ZeigeSprache()
         ReadSettings()
 
         If dict.Count > 0 Then

@@ -74,35 +74,18 @@ Partial Public Class frmMain
         DTPKalenderEndZeit.Value = contextItem.EndDate
     End Sub
 
-    Private Sub DTPKalenderStartDatum_Leave(sender As Object, e As EventArgs) Handles DTPKalenderStartDatum.Leave
-        MoveKalenderItem(False)
+    ' The end picker sets the item's end, the other two its start.
+    Private Sub DTPKalender_Leave(sender As Object, e As EventArgs) Handles DTPKalenderStartDatum.Leave, DTPKalenderZeit.Leave, DTPKalenderEndZeit.Leave
+        MoveKalenderItem(sender Is DTPKalenderEndZeit)
         WriteKalenderTermin()
     End Sub
 
-    Private Sub DTPKalenderZeit_GotFocus(sender As Object, e As EventArgs) Handles DTPKalenderZeit.GotFocus
+    Private Sub DTPKalender_GotFocus(sender As Object, e As EventArgs) Handles DTPKalenderZeit.GotFocus, DTPKalenderEndZeit.GotFocus
         CalenderSelected = False
     End Sub
 
-    Private Sub DTPKalenderZeit_ValueChanged(sender As Object, e As EventArgs) Handles DTPKalenderZeit.ValueChanged
-        If Not CalenderSelected Then MoveKalenderItem(False)
-    End Sub
-
-    Private Sub DTPKalenderZeit_Leave(sender As Object, e As EventArgs) Handles DTPKalenderZeit.Leave
-        MoveKalenderItem(False)
-        WriteKalenderTermin()
-    End Sub
-
-    Private Sub DTPKalenderEndZeit_GotFocus(sender As Object, e As EventArgs) Handles DTPKalenderEndZeit.GotFocus
-        CalenderSelected = False
-    End Sub
-
-    Private Sub DTPKalenderEndZeit_ValueChanged(sender As Object, e As EventArgs) Handles DTPKalenderEndZeit.ValueChanged
-        If Not CalenderSelected Then MoveKalenderItem(True)
-    End Sub
-
-    Private Sub DTPKalenderEndZeit_Leave(sender As Object, e As EventArgs) Handles DTPKalenderEndZeit.Leave
-        MoveKalenderItem(True)
-        WriteKalenderTermin()
+    Private Sub DTPKalender_ValueChanged(sender As Object, e As EventArgs) Handles DTPKalenderZeit.ValueChanged, DTPKalenderEndZeit.ValueChanged
+        If Not CalenderSelected Then MoveKalenderItem(sender Is DTPKalenderEndZeit)
     End Sub
 
     ''' <summary>

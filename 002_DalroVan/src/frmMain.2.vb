@@ -313,19 +313,7 @@ Partial Public Class frmMain
         End If
 
         'Standart Einstellungen aus Datei lesen
-        ReadSettings()
-
-        If dict.Count > 0 Then
-            GetLanguageTexts()
-        End If
-
-        If cSettings.SprachID = 1 Then
-            RibBtnDeutsch.Enabled = False
-            RibBtnEnglisch.Enabled = True
-        Else
-            RibBtnDeutsch.Enabled = True
-            RibBtnEnglisch.Enabled = False
-        End If
+        ZeigeSprache()
 
         'Datenbasis laden
         LoadBasisData()
