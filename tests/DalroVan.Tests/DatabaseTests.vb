@@ -52,12 +52,8 @@ Public Class DatabaseTests
     <Fact>
     Public Sub CopyDBCopiesTheDefaultDatabaseIntoTheBackupFolder()
         ' The default database is db\Fahrzeuge.accdb beside the program (no DBPfad); under the test runner that is the runner's folder.
-        Dim file As String = Path.Combine(Application.StartupPath, "db", "Fahrzeuge.accdb")
-        Dim made As Boolean = Not IO.File.Exists(file)
-        If made Then
-            Directory.CreateDirectory(Path.GetDirectoryName(file))
-            IO.File.Copy(TestDb.Create(), file)
-        End If
+        Dim made As Boolean
+        Dim file As String = TestDb.BeimProgramm(made)
         DeleteSetting("Cars-Management", "Settings", "DBPfad")
         Dim backup As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "drive_c", "TMP")
         Assert.False(Directory.Exists(backup), "needs a fresh HOME")

@@ -12,23 +12,6 @@ Public Class FrmMainCommandsTests
     Private fm As frmMain
     Private file As String
 
-    ''' <summary>Clicks OK in the dialogs the code under test shows (message boxes, the folder dialog).</summary>
-    Private Class DialogOK
-        Implements IDisposable
-        Private ReadOnly Clock As New Timer With {.Interval = 200}
-        Public Sub New()
-            AddHandler Clock.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                           If f.Modal Then f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")?.PerformClick()
-                                       Next
-                                   End Sub
-            Clock.Start()
-        End Sub
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Clock.Dispose()
-        End Sub
-    End Class
-
     ''' <summary>
     ''' Vehicles 1 and 2, each with fuel entries (today), contacts, repairs and damages: vehicle n has n + 1 of each.
     ''' Then frmMain is shown as the program starts it.
@@ -105,12 +88,8 @@ Public Class FrmMainCommandsTests
     <Fact>
     Public Sub UpdateRestoresAColumnRemovedFromTheWorkingDatabase()
         ' The template is db\Fahrzeuge.accdb beside the program; under the test runner that is the runner's folder.
-        Dim Vorlage As String = Path.Combine(Application.StartupPath, "db", "Fahrzeuge.accdb")
-        Dim Gemacht As Boolean = Not IO.File.Exists(Vorlage)
-        If Gemacht Then
-            Directory.CreateDirectory(Path.GetDirectoryName(Vorlage))
-            IO.File.Copy(TestDb.Create(), Vorlage)
-        End If
+        Dim Gemacht As Boolean
+        Dim Vorlage As String = TestDb.BeimProgramm(Gemacht)
         Starte(Sub() Sql("ALTER TABLE Route DROP COLUMN Bemerkungen"))
         Try
             Assert.Equal(0L, Sql("SELECT count(*) FROM pragma_table_info('Route') WHERE name = 'Bemerkungen'"))

@@ -2,23 +2,6 @@ Imports System.IO
 Imports Microsoft.Office.Interop.Access.Dao
 
 Public Class ModDBTests
-    ''' <summary>Clicks OK on the message boxes the code under test shows (ReadVorlageTabelle reports its success).</summary>
-    Private Class MsgBoxCloser
-        Implements IDisposable
-        Private ReadOnly Clock As New Timer With {.Interval = 200}
-        Public Sub New()
-            AddHandler Clock.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                           If f.GetType().Name = "MessageBoxForm" Then f.Close()
-                                       Next
-                                   End Sub
-            Clock.Start()
-        End Sub
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Clock.Dispose()
-        End Sub
-    End Class
-
     Private Shared Function Description(ByVal file As String, ByVal table As String, ByVal field As String) As Object
         Dim db As Database = New Microsoft.Office.Interop.Access.Application().DBEngine.OpenDatabase(file)
         Try
@@ -48,7 +31,7 @@ Public Class ModDBTests
         TestDb.Scalar(work, "DROP TABLE Anlässe")
         TestDb.Scalar(work, "ALTER TABLE Kontakte DROP COLUMN Bild")
 
-        Using New MsgBoxCloser()
+        Using New DialogOK()
             DalroVan.modDB.ReadVorlageTabelle(template)
         End Using
         DalroVan.modDB.OpenZielDatenbank(work)
@@ -67,12 +50,8 @@ Public Class ModDBTests
     <Fact>
     Public Sub CopyReportsReplacesTheReportsWithTheTemplatesAndReopensTheConnection()
         ' The template is db\Fahrzeuge.accdb beside the program; under the test runner that is the runner's folder.
-        Dim template As String = Path.Combine(Application.StartupPath, "db", "Fahrzeuge.accdb")
-        Dim made As Boolean = Not File.Exists(template)
-        If made Then
-            Directory.CreateDirectory(Path.GetDirectoryName(template))
-            File.Copy(TestDb.Create(), template)
-        End If
+        Dim made As Boolean
+        Dim template As String = TestDb.BeimProgramm(made)
         Dim work As String = TestDb.Create()
         TestDb.Scalar(work, "DROP VIEW Lizenzinfos")
         TestDb.Scalar(work, "CREATE VIEW Alt AS SELECT ID FROM Fahrzeuge")

@@ -30,6 +30,20 @@ Public Class TestDb
         Return file
     End Function
 
+    ''' <summary>
+    ''' The default database db\Fahrzeuge.accdb beside the program (under the test runner, the runner's folder), made
+    ''' from a fresh one when it is not there; Gemacht says so, for the test to remove it again.
+    ''' </summary>
+    Public Shared Function BeimProgramm(ByRef Gemacht As Boolean) As String
+        Dim file As String = Path.Combine(Application.StartupPath, "db", "Fahrzeuge.accdb")
+        Gemacht = Not IO.File.Exists(file)
+        If Gemacht Then
+            Directory.CreateDirectory(Path.GetDirectoryName(file))
+            IO.File.Copy(Create(), file)
+        End If
+        Return file
+    End Function
+
     ''' <summary>Runs one statement on the test database directly, beside the program's connection.</summary>
     Public Shared Function Scalar(ByVal file As String, ByVal sql As String) As Object
         Using con As New SqliteConnection("Data Source=" & file)
@@ -39,4 +53,21 @@ Public Class TestDb
             End Using
         End Using
     End Function
+End Class
+
+''' <summary>Clicks OK in the dialogs the code under test shows (message boxes, the folder dialog).</summary>
+Friend Class DialogOK
+    Implements IDisposable
+    Private ReadOnly Clock As New Timer With {.Interval = 200}
+    Public Sub New()
+        AddHandler Clock.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If f.Modal Then f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")?.PerformClick()
+                                   Next
+                               End Sub
+        Clock.Start()
+    End Sub
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Clock.Dispose()
+    End Sub
 End Class
