@@ -210,7 +210,6 @@ Partial Public Class frmMain
             Dim ci As New CalendarItem(Calendar)
             ci.Tag = FahrzeugID
             ci.ExtID = TerminID
-            ci.id = NeueKalenderID()
             VerbindeKalenderTermin(ci)
             ci.StartDate = Datum
             ci.EndDate = DateAdd(DateInterval.Minute, 30, Datum)

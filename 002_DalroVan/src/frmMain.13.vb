@@ -118,9 +118,11 @@ Partial Public Class frmMain
     End Function
 
     ''' <summary>
-    ''' Links the appointment (ExtID) to the item made for it: TermineAdd finds it by CalenderID.
+    ''' Gives the item made for an appointment (ExtID) a new id and links the appointment to it: TermineAdd
+    ''' finds it by CalenderID.
     ''' </summary>
     Private Sub VerbindeKalenderTermin(ByVal ci As CalendarItem)
+        ci.id = NeueKalenderID()
         Dim cmd As ADODB.Command = NeuerBefehl("Update Termine Set CalenderID = ? Where ID = ?")
         AddParameter(cmd, ADODB.DataTypeEnum.adInteger, ci.id)
         AddParameter(cmd, ADODB.DataTypeEnum.adInteger, ci.ExtID)

@@ -293,7 +293,6 @@ Partial Public Class frmMain
                         ' The delete handler matches on ExtID.
                         ci.Tag = FahrzeugID
                         ci.ExtID = TerminID
-                        ci.id = NeueKalenderID()
                         VerbindeKalenderTermin(ci)
                         ci.StartDate = Datum
                         If Diff <> 0 Then
