@@ -370,6 +370,41 @@ Public Class FrmMainTests
         Assert.InRange(fm.ppnlSchadendetails.Right, 0, fm.pnlSchäden.ClientSize.Width)
     End Sub
 
+    ''' <summary>
+    ''' The lists that choosing another vehicle refills while their pages are hidden show their column names on
+    ''' screen once their page is shown; so does the vehicle page's appointment list after the navigator moved on.
+    ''' </summary>
+    <Fact>
+    Public Sub TheListsShowTheirColumnNamesAfterTheVehicleChanges()
+        NeueDb("VW;Golf;ZH 1", "Opel;Astra;ZH 2", "Fiat;Panda;ZH 3")
+        Starte()
+        fm.cmdFahrzeugBasisdaten.PerformClick()
+        fm.lvFahrzeuge.Items(1).Selected = True
+
+        For Each Seite As String() In {({"cmdTanken", "lvTankdaten"}), ({"cmdKontakte", "lvKontakte"}), ({"cmdKosten", "lvÜbrigeKosten"}),
+                                       ({"cmdSchlüssel", "lvSchlüssel"}), ({"cmdFahrtenbuch", "LVFahrtenbuch"}), ({"cmdReparaturen", "lvReparaturen"}),
+                                       ({"cmdSchäden", "lvSchäden"}), ({"cmdReifen", "lvReifen"})}
+            Teil(Of RibbonButton)(Seite(0)).PerformClick()
+            Assert.True(ZeigtSpaltennamen(Teil(Of ListView)(Seite(1))), Seite(1))
+        Next
+        fm.BindingNavigatorMoveNextItem.PerformClick()
+        fm.cmdFahrzeugBasisdaten.PerformClick()
+        Assert.True(ZeigtSpaltennamen(fm.lvTermine))
+    End Sub
+
+    ''' <summary>Whether the top of the list, its header, shows dark pixels (the column names) on the screen.</summary>
+    Private Shared Function ZeigtSpaltennamen(ByVal lv As ListView) As Boolean
+        Dim r As Drawing.Rectangle = Drawing.Rectangle.Intersect(lv.RectangleToScreen(New Drawing.Rectangle(0, 0, lv.ClientSize.Width, lv.Font.Height)), Screen.PrimaryScreen.Bounds)
+        For i As Integer = 1 To 10
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Next
+        Using Bild As New Drawing.Bitmap(r.Width, r.Height), g As Drawing.Graphics = Drawing.Graphics.FromImage(Bild)
+            g.CopyFromScreen(r.Location, Drawing.Point.Empty, r.Size)
+            Return Enumerable.Range(0, r.Width).Any(Function(x) Enumerable.Range(0, r.Height).Any(Function(y) Bild.GetPixel(x, y).GetBrightness() < 0.3))
+        End Using
+    End Function
+
     ''' <summary>Each panel, shown by its ribbon button, deletes its selected row after asking.</summary>
     <Theory>
     <InlineData("cmdFahrzeugBasisdaten", "Termine (FahrzeugID, Terminart, Ort, Datum, Zeit, Erledigt) Values (1, 'Service', 'Garage', '01.01.2030', '10:00', 0)", "lvTermine", "cmdDeleteTermin")>
