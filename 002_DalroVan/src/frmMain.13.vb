@@ -248,7 +248,6 @@ Partial Public Class frmMain
         Erinnerung.Show(Me)
     End Sub
 
-    ' The form does not dispose its components, so T1 would go on after it has closed.
     ' BS_PositionChanged refills these lists while their pages are hidden; under Mono such a list paints no column
     ' header when its page is shown again, until it is laid out again.
     Private Sub Liste_VisibleChanged(sender As Object, e As EventArgs) Handles lvTermine.VisibleChanged, lvKontakte.VisibleChanged, LVFahrtenbuch.VisibleChanged, lvTankdaten.VisibleChanged, lvÜbrigeKosten.VisibleChanged, lvSchlüssel.VisibleChanged, lvReifen.VisibleChanged, lvReparaturen.VisibleChanged, lvSchäden.VisibleChanged
@@ -260,6 +259,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    ' The form does not dispose its components, so T1 would go on after it has closed.
     Private Sub frmMain_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         T1.Enabled = False
     End Sub
