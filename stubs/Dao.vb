@@ -366,8 +366,8 @@ Namespace Global.Microsoft.Office.Interop.Access.Dao
     End Class
 
     ''' <summary>
-    ''' A field's properties. Item gives Nothing for a missing name; the default member raises DAO's error 3270
-    ''' (property not found) for it, as late-bound callers expect.
+    ''' A field's properties. Item and the default member raise DAO's error 3270 (property not found) for a
+    ''' missing name.
     ''' </summary>
     Public Class Properties
         Private Const Table As String = "MSysFieldProperties"
@@ -413,18 +413,22 @@ Namespace Global.Microsoft.Office.Interop.Access.Dao
                 Return All().Count
             End Get
         End Property
-        Public Function Item(ByVal index As Object) As [Property]
+        ''' <summary>The property by name or position; Nothing where there is none.</summary>
+        Private Function Find(ByVal index As Object) As [Property]
             Return Pick(All(), index, Function(p) p.Name)
+        End Function
+        Public Function Item(ByVal index As Object) As [Property]
+            Dim p As [Property] = Find(index)
+            If p Is Nothing Then Fail(3270, "Property not found.")
+            Return p
         End Function
         Default Public ReadOnly Property Prop(ByVal index As Object) As [Property]
             Get
-                Dim p As [Property] = Item(index)
-                If p Is Nothing Then Fail(3270, "Property not found.")
-                Return p
+                Return Item(index)
             End Get
         End Property
         Public Sub Delete(ByVal Name As String)
-            Dim p As [Property] = Item(Name)
+            Dim p As [Property] = Find(Name)
             If p Is Nothing Then Fail(3265, "Item not found in this collection.")
             If InFile Then
                 If TableExists(Fld.Db.Con, Table) Then Exec(Fld.Db.Con, "DELETE FROM " & Table & " WHERE TableName = ? AND FieldName = ? AND Name = ? COLLATE NOCASE", Fld.Table, Fld.Name, Name)
@@ -437,7 +441,7 @@ Namespace Global.Microsoft.Office.Interop.Access.Dao
         End Sub
         Public Sub Append(ByVal obj As Object)
             Dim p As [Property] = obj
-            If Item(p.Name) IsNot Nothing Then Fail(3367, "Cannot append. An object with that name already exists in the collection.")
+            If Find(p.Name) IsNot Nothing Then Fail(3367, "Cannot append. An object with that name already exists in the collection.")
             p.Owner = Me
             If InFile Then Store(p) Else Pending.Add(p)
         End Sub
@@ -460,12 +464,12 @@ Namespace Global.Microsoft.Office.Interop.Access.Dao
 
         ''' <summary>A built-in property kept here: its value, or the default when it was never set.</summary>
         Friend Function ValueOf(ByVal name As String, ByVal dflt As Object) As Object
-            Dim p As [Property] = Item(name)
+            Dim p As [Property] = Find(name)
             Return If(p Is Nothing OrElse p.Value Is Nothing, dflt, p.Value)
         End Function
 
         Friend Sub Put(ByVal name As String, ByVal type As DataTypeEnum, ByVal value As Object, ByVal dflt As Object)
-            Dim p As [Property] = Item(name)
+            Dim p As [Property] = Find(name)
             If p IsNot Nothing Then
                 If Not Object.Equals(p.Value, value) Then p.Value = value
             ElseIf Not Object.Equals(value, dflt) Then

@@ -15,8 +15,9 @@ Public Class clsRelationFields
         ClassFields.Add(objFields.FieldName, objFields)
     End Function
 
-    Public Function DeleteItem(ByVal id As Integer)
-        ' An absent key leaves the collection unchanged.
+    Public Function DeleteItem(ByVal id As String)
+        ' The key is the name the item was added under; an absent key leaves the collection
+        ' unchanged.
         ClassFields.Remove(id)
     End Function
 

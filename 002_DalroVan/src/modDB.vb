@@ -116,9 +116,7 @@ Module modDB
                         cIndex = New clsIndexPropertys
                         cIndex.IndexName = idx.Name
                         cIndex.IgnoreNulls = idx.IgnoreNulls
-                        If idx.Fields.count <> 1 Then
-                            cIndex.Fields = idx.Fields
-                        End If
+                        cIndex.Fields = idx.Fields
 
                         cIndex.Primary = idx.Primary
                         cIndex.Unique = idx.Unique
@@ -216,7 +214,7 @@ Module modDB
 
             ' *** 15.03.99
             ' Kenner, nur Textfelder
-            If infoField.Type = 18 Then
+            If infoField.Type = DataTypeEnum.dbText Then
                 infoField.Size = NewField.Size
                 infoField.AllowZeroLength = NewField.AllowZeroLength
             End If
@@ -265,7 +263,12 @@ Module modDB
             End If
             Dim prp As Microsoft.Office.Interop.Access.Dao.Property = Nothing
 
-            prp = DAO_Obj.Properties.Item(name)
+            Try
+                prp = DAO_Obj.Properties.Item(name)
+            Catch ex As Exception
+                ' DAO raises "property not found" (3270) for a property the field does not have
+                ' yet; it is created below.
+            End Try
 
             If prp Is Nothing Then
 

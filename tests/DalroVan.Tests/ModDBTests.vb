@@ -15,9 +15,13 @@ Public Class ModDBTests
     Public Sub CheckTablesAndFieldsPutsBackTheTemplatesTableColumnIndexAndRelationsWithDescriptions()
         Dim template As String = TestDb.Create()
         TestDb.Scalar(template, "CREATE INDEX ixFahrtenbuchFahrzeugDatum ON Fahrtenbuch (FahrzeugID, Datum)")
+        TestDb.Scalar(template, "CREATE INDEX ixTermineFahrzeug ON Termine (FahrzeugID)")
         Dim db As Database = New Microsoft.Office.Interop.Access.Application().DBEngine.OpenDatabase(template)
         Dim fld As Field = db.TableDefs("Anlässe").Fields("Anlass")
         fld.Properties.Append(fld.CreateProperty("Description", DataTypeEnum.dbText, "Anlass der Fahrt"))
+        ' A description the working database's field does not have yet.
+        fld = db.TableDefs("Kontakte").Fields("Vorname")
+        fld.Properties.Append(fld.CreateProperty("Description", DataTypeEnum.dbText, "Vorname des Kontakts"))
         ' Two relations on the same field name.
         For Each child As String In {"Termine", "Kontakte"}
             Dim rel As Relation = db.CreateRelation("Fahrzeug" & child, "Fahrzeuge", child, 0)
@@ -35,16 +39,20 @@ Public Class ModDBTests
             DalroVan.modDB.ReadVorlageTabelle(template)
         End Using
         DalroVan.modDB.OpenZielDatenbank(work)
-        DalroVan.modDB.CheckTablesAndFields()
+        Using New DialogOK()
+            DalroVan.modDB.CheckTablesAndFields()
+        End Using
 
         Assert.Equal("CREATE TABLE ""Anlässe"" (""ID"" INTEGER PRIMARY KEY AUTOINCREMENT, ""Anlass"" TEXT)", TestDb.Scalar(work, "SELECT sql FROM sqlite_master WHERE name = 'Anlässe'"))
         Assert.Equal(1L, TestDb.Scalar(work, "SELECT count(*) FROM pragma_table_info('Kontakte') WHERE name = 'Bild'"))
         Assert.Equal("FahrzeugID,Datum", TestDb.Scalar(work, "SELECT group_concat(name) FROM pragma_index_info('ixFahrtenbuchFahrzeugDatum')"))
+        Assert.Equal("FahrzeugID", TestDb.Scalar(work, "SELECT group_concat(name) FROM pragma_index_info('ixTermineFahrzeug')"))
         Assert.Equal("T_FahrzeugTermine Fahrzeuge.ID Termine.FahrzeugID,T_FahrzeugKontakte Fahrzeuge.ID Kontakte.FahrzeugID",
                      TestDb.Scalar(work, "SELECT group_concat(Name || ' ' || TableName || '.' || FieldName || ' ' || ForeignTable || '.' || ForeignName) FROM MSysRelations"))
         ' The template's description, or else the field's name spaced at its capitals.
         Assert.Equal("Anlass der Fahrt", Description(work, "Anlässe", "Anlass"))
         Assert.Equal("I D", Description(work, "Anlässe", "ID"))
+        Assert.Equal("Vorname des Kontakts", Description(work, "Kontakte", "Vorname"))
     End Sub
 
     <Fact>
