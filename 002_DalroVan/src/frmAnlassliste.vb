@@ -22,6 +22,10 @@ Public Class frmAnlassliste
         If rs.EOF = True Then
             strSQL = "Insert Into Anlässe (Anlass) Values ('" & Replace(Anlass, "'", "''") & "')"
             Conn.Execute(strSQL)
+        Else
+            ' The occasion is listed already.
+            rs.Close()
+            Exit Sub
         End If
 
         rs.Close()

@@ -51,19 +51,23 @@ Public Class frmFahrstreckeNew
                 MyRS = Nothing
 
                 If MyRet = MsgBoxResult.Ok Or MyRet = MsgBoxResult.Yes Then
-                    strSQL = "Select Count(ID)+1 As NR From Route"
+                    ' One more than the highest number, 1 for the first route.
+                    strSQL = "Select Max(NR) As NR From Route"
                     MyRS = New Recordset
                     MyRS.Open(strSQL, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-                    MyNeu = MyRS.Fields("NR").Value
+                    MyNeu = Val(MyRS.Fields("NR").Value & "") + 1
                     MyRS.Close()
                     MyRS = Nothing
                     strSQL = "Insert into Route (NR, AbOrt, BisOrt, KM, Bemerkungen, Datum, Zeit) Values (" & MyNeu & ", '" & Replace(txtAbOrt.Text, "'", "''") & "', '" & Replace(txtBisOrt.Text, "'", "''") & "' "
                     strSQL = strSQL & ", " & modMain.CheckValue(txtKilometer.Text) & ", '" & Replace(txtBemerkungen.Text, "'", "''") & "', '" & Now.ToString("dd.MM.yyyy") & "', "
-                    strSQL = strSQL & "'" & Now.ToString("hh.mm") & "')"
+                    strSQL = strSQL & "'" & Now.ToString("HH.mm") & "')"
                     Conn.Execute(strSQL)
 
                     frmMyFahrstrecke = frmFahrstrecke
                     MainCLS.ShowRouten(frmMyFahrstrecke.lvRouten)
+                Else
+                    ' No: nothing is saved, and the entries stay open for a change.
+                    Exit Sub
                 End If
             End If
 
@@ -89,6 +93,7 @@ Public Class frmFahrstreckeNew
                 Dim myMsg As String = modMain.MyNSLabels.GetItem(255, modMain.cSettings.SprachID)
 
                 MsgBox(myTitel, MsgBoxStyle.Information, myMsg)
+                e.Handled = True
             End If
         End If
     End Sub

@@ -181,6 +181,8 @@ Public Class frmFahrten
 
         End If
 
+        MyRSDetails.Close()
+
     End Sub
 
     Private Sub cmbFahrer_DrawItem(ByVal sender As Object, ByVal e As DrawItemEventArgs) Handles cmbFahrer.DrawItem
@@ -265,6 +267,10 @@ Public Class frmFahrten
 
             cmdAddKm.Enabled = True
 
+        Else
+
+            cmdAddKm.Enabled = False
+
         End If
 
     End Sub
@@ -275,6 +281,10 @@ Public Class frmFahrten
         If txtGefKM.Text <> "" And txtBeiAbfahrt.Text <> "" Then
 
             cmdAddKm.Enabled = True
+
+        Else
+
+            cmdAddKm.Enabled = False
 
         End If
 
@@ -300,6 +310,7 @@ Public Class frmFahrten
                 MsgBox("Bitte nur numerische Werte eingeben", vbInformation, "Falsche Eingabe")
 
                 txtBeiAbfahrt.Text = ""
+                e.Handled = True
 
             End If
 
@@ -315,6 +326,7 @@ Public Class frmFahrten
             If IsNumeric(e.KeyChar) = False Then
 
                 MsgBox("Bitte nur numerische Werte eingeben", vbInformation, "Falsche Eingabe")
+                e.Handled = True
 
             End If
 
@@ -360,7 +372,8 @@ Public Class frmFahrten
 
             Conn.Execute(MySQL)
 
-            ' From here on, further clicks take the Update branch.
+            ' From here on, further clicks take the Update branch, on the row just written.
+            FahrtenID = NeueID("Fahrtenbuch")
             bUpdate = True
             cmdSpeichern.Text = "Aktualisieren"
 
@@ -394,10 +407,12 @@ Public Class frmFahrten
 
         MyRSKM = New ADODB.Recordset
 
-        'TotalKM der jüngsten erfassten Fahrt beim Abfahrtsstand einfügen
-        MySQL = "Select TotalKM From Fahrtenbuch Where ID = (Select Max(F2.ID) From Fahrtenbuch As F2 Where F2.ID = ID)"
+        'TotalKM der jüngsten erfassten Fahrt dieses Fahrzeugs beim Abfahrtsstand einfügen
+        MySQL = "Select TotalKM From Fahrtenbuch Where ID = (Select Max(F2.ID) From Fahrtenbuch As F2 Where F2.FahrzeugID = ?)"
+        Dim cmd As ADODB.Command = NeuerBefehl(MySQL)
+        AddParameter(cmd, ADODB.DataTypeEnum.adInteger, FahrzeugID)
 
-        MyRSKM.Open(MySQL, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+        MyRSKM = cmd.Execute()
 
         ' Only the first returned row is read. If nothing is returned, txtBeiAbfahrt keeps its
         ' text.

@@ -347,7 +347,9 @@ Public Class frmReifenDetails
                 strSQL &= "" & chkAusgebaut.Checked & ") "
 
                 Conn.Execute(strSQL)
-                ' From here on the button runs the update branch and shows the update label.
+                ' From here on the button runs the update branch, on the row just written, and shows
+                ' the update label.
+                ReifenID = NeueID("Reifen")
                 bUpdate = True
                 cmdSpeichern.Text = MyNSLabels.GetItem(250, cSettings.SprachID) 'Aktualisieren
                 Dim strTxt = MyNSLabels.GetItem(325, cSettings.SprachID)
@@ -435,14 +437,14 @@ Public Class frmReifenDetails
     End Sub
 
     Private Sub txtKmStandEinbau_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtKmStandEinbau.KeyPress
-        ' Backspace and the dot pass without a message. Any other non-digit shows a notice, but
-        ' the key is not suppressed, so the character reaches the box and the TextChanged handler
-        ' then clears the entry.
+        ' Backspace and the dot pass without a message. Any other non-digit shows a notice and is
+        ' dropped, so the entry stays as it was.
         If Not e.KeyChar = Chr(Keys.Back) And Not e.KeyChar = "." Then
             If Not IsNumeric(e.KeyChar) Then
                 Dim strNumbers = MyNSLabels.GetItem(189, cSettings.SprachID)
                 Dim strCaption = MyNSLabels.GetItem(255, cSettings.SprachID)
                 MsgBox(strNumbers, MsgBoxStyle.Information, strCaption)
+                e.Handled = True
             End If
         End If
     End Sub
@@ -453,6 +455,7 @@ Public Class frmReifenDetails
                 Dim strNumbers = MyNSLabels.GetItem(189, cSettings.SprachID)
                 Dim strCaption = MyNSLabels.GetItem(255, cSettings.SprachID)
                 MsgBox(strNumbers, MsgBoxStyle.Information, strCaption)
+                e.Handled = True
             End If
         End If
     End Sub
@@ -475,6 +478,7 @@ Public Class frmReifenDetails
                 Dim strNumbers = MyNSLabels.GetItem(189, cSettings.SprachID)
                 Dim strCaption = MyNSLabels.GetItem(255, cSettings.SprachID)
                 MsgBox(strNumbers, MsgBoxStyle.Information, strCaption)
+                e.Handled = True
             End If
         End If
     End Sub
@@ -485,6 +489,7 @@ Public Class frmReifenDetails
                 Dim strNumbers = MyNSLabels.GetItem(189, cSettings.SprachID)
                 Dim strCaption = MyNSLabels.GetItem(255, cSettings.SprachID)
                 MsgBox(strNumbers, MsgBoxStyle.Information, strCaption)
+                e.Handled = True
             End If
         End If
     End Sub
@@ -495,6 +500,7 @@ Public Class frmReifenDetails
                 Dim strNumbers = MyNSLabels.GetItem(189, cSettings.SprachID)
                 Dim strCaption = MyNSLabels.GetItem(255, cSettings.SprachID)
                 MsgBox(strNumbers, MsgBoxStyle.Information, strCaption)
+                e.Handled = True
             End If
         End If
     End Sub
@@ -505,6 +511,7 @@ Public Class frmReifenDetails
                 Dim strNumbers = MyNSLabels.GetItem(189, cSettings.SprachID)
                 Dim strCaption = MyNSLabels.GetItem(255, cSettings.SprachID)
                 MsgBox(strNumbers, MsgBoxStyle.Information, strCaption)
+                e.Handled = True
             End If
         End If
     End Sub
@@ -515,6 +522,7 @@ Public Class frmReifenDetails
                 Dim strNumbers = MyNSLabels.GetItem(189, cSettings.SprachID)
                 Dim strCaption = MyNSLabels.GetItem(255, cSettings.SprachID)
                 MsgBox(strNumbers, MsgBoxStyle.Information, strCaption)
+                e.Handled = True
             End If
         End If
     End Sub

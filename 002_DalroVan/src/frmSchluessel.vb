@@ -244,6 +244,7 @@ Public Class frmSchlüssel
             If rs.EOF = False Then
                 SchlüsselID = rs.Fields.Item("ID").Value
             End If
+            rs.Close()
         Else
             ' A blank picker leaves its column out of the SET list, so a date already stored stays
             ' as it is.
@@ -342,6 +343,8 @@ Public Class frmSchlüssel
     ''' of 226, the first name starts at 28 and the last name at 75, each 56 wide.
     ''' </summary>
     Private Sub cmbFahrer_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles cmbFahrer.DrawItem
+        ' No item to draw
+        If e.Index < 0 Then Exit Sub
         ' Get the DataRowView from the current item
         Dim LupView As DataRowView = DirectCast(cmbFahrer.Items(e.Index), DataRowView)
         Dim strID As String = LupView("id").ToString()
@@ -371,9 +374,9 @@ Public Class frmSchlüssel
         If dtpVerlorenAm.Value.ToString("yyyy") = "1899" Then
             dtpVerlorenAm.CustomFormat = "dd.MM.yyyy HH:mm"
             dtpVerlorenAm.Checked = True
-            ' Formatting to dd.MM.yyyy HH:mm and parsing back cuts the seconds from the current
-            ' time.
-            dtpVerlorenAm.Value = CDate(Date.Now.ToString("dd.MM.yyyy HH:mm"))
+            ' Formatting to dd.MM.yyyy HH:mm and parsing back by the same pattern cuts the seconds
+            ' from the current time.
+            dtpVerlorenAm.Value = Date.ParseExact(Date.Now.ToString("dd.MM.yyyy HH:mm"), "dd.MM.yyyy HH:mm", Nothing)
         End If
     End Sub
 
@@ -382,7 +385,7 @@ Public Class frmSchlüssel
         If dtpNeuerSchlüsselAm.Value.ToString("yyyy") = "1899" Then
             dtpNeuerSchlüsselAm.CustomFormat = "dd.MM.yyyy HH:mm"
             dtpNeuerSchlüsselAm.Checked = True
-            dtpNeuerSchlüsselAm.Value = CDate(Date.Now.ToString("dd.MM.yyyy HH:mm"))
+            dtpNeuerSchlüsselAm.Value = Date.ParseExact(Date.Now.ToString("dd.MM.yyyy HH:mm"), "dd.MM.yyyy HH:mm", Nothing)
         End If
     End Sub
 
@@ -394,7 +397,7 @@ Public Class frmSchlüssel
         If dtpRückgabeAm.Value.ToString("yyyy") = "1899" Then
             dtpRückgabeAm.CustomFormat = "dd.MM.yyyy HH:mm"
             dtpRückgabeAm.Checked = True
-            dtpRückgabeAm.Value = CDate(Date.Now.ToString("dd.MM.yyyy HH:mm"))
+            dtpRückgabeAm.Value = Date.ParseExact(Date.Now.ToString("dd.MM.yyyy HH:mm"), "dd.MM.yyyy HH:mm", Nothing)
         End If
     End Sub
 

@@ -54,9 +54,9 @@ Public Class DetailFormsTests
 
     ''' <summary>
     ''' Shows the dialog modally, as frmMain shows its default instance, runs Aktion in it and closes it; a
-    ''' message box gets OK. What the dialog or Aktion throws is thrown here.
+    ''' message box gets OK or Yes, an input box Eingabe. What the dialog or Aktion throws is thrown here.
     ''' </summary>
-    Private Shared Sub Dialog(ByVal f As Form, ByVal Aktion As Action)
+    Private Shared Sub Dialog(ByVal f As Form, ByVal Aktion As Action, Optional ByVal Eingabe As String = "")
         Dim Fehler As Exception = Nothing
         Dim Abbruch As Threading.ThreadExceptionEventHandler = Sub(s, e)
                                                                      Fehler = e.Exception
@@ -66,7 +66,11 @@ Public Class DetailFormsTests
         Using OK As New Timer With {.Interval = 100}, Start As New Timer With {.Interval = 100}
             AddHandler OK.Tick, Sub()
                                     For Each m As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                        If m IsNot f AndAlso m.Modal Then m.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK")?.PerformClick()
+                                        If m Is f OrElse Not m.Modal Then Continue For
+                                        For Each t As TextBox In m.Controls.OfType(Of TextBox)()
+                                            t.Text = Eingabe
+                                        Next
+                                        m.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "OK" OrElse b.Text = "Yes")?.PerformClick()
                                     Next
                                 End Sub
             AddHandler Start.Tick, Sub()
@@ -271,6 +275,81 @@ Public Class DetailFormsTests
         f.bUpdate = False
         Dialog(f, Sub() Daten = {f.cmbFahrer.Text, f.txtAnzahl.Text, f.txtNr.Text, f.chkbVerloren.Checked.ToString(), f.dtpVerlorenAm.Text})
         Assert.Equal({"", "1", "", "False", " "}, Daten)
+
+        ' With no driver chosen the list paints its empty box; under a month-first culture a focused blank
+        ' picker takes today.
+        Dim Kultur As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Dialog(f, Sub()
+                          Using g As Drawing.Graphics = f.CreateGraphics()
+                              CalendarTests.Raise(f.cmbFahrer, "OnDrawItem", New DrawItemEventArgs(g, f.Font, f.cmbFahrer.ClientRectangle, -1, DrawItemState.None))
+                          End Using
+                          f.dtpVerlorenAm.Focus()
+                          Daten = {f.dtpVerlorenAm.Value.ToString("yyyy-MM-dd")}
+                      End Sub)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Kultur
+        End Try
+        Assert.Equal({Today.ToString("yyyy-MM-dd")}, Daten)
+    End Sub
+
+    <Fact>
+    Public Sub FahrtIsAddedWithItsVehiclesLastKmAndItsChangeSavedToIt()
+        NeuesFahrzeug()
+        Dim Db As String = GetSetting("Cars-Management", "Settings", "DBPfad")
+        TestDb.Scalar(Db, "Insert Into Fahrtenbuch (FahrzeugID, Laufnummer, TotalKM) Values (7, 1, '12000'), (8, 2, '50000')")
+        Dim f As frmFahrten = DalroVan.My.MyProject.Forms.frmFahrten
+        f.FahrzeugID = 7
+        f.Kennzeichen = "ZH 1"
+        f.bUpdate = False
+        Dim Taste As New KeyPressEventArgs("x"c)
+        Dim Daten() As String = Nothing
+        Dialog(f, Sub()
+                      f.cmdInputLastKM.PerformClick()
+                      f.txtGefKM.Text = "35"
+                      Daten = {f.txtBeiAbfahrt.Text, f.cmdAddKm.Enabled.ToString()}
+                      ' A letter is refused and empties the box, which turns the adding off
+                      CalendarTests.Raise(f.txtBeiAbfahrt, "OnKeyPress", Taste)
+                      Daten = Daten.Concat({f.txtBeiAbfahrt.Text, f.cmdAddKm.Enabled.ToString()}).ToArray()
+                      f.txtBeiAbfahrt.Text = "12000"
+                      f.cmdAddKm.PerformClick()
+                      f.cmdSpeichern.PerformClick()
+                      f.txtBemerkungen.Text = "Retour"
+                      f.cmdSpeichern.PerformClick()
+                  End Sub)
+        Assert.Equal({"12000", "True", "", "False"}, Daten)
+        Assert.True(Taste.Handled)
+        Assert.Equal("2|12000|12035|Retour", TestDb.Scalar(Db, "Select Count(*) || '|' || Max(VonKM) || '|' || Max(TotalKM) || '|' || Max(Bemerkungen) From Fahrtenbuch Where FahrzeugID = 7"))
+    End Sub
+
+    <Fact>
+    Public Sub AnAnlassIsListedOnceAlsoWhenEnteredAgain()
+        NeuesFahrzeug()
+        Dim f As frmAnlassliste = DalroVan.My.MyProject.Forms.frmAnlassliste
+        Dim Liste() As String = Nothing
+        Dialog(f, Sub()
+                      f.cmdAddAnlass.PerformClick()
+                      f.cmdAddAnlass.PerformClick()
+                      Liste = f.lvAnlässe.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).ToArray()
+                  End Sub, "Kundenbesuch")
+        Assert.Equal({"Kundenbesuch"}, Liste)
+    End Sub
+
+    <Fact>
+    Public Sub ARouteAlreadySavedIsSavedAgainWhenConfirmed()
+        NeuesFahrzeug()
+        Dim Db As String = GetSetting("Cars-Management", "Settings", "DBPfad")
+        TestDb.Scalar(Db, "Insert Into Route (NR, AbOrt, BisOrt, KM) Values (1, 'Zürich', 'Bern', 120)")
+        Dim f As frmFahrstreckeNew = DalroVan.My.MyProject.Forms.frmFahrstreckeNew
+        f.RouteID = 0
+        Dialog(f, Sub()
+                      f.txtAbOrt.Text = "Zürich"
+                      f.txtBisOrt.Text = "Bern"
+                      f.txtKilometer.Text = "120"
+                      f.cmdSpeichern.PerformClick()
+                  End Sub)
+        Assert.Equal(2L, TestDb.Scalar(Db, "Select Count(*) From Route Where AbOrt = 'Zürich' And BisOrt = 'Bern'"))
     End Sub
 
     <Fact>
@@ -286,6 +365,9 @@ Public Class DetailFormsTests
                       f.dtpAusbauDatum.Focus()
                       f.dtpAusbauDatum.Value = #10/1/2024#
                       f.txtKmStandAusbau.Text = "30000"
+                      f.cmdSpeichern.PerformClick()
+                      ' A change saved again goes to the set just added
+                      f.txtKmStandAusbau.Text = "31000"
                       f.cmdSpeichern.PerformClick()
                   End Sub)
         Dim Daten() As String = Nothing
@@ -305,7 +387,7 @@ Public Class DetailFormsTests
                           Daten = {f.dtpEinbauDatum.Text, f.dtpAusbauDatum.Text, f.txtKmStandAusbau.Text, f.cmbReifenBreite.Text}
                           f.cmdSpeichern.PerformClick()
                       End Sub)
-            Assert.Equal(If(ID = 1, {"01.04.2024", "01.10.2024", "30000", ""}, {Today.ToString("dd.MM.yyyy"), " ", "", ""}), Daten)
+            Assert.Equal(If(ID = 1, {"01.04.2024", "01.10.2024", "31000", ""}, {Today.ToString("dd.MM.yyyy"), " ", "", ""}), Daten)
         Next
         Assert.Equal(DBNull.Value, TestDb.Scalar(Db, "Select KmStandAusbau From Reifen Where ID = 2"))
     End Sub
