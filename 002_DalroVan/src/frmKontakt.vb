@@ -103,7 +103,8 @@ Public Class frmKontakt
 
     ' The picture stays empty if the dialog returns no existing file.
     PicPerson.Image = Nothing
-    dlgFileOpen.ShowDialog()
+    ' A cancelled dialog keeps the last file's name, which is not taken again.
+    If dlgFileOpen.ShowDialog() <> DialogResult.OK Then Exit Sub
     myData = dlgFileOpen.FileName
     If myData <> "" Then
       If myFSO.FileExists(myData) = True Then
@@ -148,13 +149,13 @@ Public Class frmKontakt
     Dim myData As String
     Dim frmMain As frmMain = My.Forms.frmMain
 
-    ' With no open ID, the contact is looked up by FahrzeugID. A row holding only FahrzeugID is
-    ' inserted when none exists yet.
+    ' With no open ID, the contact is looked up by FahrzeugID. When editing, a row holding only
+    ' FahrzeugID is inserted when none exists yet; a new contact gets its row when it is saved.
     If OpenKontaktID = 0 Then
 
       mySQL = "Select * From Kontakte Where FahrzeugID = " & FahrzeugID
       myRS.Open(mySQL, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-      If myRS.EOF = True Then
+      If myRS.EOF = True And NewFlag = False Then
         mySQL = "Insert into Kontakte (FahrzeugID) Values (" & FahrzeugID & ")"
         Conn.Execute(mySQL)
       End If
@@ -174,6 +175,7 @@ Public Class frmKontakt
       chkAktiv.Checked = False
       txtFirma.Text = ""
       cmbAnrede.Text = ""
+      txtVorname.Text = ""
       txtNachname.Text = ""
       txtStrasse.Text = ""
       txtPLZ.Text = ""
@@ -187,7 +189,10 @@ Public Class frmKontakt
       txtMail.Text = ""
       txtHomepage.Text = ""
       PicPerson.Image = Nothing
-    Else
+      KontaktBild = ""
+    End If
+    ' The row of the open ID, also of the one adopted above, fills the fields.
+    If OpenKontaktID <> 0 Then
       mySQL = "Select * From Kontakte Where ID = " & OpenKontaktID
       myRS = New ADODB.Recordset
       myRS.Open(mySQL, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -212,22 +217,23 @@ Public Class frmKontakt
         txtHomepage.Text = myRS("Homepage").Value.ToString
         ' A NULL in Bild is treated like an empty path, meaning no picture.
         myData = IIf(myRS("Bild").Value Is System.DBNull.Value, "", myRS("Bild").Value)
-        If myData <> "" Then
+        ' A stored picture file that no longer exists is shown as no picture.
+        If myData <> "" AndAlso IO.File.Exists(myData) Then
           PicPerson.Image = Nothing
-          ' If the stored picture file no longer exists, Image.FromFile throws, and there is no
-          ' handler in this method.
           PicPerson.Image = Image.FromFile(myData)
           KontaktBild = myData
         Else
           PicPerson.Image = Nothing
         End If
       End If
+      myRS.Close()
     End If
   End Sub
 
   Private Sub txtMail_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMail.Leave
-    ' The two mail checks run independently and leave the text unchanged. An empty field has no
-    ' "@", so leaving it empty also shows the second message.
+    ' The two mail checks run independently and leave the text unchanged. The address is
+    ' optional, so an empty field is not checked.
+    If txtMail.Text = "" Then Exit Sub
     If txtMail.Text.Contains(" ") = True Then
       Dim myPrompt As String = MyNSLabels.GetItem(287, cSettings.SprachID)
       Dim myTitle As String = MyNSLabels.GetItem(190, cSettings.SprachID)
@@ -254,6 +260,7 @@ Public Class frmKontakt
         mySQL &= ", Freifeld = '" & SqlText(txtZusatz.Text) & "', Mail = '" & SqlText(txtMail.Text) & "', Homepage = '" & SqlText(txtHomepage.Text) & "' "
         mySQL &= ", Aktiv = " & chkAktiv.Checked & " "
         mySQL &= "Where ID = " & OpenKontaktID
+        Conn.Execute(mySQL)
         Dim myPrompt As String = MyNSLabels.GetItem(472, cSettings.SprachID)
         Dim myTitle As String = MyNSLabels.GetItem(220, cSettings.SprachID)
         MsgBox(myPrompt, MsgBoxStyle.Information, myTitle)
@@ -265,11 +272,18 @@ Public Class frmKontakt
         mySQL &= ", '" & SqlText(txtTel1.Text) & "', '" & SqlText(txtTel2.Text) & "', '" & SqlText(txtZusatz.Text) & "', '" & SqlText(txtMail.Text) & "', '" & SqlText(txtHomepage.Text) & "' "
         ' Aktiv is written as -1 when checked and 0 otherwise.
         mySQL &= ", " & IIf(chkAktiv.Checked = False, 0, -1) & ", '" & SqlText(KontaktBild) & "', " & FahrzeugID & ") "
+        Conn.Execute(mySQL)
+        ' From here on the dialog edits the new row. The documents added before it existed were
+        ' stored under ID 0, as this dialog lists them; they now go to it.
+        OpenKontaktID = NeueID("Kontakte")
+        NewFlag = False
+        Dim cmd As ADODB.Command = NeuerBefehl("Update Dokumente Set KontaktID = ? Where KontaktID = 0")
+        AddParameter(cmd, ADODB.DataTypeEnum.adInteger, OpenKontaktID)
+        cmd.Execute()
         Dim myPrompt As String = MyNSLabels.GetItem(472, cSettings.SprachID)
         Dim myTitle As String = MyNSLabels.GetItem(220, cSettings.SprachID)
         MsgBox(myPrompt, MsgBoxStyle.Information, myTitle)
       End If
-      Conn.Execute(mySQL)
       ' After saving, the contact list on the main form is reloaded.
       MainCLS.UpdateKontakte(frmMain.lvKontakte)
 
@@ -292,7 +306,8 @@ Public Class frmKontakt
     Dim Datei As String
     Dim Dateityp As String
 
-    dlgFileOpen.ShowDialog()
+    ' A cancelled dialog keeps the last file's name, which is not added again.
+    If dlgFileOpen.ShowDialog() <> DialogResult.OK Then Exit Sub
     Datei = dlgFileOpen.FileName
     If myFSO.FileExists(Datei) = True Then
 
@@ -304,7 +319,7 @@ Public Class frmKontakt
 
       ' The extension is the text after the last dot. A name without a dot yields the whole name,
       ' which falls into Case Else.
-      Dim extension As String = myData.Substring(myData.LastIndexOf(".") + 1)
+      Dim extension As String = LCase(myData.Substring(myData.LastIndexOf(".") + 1))
       Select Case extension
         Case "docx", "doc", "docm", "dotx", "dot", "dotm"
           'word
@@ -354,6 +369,7 @@ Public Class frmKontakt
       If myRS.EOF = False Then
         DocID = myRS("ID").Value
       End If
+      myRS.Close()
       ' The Tag ends up as "KontaktID;DocumentID", the same form LoadDokumente builds. The open
       ' and show-path buttons split on ";" and use element 1. For example, "17;42" means Dokumente
       ' row 42.
@@ -375,7 +391,7 @@ Public Class frmKontakt
     Do While myRS.EOF = False
       Datei = myRS("Dokument").Value
 
-      Dim extension As String = Datei.Substring(Datei.LastIndexOf(".") + 1)
+      Dim extension As String = LCase(Datei.Substring(Datei.LastIndexOf(".") + 1))
       Select Case extension
         Case "docx", "doc", "docm", "dotx", "dot", "dotm"
           'word
@@ -412,6 +428,7 @@ Public Class frmKontakt
       End If
       myRS.MoveNext()
     Loop
+    myRS.Close()
   End Sub
 
   Private Sub cmdShowPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowPath.Click
@@ -419,25 +436,24 @@ Public Class frmKontakt
     Dim Pfad As String
     Dim Datei As String
     Dim myRS As New ADODB.Recordset
-    Dim myArray
 
     If lvKontaktDokumente.SelectedItems.Count = 0 Then Exit Sub
     ' The second part of the Tag is the Dokumente ID. The query also requires the row to belong to
     ' the open contact.
-    mySQL = "Select Pfad From Dokumente Where KontaktID = " & OpenKontaktID & " And ID = " & lvKontaktDokumente.SelectedItems(0).Tag.ToString.Split(";")(1)
+    mySQL = "Select Pfad, Dokument From Dokumente Where KontaktID = " & OpenKontaktID & " And ID = " & lvKontaktDokumente.SelectedItems(0).Tag.ToString.Split(";")(1)
     myRS = New ADODB.Recordset
     myRS.Open(mySQL, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
     If myRS.EOF = False Then
       Pfad = myRS("Pfad").Value
       Dim myText As String = MyNSLabels.GetItem(221, cSettings.SprachID)
       dlgFileOpen.Title = myText
-      ' The file dialog is opened in the stored folder; its result is not used.
+      ' The file dialog is opened in the stored folder on the document; its result is not used.
       dlgFileOpen.InitialDirectory = Pfad
-      myArray = Pfad.Split("\"c, "/"c)
-      Datei = myArray(UBound(myArray))
+      Datei = myRS("Dokument").Value
       dlgFileOpen.FileName = Datei
       dlgFileOpen.ShowDialog()
     End If
+    myRS.Close()
   End Sub
 
   Public Property DocID() As Integer
@@ -558,9 +574,15 @@ Public Class frmKontakt
       myPath = myRS("Pfad").Value
       myFile = myRS("Dokument").Value
       If myPath.EndsWith("\") = False Then myPath &= "\"
-      ' The file is opened through the shell with the program associated with its extension.
-      Process.Start(myPath & myFile)
+      ' The file is opened through the shell with the program associated with its extension. A
+      ' file that is gone is told, as a web page that cannot be opened.
+      Try
+        Process.Start(myPath & myFile)
+      Catch ex As Exception
+        MsgBox(ex.Message)
+      End Try
     End If
+    myRS.Close()
   End Sub
 
   Private Sub cmdHelp_Click(sender As System.Object, e As System.EventArgs) Handles cmdHelp.Click

@@ -50,6 +50,7 @@ Partial Public Class frmMain
             rstHersteller = Nothing
             rs.MoveNext()
         Loop
+        rs.Close()
 
     End Sub
 
@@ -119,7 +120,8 @@ Partial Public Class frmMain
     Private Function LoadImageFromPath()
         BildPfad = MainCLS.LoadBild(cmbHersteller.Text, txtKennzeichen.Text)
         ' The old picture is cleared first, so a vehicle without a stored path shows an empty box
-        ' instead of the previous vehicle's picture.
+        ' instead of the previous vehicle's picture; disposed, it frees its file.
+        picFahrzeug.Image?.Dispose()
         picFahrzeug.Image = Nothing
         If BildPfad <> "" Then
             picFahrzeug.Image = System.Drawing.Image.FromFile(BildPfad)
@@ -221,11 +223,11 @@ Partial Public Class frmMain
     Private Sub cmdSaveImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveImage.Click
         Dim strFileName As String
         Dim strSQL As String
-        ' Only FileExists is used from the scripting runtime here. A cancelled dialog gives a name
-        ' that fails this check, so nothing is stored.
+        ' Only FileExists is used from the scripting runtime here. A cancelled dialog keeps the last
+        ' file's name, so it leaves here and nothing is stored.
         Dim fso As New Scripting.FileSystemObject
 
-        dlgImageOpen.ShowDialog()
+        If dlgImageOpen.ShowDialog() <> DialogResult.OK Then Exit Sub
         strFileName = dlgImageOpen.FileName
 
         picFahrzeug.Image = Nothing
@@ -239,9 +241,10 @@ Partial Public Class frmMain
                 MsgBox(sMessageBoxText, MsgBoxStyle.Critical, sMessageBoxCaption)
                 ' Leaves without touching the database. The picture box stays empty because it was
                 ' cleared above.
+                img.Dispose()
                 Exit Sub
             End If
-            picFahrzeug.Image = System.Drawing.Image.FromFile(strFileName)
+            picFahrzeug.Image = img
 
             ' Stores the chosen file's full path rather than a copy, keyed by plate. Moving or
             ' deleting the file later breaks the stored picture. Quotes are doubled in both

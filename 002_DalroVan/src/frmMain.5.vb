@@ -437,6 +437,7 @@ Partial Public Class frmMain
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Fehler")
         End Try
     End Sub
     Private Sub cmdDeleteTermin_Click(sender As Object, e As EventArgs) Handles cmdDeleteTermin.Click

@@ -276,9 +276,9 @@ Partial Public Class frmMain
         strSQL = "Select * From HauptDokumente Where FahrzeugID = " & BS.Current("ID")
         rs.Open(strSQL, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         Do Until rs.EOF = True
-            ' The extension is the part after the first dot. For example, "Bericht.pdf" gives
-            ' "pdf".
-            ext = Split(rs.Fields("Dateiname").Value, ".")(1)
+            ' The extension is the part after the last dot, in small letters. For example,
+            ' "Bericht.2024.PDF" gives "pdf".
+            ext = LCase(IO.Path.GetExtension(rs.Fields("Dateiname").Value)).TrimStart("."c)
             Select Case ext
                 Case "docx", "doc", "docm", "dot", "dotx", "dotm"
                     strImage = "Document.ico"
@@ -318,17 +318,16 @@ Partial Public Class frmMain
                 lstviewItem.SubItems(0).Text = strName
                 'Erstellen des ToolTips
                 If Not strPfad.EndsWith("\") Then strPfad = strPfad & "\"
-                ' FileInfo.Length throws if the file is no longer at this path. There is no
-                ' handler in this method, so the caller receives the exception.
+                ' A file no longer at this path is listed without its size and date.
                 Dim fi As New IO.FileInfo(strPfad & strName)
                 Dim lngDateiLen As Long
                 Dim dtuUpDate As Date
 
-                lngDateiLen = fi.Length
+                If fi.Exists Then lngDateiLen = fi.Length
                 'Kilobyte-Wert
                 dblFileSize = FormatNumber(lngDateiLen / 1024, 2)
 
-                dtuUpDate = fi.LastWriteTime
+                If fi.Exists Then dtuUpDate = fi.LastWriteTime
                 'Inhalt des Tooltips
                 lstviewItem.ToolTipText = "Name: " & strName & ControlChars.NewLine & "Pfad: " & strPfad & ControlChars.NewLine & "Grösse: " & dblFileSize & " Kb" & ControlChars.NewLine & "Zuletzt aktualisiert: " & dtuUpDate
 
@@ -337,6 +336,7 @@ Partial Public Class frmMain
 
             rs.MoveNext()
         Loop
+        rs.Close()
 
     End Sub
 
@@ -353,7 +353,8 @@ Partial Public Class frmMain
         ' clears the list. Reusing the old list would keep adding images to it.
         lvitemImageListDocuments = New System.Windows.Forms.ImageList
 
-        dlgFileOpen.ShowDialog()
+        ' A cancelled dialog keeps the last file's name, which is not added again.
+        If dlgFileOpen.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         strFileName = dlgFileOpen.FileName
         Dim dblLength As Double
@@ -367,7 +368,7 @@ Partial Public Class frmMain
             strName = strVergleich(UBound(strVergleich))
             strPfad = strFileName.Substring(0, strFileName.LastIndexOfAny({"\"c, "/"c}))
 
-            ' LoadDokumente takes the text after the first dot as the extension, so a name without
+            ' LoadDokumente takes the text after the last dot as the extension, so a name without
             ' a dot is rejected here before any row is written.
             If strName.Contains(".") = False Then
                 Dim str1 As String = MyNSLabels.GetItem(219, cSettings.SprachID)
@@ -376,6 +377,9 @@ Partial Public Class frmMain
                 Exit Sub
             End If
 
+            ' The file's size in bytes and the time it was last written.
+            dblLength = FileLen(strFileName)
+            dtuAdded = FileDateTime(strFileName)
             strSQL = "Insert into HauptDokumente (FahrzeugID, Dateiname, Pfad, Dateigrösse, SpeicherdatumZeit, ZuletztAktualisiert) Values "
             ' Single quotes are doubled so they stay inside the SQL string literal. For example,
             ' O'Neil.pdf becomes 'O''Neil.pdf'.

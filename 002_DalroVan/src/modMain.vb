@@ -163,7 +163,8 @@ Module modMain
         Result = MainCLS.LoadBild(CType(BS.Current, System.Data.DataRowView)("Hersteller") & "", CType(BS.Current, System.Data.DataRowView)("Kennzeichen") & "")
 
         ' Cleared first so a vehicle without a photo does not keep showing the previous vehicle's
-        ' image.
+        ' image; disposed, that image frees its file.
+        myFahrzeugeEdit.picFahrzeug.Image?.Dispose()
         myFahrzeugeEdit.picFahrzeug.Image = Nothing
 
         If Result <> "" Then
@@ -195,7 +196,7 @@ Module modMain
 
             'This creates a new Bitmap object by taking an Image of the original bitmap with the specified output width and height
             Dim m_outputimage As Bitmap = _
-            (New Bitmap(Image.FromFile(imagepath), _outputwidth, _outputheight))
+            (New Bitmap(m_Bitmap, _outputwidth, _outputheight))
 
             'This will save the new resized image ie m_Outputimage bitmap object to the mentioned path. The Directory specified should be accessible
             Dim s As String = NewPath
@@ -399,10 +400,10 @@ Module modMain
 
 
         ' Years is inclusive, so Years + 1 runs are marked. Each date is built as text
-        ' "24.MM.yyyy" from StartDate's month and year and parsed by CDate, which expects a
+        ' "24.12.yyyy" from StartDate's year and parsed by CDate, which expects a
         ' day.month.year culture.
         For i = 0 To Years
-            Evening = DateAdd("yyyy", i, CDate("24." & StartDate.ToString("MM.yyyy")))
+            Evening = DateAdd("yyyy", i, CDate("24.12." & StartDate.ToString("yyyy")))
             Christmas = DateAdd("d", 1, Evening)
             Stephanstag = DateAdd("d", 1, Christmas)
             Monthv.AddHoliday(Evening, HolidayChristmasEveningColor)

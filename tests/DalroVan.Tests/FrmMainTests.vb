@@ -170,6 +170,9 @@ Public Class FrmMainTests
             Modal(Sub() fm.cmdSaveImage.PerformClick(), Sub(d) d.AcceptButton.PerformClick())
             Assert.Equal(If(Bild = "700.png", "", IO.Path.Combine(Ordner, Bild)), Sql("Select FahrzeugImagePfad From Fahrzeuge Where ID = 1") & "")
         Next
+        ' The dialog cancelled keeps the picture, without a message.
+        Assert.Empty(Modal(Sub() fm.cmdSaveImage.PerformClick()))
+        Assert.Equal(New Drawing.Size(500, 700), fm.picFahrzeug.Image.Size)
 
         fm.BindingNavigatorMoveNextItem.PerformClick()
         Assert.Equal(New Drawing.Size(300, 200), fm.picFahrzeug.Image.Size)

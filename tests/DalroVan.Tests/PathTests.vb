@@ -81,30 +81,40 @@ Public Class PathTests
         Next
     End Sub
 
-    <Fact>
-    Public Sub AnAttachedDocumentIsListedWithItsIcon()
-        ' The icons the build puts beside the test assembly go beside the program.
+    ''' <summary>The icons the build puts beside the test assembly go beside the program.</summary>
+    Private Sub IconsBeimProgramm()
         Dim Icons As String = BeimProgramm("DateiImg")
         If Angelegt.Contains(Icons) Then
             For Each Icon As String In Directory.GetFiles(Path.Combine(Path.GetDirectoryName(GetType(PathTests).Assembly.Location), "DateiImg"))
                 IO.File.Copy(Icon, Path.Combine(Icons, Path.GetFileName(Icon)))
             Next
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Also after a document whose file has gone, with the file's size and time; the dialog cancelled after
+    ''' it adds nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub AnAttachedDocumentIsListedWithItsIcon()
+        IconsBeimProgramm()
         NeueDb("VW;Golf;ZH 1")
         Starte()
         Dim Ordner As String = Path.GetDirectoryName(file)
-        IO.File.WriteAllText(Path.Combine(Ordner, "Bericht.pdf"), "%PDF-1.4")
+        Dim Bericht As String = Path.Combine(Ordner, "Bericht.pdf")
+        IO.File.WriteAllText(Bericht, "%PDF-1.4")
+        TestDb.Scalar(file, "Insert Into HauptDokumente (FahrzeugID, Dateiname, Pfad) Values (1, 'Weg.pdf', '" & Ordner & "')")
 
         fm.cmdDokumente.PerformClick()
         fm.dlgFileOpen.InitialDirectory = Ordner
         fm.dlgFileOpen.FileName = "Bericht.pdf"
         Modal(Sub() fm.cmdAddDokument.PerformClick(), Sub(d) d.AcceptButton.PerformClick())
+        Modal(Sub() fm.cmdAddDokument.PerformClick())
 
-        Assert.Equal(Ordner & "|Bericht.pdf", TestDb.Scalar(file, "Select Pfad || '|' || Dateiname From HauptDokumente Where FahrzeugID = 1"))
-        Dim Eintrag As ListViewItem = Assert.Single(fm.lvDokumente.Items.Cast(Of ListViewItem)())
-        Assert.Equal("Bericht.pdf", Eintrag.Text)
-        Assert.Equal(0, Eintrag.ImageIndex)
-        Assert.Equal(1, fm.lvDokumente.SmallImageList.Images.Count)
+        Assert.Equal(Ordner & "|Bericht.pdf|8|" & CStr(IO.File.GetLastWriteTime(Bericht)), TestDb.Scalar(file, "Select Group_Concat(Pfad || '|' || Dateiname || '|' || Cast(Dateigrösse As Integer) || '|' || ZuletztAktualisiert) From HauptDokumente Where ID > 1"))
+        Assert.Equal({"Weg.pdf", "Bericht.pdf"}, fm.lvDokumente.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        Assert.Equal(1, fm.lvDokumente.Items(1).ImageIndex)
+        Assert.Equal(2, fm.lvDokumente.SmallImageList.Images.Count)
     End Sub
 
     <Fact>
@@ -156,6 +166,57 @@ Public Class PathTests
             ' The copy beside the program is 127 pixels wide.
             Assert.Equal(Kopie, TestDb.Scalar(file, "Select Bild From Kontakte Where ID = 3"))
             Assert.Equal(New Size(127, 50), k.PicPerson.Image.Size)
+        Finally
+            k.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A new contact's row is written by its save, which takes the document attached before; a cancelled
+    ''' file dialog adds nothing, and nothing is left of the contact the dialog showed before.
+    ''' </summary>
+    <Fact>
+    Public Sub ANewContactIsSavedWithTheDocumentAttachedBefore()
+        IconsBeimProgramm()
+        NeueDb("VW;Golf;ZH 1")
+        modMain.FahrzeugID = 1
+        Dim Ordner As String = Path.GetDirectoryName(file)
+        IO.File.WriteAllText(Path.Combine(Ordner, "Vertrag.pdf"), "%PDF-1.4")
+        Dim k As New frmKontakt With {.NewFlag = True, .KontaktBild = "Anna.jpg"}
+        k.txtVorname.Text = "Anna"
+        Try
+            Assert.Empty(Modal(Sub() k.Show()))
+            k.dlgFileOpen.InitialDirectory = Ordner
+            k.dlgFileOpen.FileName = "Vertrag.pdf"
+            k.TabKontakt.SelectedTab = k.TabPage2
+            Modal(Sub() k.cmdAddDokument.PerformClick(), Sub(d) d.AcceptButton.PerformClick())
+            Modal(Sub() k.cmdAddDokument.PerformClick())
+            k.txtNachname.Text = "Muster"
+            Modal(Sub() k.cmdSpeichern.PerformClick())
+
+            Assert.Equal("1|Muster||", TestDb.Scalar(file, "Select Count(*) || '|' || Max(Nachname) || '|' || Max(Vorname) || '|' || Max(Bild) From Kontakte"))
+            Assert.Equal(TestDb.Scalar(file, "Select ID From Kontakte") & "", TestDb.Scalar(file, "Select Group_Concat(KontaktID) From Dokumente"))
+        Finally
+            k.Close()
+        End Try
+    End Sub
+
+    ''' <summary>A contact whose picture and document files have gone opens, and opening the document tells so.</summary>
+    <Fact>
+    Public Sub AContactWhoseFilesHaveGoneOpensAndSaysSo()
+        IconsBeimProgramm()
+        NeueDb("VW;Golf;ZH 1")
+        Dim Weg As String = Path.Combine(Path.GetDirectoryName(file), "weg")
+        TestDb.Scalar(file, "Insert Into Kontakte (ID, FahrzeugID, Vorname, Bild) Values (3, 1, 'Anna', '" & Path.Combine(Weg, "Anna.jpg") & "')")
+        TestDb.Scalar(file, "Insert Into Dokumente (KontaktID, Dokument, Pfad) Values (3, 'Vertrag.pdf', '" & Weg & "')")
+        Dim k As New frmKontakt With {.OpenKontaktID = 3}
+        Try
+            Assert.Empty(Modal(Sub() k.Show()))
+            Assert.Equal("Anna", k.txtVorname.Text)
+            Assert.Null(k.PicPerson.Image)
+            k.TabKontakt.SelectedTab = k.TabPage2
+            k.lvKontaktDokumente.Items(0).Selected = True
+            Assert.Single(Modal(Sub() k.cmdDokumentOpen.PerformClick()))
         Finally
             k.Close()
         End Try
