@@ -3,9 +3,9 @@ Public Class frmErinnerung
 
     Private Sub frmErinnerung_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         ' Fills the list before the 30-second timer starts, and closes the form at once when
-        ' nothing is due.
+        ' nothing is due; then the timer stays off.
         TerminErinnerungen()
-        T2.Enabled = True
+        T2.Enabled = lvTermine.Items.Count > 0
     End Sub
 
     Private Sub TerminErinnerungen()
@@ -79,13 +79,12 @@ Public Class frmErinnerung
 
     Private Sub T2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T2.Tick
         Try
-            Dim Index As Integer
+            Dim Index As Integer = -1
             ' Rebuilding clears the selection, so the selected row index is restored afterwards;
             ' the empty Catch also covers an index beyond the rebuilt list.
-            If lvTermine.SelectedItems.Count = 0 Then Exit Sub
-            Index = lvTermine.SelectedIndices(0)
+            If lvTermine.SelectedItems.Count > 0 Then Index = lvTermine.SelectedIndices(0)
             TerminErinnerungen()
-            lvTermine.Items(Index).Selected = True
+            If Index > -1 Then lvTermine.Items(Index).Selected = True
         Catch ex As Exception
 
         End Try

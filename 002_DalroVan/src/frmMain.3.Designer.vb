@@ -396,7 +396,7 @@ Partial Class frmMain
         RibbonButton2.MaxSizeMode = System.Windows.Forms.RibbonElementSizeMode.Compact
         RibbonButton2.SmallImage = CType(resources.GetObject("RibbonButton2.SmallImage"), System.Drawing.Image)
         RibbonButton2.Text = "RibbonButton2"
-        HP1.HelpNamespace = "E:\2060_Eigene Projekte\Programmierung\PW-Soft Net\PW-Soft-New\bin\Debug\HTMLHelp\PW-Soft-Hilfe.chm"
+        HP1.HelpNamespace = Application.StartupPath & "\HTMLHelp\PW-Soft-Hilfe.chm"
         T1.Interval = 10000
         BallTT.BackColor = System.Drawing.Color.AliceBlue
         BallTT.ForeColor = System.Drawing.SystemColors.InfoText

@@ -1266,7 +1266,7 @@ Partial Class frmSettings
         '
         'PictureBox2
         '
-        Me.BallTT.SetBalloonText(Me.PictureBox2, "Programm auf Deutsch umstellen")
+        Me.BallTT.SetBalloonText(Me.PictureBox2, "Programm auf Englisch umstellen")
         Me.PictureBox2.Image = CType(resources.GetObject("PictureBox2.Image"), System.Drawing.Image)
         Me.PictureBox2.InitialImage = CType(resources.GetObject("PictureBox2.InitialImage"), System.Drawing.Image)
         Me.PictureBox2.Location = New System.Drawing.Point(9, 43)

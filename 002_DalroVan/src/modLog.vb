@@ -15,9 +15,8 @@ Module modLog
             Directory.CreateDirectory(MyPathForUserData)
         End If
 
-        ' One file per day: today's date, converted with the current culture, has its dots
-        ' replaced by underscores, e.g. dd_MM_yyyy__PW-Soft.log.
-        Dim MyDateString As String = Replace(Date.Today, ".", "_") & "__PW-Soft.log"
+        ' One file per day, whatever the culture's date separator: dd_MM_yyyy__PW-Soft.log.
+        Dim MyDateString As String = Date.Today.ToString("dd_MM_yyyy") & "__PW-Soft.log"
         ' True appends, so reopening on the same day adds to that day's file.
         sw = New StreamWriter(MyPathForUserData & "\" & MyDateString, True, System.Text.Encoding.Default)
 

@@ -144,5 +144,10 @@ Public Class CalendarTests
         Application.DoEvents()
         Dim Erinnerung As frmErinnerung = Assert.Single(Erinnerungen())
         Assert.Equal("Service", Assert.Single(Erinnerung.lvTermine.Items.Cast(Of ListViewItem)).SubItems(1).Text)
+
+        ' The dialog's refresh also lists a newly due item while no row is selected.
+        modMain._items.Add(New CalendarItem(fm.Calendar) With {.id = 3, .StartDate = Now.AddMinutes(5), .EndDate = Now.AddMinutes(35), .Text = "Reifen"})
+        Raise(Erinnerung.T2, "OnTick")
+        Assert.Equal({"Service", "Reifen"}, Erinnerung.lvTermine.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
     End Sub
 End Class
