@@ -16,6 +16,7 @@ Public Class ModDBTests
         Dim template As String = TestDb.Create()
         TestDb.Scalar(template, "CREATE INDEX ixFahrtenbuchFahrzeugDatum ON Fahrtenbuch (FahrzeugID, Datum)")
         TestDb.Scalar(template, "CREATE INDEX ixTermineFahrzeug ON Termine (FahrzeugID)")
+        TestDb.Scalar(template, "CREATE INDEX ixAnlass ON Anlässe (Anlass)")
         Dim db As Database = New Microsoft.Office.Interop.Access.Application().DBEngine.OpenDatabase(template)
         Dim fld As Field = db.TableDefs("Anlässe").Fields("Anlass")
         fld.Properties.Append(fld.CreateProperty("Description", DataTypeEnum.dbText, "Anlass der Fahrt"))
@@ -46,7 +47,7 @@ Public Class ModDBTests
         Assert.Equal("CREATE TABLE ""Anlässe"" (""ID"" INTEGER PRIMARY KEY AUTOINCREMENT, ""Anlass"" TEXT)", TestDb.Scalar(work, "SELECT sql FROM sqlite_master WHERE name = 'Anlässe'"))
         Assert.Equal(1L, TestDb.Scalar(work, "SELECT count(*) FROM pragma_table_info('Kontakte') WHERE name = 'Bild'"))
         Assert.Equal("FahrzeugID,Datum", TestDb.Scalar(work, "SELECT group_concat(name) FROM pragma_index_info('ixFahrtenbuchFahrzeugDatum')"))
-        Assert.Equal("FahrzeugID", TestDb.Scalar(work, "SELECT group_concat(name) FROM pragma_index_info('ixTermineFahrzeug')"))
+        Assert.Equal("FahrzeugID|Anlass", TestDb.Scalar(work, "SELECT (SELECT group_concat(name) FROM pragma_index_info('ixTermineFahrzeug')) || '|' || (SELECT group_concat(name) FROM pragma_index_info('ixAnlass'))"))
         Assert.Equal("T_FahrzeugTermine Fahrzeuge.ID Termine.FahrzeugID,T_FahrzeugKontakte Fahrzeuge.ID Kontakte.FahrzeugID",
                      TestDb.Scalar(work, "SELECT group_concat(Name || ' ' || TableName || '.' || FieldName || ' ' || ForeignTable || '.' || ForeignName) FROM MSysRelations"))
         ' The template's description, or else the field's name spaced at its capitals.
