@@ -15,39 +15,18 @@ namespace OSSMTP
     [TypeLibType(TypeLibTypeFlags.FHidden), ClassInterface(ClassInterfaceType.None)]
     public sealed class __SMTPSession_SinkHelper : __SMTPSession
     {
-        /// <summary>
-        /// Fields
-        /// </summary>
         public __SMTPSession_ConnectSMTPEventHandler m_ConnectSMTPDelegate;
 
-        /// <summary>
-        /// Fields
-        /// </summary>
         public __SMTPSession_SendSMTPEventHandler m_SendSMTPDelegate;
 
-        /// <summary>
-        /// Fields
-        /// </summary>
         public __SMTPSession_CloseSMTPEventHandler m_CloseSMTPDelegate;
 
-        /// <summary>
-        /// Fields
-        /// </summary>
         public __SMTPSession_StatusChangedEventHandler m_StatusChangedDelegate;
 
-        /// <summary>
-        /// Fields
-        /// </summary>
         public __SMTPSession_ErrorSMTPEventHandler m_ErrorSMTPDelegate;
 
-        /// <summary>
-        /// Fields
-        /// </summary>
         public __SMTPSession_MessageSavedEventHandler m_MessageSavedDelegate;
 
-        /// <summary>
-        /// Fields
-        /// </summary>
         public int m_dwCookie;
 
         /// <summary>
@@ -145,12 +124,10 @@ namespace OSSMTP
 
         private void Init()
         {
-            IConnectionPoint connectionPoint = null;
             // This is the interface ID of the event source this provider subscribes to.
             // FindConnectionPoint is asked for exactly this ID.
-            Guid eventsGuid = new Guid(new byte[] { 0x62, 0x19, 0x9f, 0xb3, 0x0f, 0x48, 0xf1, 0x40, 0xaf, 0x02, 0x44, 0xb6, 0x90, 0x14, 0xf3, 0x84 });
-            m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-            m_ConnectionPoint = connectionPoint;
+            Guid eventsGuid = typeof(__SMTPSession).GUID;
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out m_ConnectionPoint);
             // A new list starts empty each time Init runs, so sinks from an earlier connection
             // point are never reused.
             m_aEventSinkHelpers = new ArrayList();
@@ -172,12 +149,10 @@ namespace OSSMTP
                     Init();
                 }
                 __SMTPSession_SinkHelper sink = new __SMTPSession_SinkHelper();
-                int cookie = 0;
                 // Advise runs before the sink is stored. If it throws, the list is unchanged and
                 // no cookie is left behind. An event that arrives before the delegate is set finds
                 // it null and is ignored.
-                m_ConnectionPoint.Advise(sink, out cookie);
-                sink.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sink, out sink.m_dwCookie);
                 sink.m_ConnectSMTPDelegate = handler;
                 m_aEventSinkHelpers.Add(sink);
             }
@@ -252,9 +227,7 @@ namespace OSSMTP
                     Init();
                 }
                 __SMTPSession_SinkHelper sink = new __SMTPSession_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sink, out cookie);
-                sink.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sink, out sink.m_dwCookie);
                 sink.m_SendSMTPDelegate = handler;
                 m_aEventSinkHelpers.Add(sink);
             }
@@ -314,9 +287,7 @@ namespace OSSMTP
                     Init();
                 }
                 __SMTPSession_SinkHelper sink = new __SMTPSession_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sink, out cookie);
-                sink.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sink, out sink.m_dwCookie);
                 sink.m_CloseSMTPDelegate = handler;
                 m_aEventSinkHelpers.Add(sink);
             }
@@ -376,9 +347,7 @@ namespace OSSMTP
                     Init();
                 }
                 __SMTPSession_SinkHelper sink = new __SMTPSession_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sink, out cookie);
-                sink.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sink, out sink.m_dwCookie);
                 sink.m_StatusChangedDelegate = handler;
                 m_aEventSinkHelpers.Add(sink);
             }
@@ -438,9 +407,7 @@ namespace OSSMTP
                     Init();
                 }
                 __SMTPSession_SinkHelper sink = new __SMTPSession_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sink, out cookie);
-                sink.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sink, out sink.m_dwCookie);
                 sink.m_ErrorSMTPDelegate = handler;
                 m_aEventSinkHelpers.Add(sink);
             }
@@ -500,9 +467,7 @@ namespace OSSMTP
                     Init();
                 }
                 __SMTPSession_SinkHelper sink = new __SMTPSession_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sink, out cookie);
-                sink.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sink, out sink.m_dwCookie);
                 sink.m_MessageSavedDelegate = handler;
                 m_aEventSinkHelpers.Add(sink);
             }
