@@ -12,6 +12,6 @@ Public Class clsFieldPropertys
     Public Property ValidationText As String
     Public Property ValidationRule As String
     Public Property OrdinalPosition As Integer
-    Public Property UnicodeCompresion As Object
+    Public Property UnicodeCompression As Object
     Public Property RelField As String
 End Class

@@ -38,8 +38,7 @@ Module modDB
         Dim idx As Index
         Dim Anz As Integer
         Dim fCount As Integer
-        Dim ZENMEFEN As New frmProgressbar
-        ZENMEFEN = New frmProgressbar
+        Dim frmProgress As New frmProgressbar
         Try
             DB = DBE.DBEngine.OpenDatabase(VorlagenPfad)
 
@@ -47,17 +46,16 @@ Module modDB
             ' larger than the number of tables read.
             Anz = DB.TableDefs.Count
 
-            ZENMEFEN.PRGBar.Maximum = Anz
-            ZENMEFEN.Visible = True
+            frmProgress.PRGBar.Maximum = Anz
+            frmProgress.Visible = True
             For i = 0 To Anz - 1
-                ZENMEFEN.PRGBar.Value = i
+                frmProgress.PRGBar.Value = i
                 tdef = DB.TableDefs.Item(i)
                 cTables = New clsTablePropertys
                 cTables.Tablename = tdef.Name
                 ' Any table whose name contains "MSys" anywhere is skipped, not only names that
                 ' start with it.
                 If Not cTables.Tablename.Contains("MSys") Then
-                    C1 = New clsFields
                     C1 = New clsFields
                     fCount = tdef.Fields.Count - 1
                     For z = 0 To fCount
@@ -89,7 +87,7 @@ Module modDB
                         ' UnicodeCompression is read only for dbText fields, so other types keep
                         ' the default in cFields.
                         If fld.Type = DataTypeEnum.dbText Then
-                            cFields.UnicodeCompresion = fld.Properties("UnicodeCompression").Value
+                            cFields.UnicodeCompression = fld.Properties("UnicodeCompression").Value
                         End If
                         For Y As Integer = 0 To fld.Properties.Count - 1
                             If fld.Properties(Y).Name = "Description" Then
@@ -154,7 +152,7 @@ Module modDB
                 collRelations.AddItem(cRelation)
             Next
 
-            ZENMEFEN.Close()
+            frmProgress.Close()
             ' The template is closed once it has been read. From here on the structure lives only
             ' in collTables and collRelations.
             DB.Close()
@@ -233,7 +231,7 @@ Module modDB
                 infoField.Properties("description").Value = NewField.Description
             End If
 
-            If NewField.FieldTyp = 10 Then SetProperty(infoField, "UnicodeCompression", NewField.UnicodeCompresion, DataTypeEnum.dbBoolean)
+            If NewField.FieldTyp = DataTypeEnum.dbText Then SetProperty(infoField, "UnicodeCompression", NewField.UnicodeCompression, DataTypeEnum.dbBoolean)
 
             If NewField.FieldTyp = DataTypeEnum.dbBoolean Then SetProperty(infoField, "DisplayControl", Microsoft.Office.Interop.Access.AcControlType.acCheckBox, DataTypeEnum.dbInteger)
 
@@ -307,7 +305,7 @@ Module modDB
         ' Fehler, wenn Feld existiert.
         On Error GoTo L0
 
-        Dim fld As New Field
+        Dim fld As Field
         fld = tdef.CreateField
         With fld
             .Name = cFields.FieldName
@@ -319,7 +317,7 @@ Module modDB
             .ValidationRule = cFields.ValidationRule
             .DefaultValue = cFields.DefaultValue
 
-            If .Type = DataTypeEnum.dbText Then SetProperty(fld, "UnicodeCompression", cFields.UnicodeCompresion, DataTypeEnum.dbBoolean)
+            If .Type = DataTypeEnum.dbText Then SetProperty(fld, "UnicodeCompression", cFields.UnicodeCompression, DataTypeEnum.dbBoolean)
 
             ' If the name already exists in the table, nothing is appended.
             If ObjectExists(tdef.Fields, fld.Name) Then Exit Function
@@ -339,7 +337,7 @@ L0:
         tdef.Fields.Append(tdef.CreateField(cFields.FieldName, cFields.FieldTyp))
         tdef.Fields.Refresh()
 
-        If tdef.Fields(cFields.FieldName).Type = DataTypeEnum.dbText Then SetProperty(tdef.Fields(cFields.FieldName), "UnicodeCompression", cFields.UnicodeCompresion, DataTypeEnum.dbBoolean)
+        If tdef.Fields(cFields.FieldName).Type = DataTypeEnum.dbText Then SetProperty(tdef.Fields(cFields.FieldName), "UnicodeCompression", cFields.UnicodeCompression, DataTypeEnum.dbBoolean)
 
     End Function
 
@@ -374,14 +372,13 @@ L0:
         Dim bFound As Boolean
         Dim CountDest As Integer
         Dim CountTables As Integer
-        Dim ZENMEFEN As New frmProgressbar
-        ZENMEFEN = New frmProgressbar
+        Dim frmProgress As New frmProgressbar
         CountDest = DBZiel.TableDefs.Count
         CountTables = collTables.iCount()
-        ZENMEFEN.PRGBar.Maximum = CountTables
-        ZENMEFEN.Visible = True
+        frmProgress.PRGBar.Maximum = CountTables
+        frmProgress.Visible = True
         For z = 0 To CountTables - 1
-            ZENMEFEN.PRGBar.Value = z
+            frmProgress.PRGBar.Value = z
             bFound = False
             For T1 = 0 To CountDest - 1    ' Tabellen untersuchen, Feldeigenschaften und Indexeigenschaften vergleichen
                 tdef = DBZiel.TableDefs(T1)
@@ -410,7 +407,7 @@ L0:
         ' Relations are created only after every template table exists in the target, because each
         ' relation names two tables.
         CreateRelations()
-        ZENMEFEN.Close()
+        frmProgress.Close()
         ' DBZiel is closed and cleared here. Running this again needs OpenZielDatenbank first.
         DBZiel.Close()
         DBZiel = Nothing
@@ -428,7 +425,7 @@ L0:
         '****************************************************************
         Dim i As Integer
         Dim iCount As Integer
-        Dim rdef As Object
+        Dim collRelFields As Object
         Dim rFld As clsRelationFieldProperty
         Dim relObj As Relation
         Dim fld As Field
@@ -445,13 +442,13 @@ L0:
             Err.Clear()
             ' Relations are taken in the order they were read.
             cRelation = collRelations.ClassRelations.Values.ElementAt(i - 1)
-            rdef = cRelation.RelationFieldObject
+            collRelFields = cRelation.RelationFieldObject
             ' The target relation gets the template's name with the prefix "T_". Table, foreign
             ' table and attributes come straight from the template.
             relObj = DBZiel.CreateRelation("T_" & cRelation.Name, cRelation.Table, cRelation.ForeignTable, cRelation.Attributes)
 
             bErr = False
-            Fields = rdef.ClassFields
+            Fields = collRelFields.ClassFields
             For Each rFld In Fields.Values
 
             fld = relObj.CreateField(rFld.FieldName)
@@ -482,10 +479,10 @@ L0:
         Dim C1 As Object
         For Each fld1 In tdef.Fields
             C1 = collTables.ClassTables(X).collFields.ClassFields
-            For index0 As Object = 0 To C1.Count - 1
-                If fld1.Name = C1.Item(index0).FieldName Then
-                    If C1.Item(index0).Description <> "" Then
-                        fld1.Properties.Item("Description").Value = C1.Item(index0).Description
+            For iFld As Object = 0 To C1.Count - 1
+                If fld1.Name = C1.Item(iFld).FieldName Then
+                    If C1.Item(iFld).Description <> "" Then
+                        fld1.Properties.Item("Description").Value = C1.Item(iFld).Description
                     End If
                     ' Stops scanning at the first template field with the same name.
                     GoTo weiter1
@@ -504,7 +501,7 @@ weiter1:
         Dim Fld1 As Long
         Dim bFound As Boolean
         Dim idx As Index
-        Dim Index2 As Microsoft.Office.Interop.Access.Dao.Index
+        Dim idxNeu As Microsoft.Office.Interop.Access.Dao.Index
         collIndex = collTables.ClassTables.Item(T).IndexItem
         ' The module-level collIndex is replaced by this table's index list, and cIndex by each
         ' entry.
@@ -524,14 +521,14 @@ weiter1:
             ' Indexes are matched by name only. An existing index with the same name is left as it
             ' is, even if its fields or flags differ.
             If bFound = False Then
-                Index2 = INFOTable.CreateIndex
-                With Index2
-                    Index2.Name = cIndex.IndexName
-                    Index2.Unique = cIndex.Unique
-                    Index2.Primary = cIndex.Primary
-                    Index2.IgnoreNulls = cIndex.IgnoreNulls
-                    Index2.Fields = cIndex.Fields
-                    INFOTable.Indexes.Append(Index2)
+                idxNeu = INFOTable.CreateIndex
+                With idxNeu
+                    idxNeu.Name = cIndex.IndexName
+                    idxNeu.Unique = cIndex.Unique
+                    idxNeu.Primary = cIndex.Primary
+                    idxNeu.IgnoreNulls = cIndex.IgnoreNulls
+                    idxNeu.Fields = cIndex.Fields
+                    INFOTable.Indexes.Append(idxNeu)
                 End With
             End If
         Next Fld1
@@ -555,13 +552,13 @@ weiter1:
         Dim idx As Index
         Dim Class_Field As Integer
         Dim bErr As Boolean
-        Dim [myClass] As clsTablePropertys
-        [myClass] = collTables.ClassTables.Item(T)
+        Dim cTable As clsTablePropertys
+        cTable = collTables.ClassTables.Item(T)
 
         ' The new table is appended to DBZiel only after all its fields and indexes have been
         ' defined on it.
-        tdef = DBZiel.CreateTableDef([myClass].Tablename)
-        With [myClass]
+        tdef = DBZiel.CreateTableDef(cTable.Tablename)
+        With cTable
 
             For Class_Field = 0 To .collFields.ClassFields.Count - 1
 
@@ -610,7 +607,7 @@ weiter1:
             strFieldName = fld.Name
             strFieldName = AddSpacesToName(strFieldName)
             ' Only empty descriptions are replaced, so existing text in the target is kept.
-            If fld.Properties("Description").Value = CStr("") Then fld.Properties("Description").Value = strFieldName
+            If fld.Properties("Description").Value = "" Then fld.Properties("Description").Value = strFieldName
 
             If Err.Number = 0 Then GoTo SetTableColumnDescriptions_Continue
 
@@ -675,16 +672,15 @@ SetTableColumnDescriptions_Continue:
 
     Public Sub CopyReports()
 
-        Dim SourcePfad As String
-        Dim DestPfad As String
+        Dim ZielPfad As String
+        Dim VorlagenPfad As String
         Dim AppSource As Microsoft.Office.Interop.Access.Application
         Dim AppDest As Microsoft.Office.Interop.Access.Application
         Dim ReportName As String
-        Dim ZENMEFEN As New frmProgressbar
-        ZENMEFEN = New frmProgressbar
+        Dim frmProgress As New frmProgressbar
 
-        SourcePfad = MainCLS.GetDBPfad ' Pfad in dem die Datenbank gespeichert wurde
-        DestPfad = Application.StartupPath & "\db\Fahrzeuge.accdb"
+        ZielPfad = MainCLS.GetDBPfad ' Pfad in dem die Datenbank gespeichert wurde
+        VorlagenPfad = Application.StartupPath & "\db\Fahrzeuge.accdb"
         ' Conn and OLEDBConn are closed before Access opens the files. They are reopened at the
         ' end of this method, and only if no step before that throws.
         Conn.Close()
@@ -693,16 +689,16 @@ SetTableColumnDescriptions_Continue:
         AppDest = New Microsoft.Office.Interop.Access.Application
         ' AppSource opens the copy under the startup folder's db directory, and AppDest opens the
         ' database at MainCLS.GetDBPfad. Reports are deleted from AppDest and then exported from
-        ' AppSource into SourcePfad.
-        AppSource.OpenCurrentDatabase(DestPfad, False)
-        AppDest.OpenCurrentDatabase(SourcePfad, False)
+        ' AppSource into ZielPfad.
+        AppSource.OpenCurrentDatabase(VorlagenPfad, False)
+        AppDest.OpenCurrentDatabase(ZielPfad, False)
         ' The bar is first sized to the number of reports being deleted, then resized for the
         ' export.
-        ZENMEFEN.PRGBar.Maximum = AppDest.CurrentProject.AllReports.Count
+        frmProgress.PRGBar.Maximum = AppDest.CurrentProject.AllReports.Count
         'Löschen der vorhandenen Rerports in der Datenbank, die kopiert werden sollen
 
         For Index As Integer = 0 To AppDest.CurrentProject.AllReports.Count - 1
-            ZENMEFEN.PRGBar.Value = Index
+            frmProgress.PRGBar.Value = Index
             Application.DoEvents()
             ' Deleting a report shifts the rest of AllReports down, so item 0 is always the next
             ' one to delete. The loop runs as many times as there were reports when it started.
@@ -710,28 +706,27 @@ SetTableColumnDescriptions_Continue:
             AppDest.DoCmd.DeleteObject(Microsoft.Office.Interop.Access.AcObjectType.acReport, ReportName)
 
         Next Index
-        ZENMEFEN.PRGBar.Maximum = AppSource.CurrentProject.AllReports.Count
+        frmProgress.PRGBar.Maximum = AppSource.CurrentProject.AllReports.Count
 
-        ZENMEFEN.Visible = True
+        frmProgress.Visible = True
         Application.DoEvents()
         With AppDest
-            ' The database at SourcePfad is closed here, before the exports below write into that
+            ' The database at ZielPfad is closed here, before the exports below write into that
             ' same file.
             .Application.CloseCurrentDatabase()
             AppDest = Nothing
 
             For Index As Integer = 0 To AppSource.CurrentProject.AllReports.Count - 1
-                ZENMEFEN.PRGBar.Value = Index
+                frmProgress.PRGBar.Value = Index
                 Application.DoEvents()
                 ReportName = AppSource.CurrentProject.AllReports(Index).Name
-                Dim over As String = AppSource.CurrentProject.AllReports(Index).Name
-                AppSource.DoCmd.TransferDatabase(Microsoft.Office.Interop.Access.AcDataTransferType.acExport, "Microsoft Access", SourcePfad, Microsoft.Office.Interop.Access.AcObjectType.acReport, ReportName, over, True)
+                AppSource.DoCmd.TransferDatabase(Microsoft.Office.Interop.Access.AcDataTransferType.acExport, "Microsoft Access", ZielPfad, Microsoft.Office.Interop.Access.AcObjectType.acReport, ReportName, ReportName, True)
                 Application.DoEvents()
             Next
             AppSource.Application.CloseCurrentDatabase()
             AppSource = Nothing
-            ZENMEFEN.Close()
-            ZENMEFEN = Nothing
+            frmProgress.Close()
+            frmProgress = Nothing
             MainCLS.OpenConnection()
             MainCLS.OpenOLEDBConnection()
         End With

@@ -199,8 +199,6 @@ Module modMain
             (New Bitmap(m_Bitmap, _outputwidth, _outputheight))
 
             'This will save the new resized image ie m_Outputimage bitmap object to the mentioned path. The Directory specified should be accessible
-            Dim s As String = NewPath
-
             'Make sure to put file name along with the extension after the directory name.
             m_outputimage.Save(NewPath, System.Drawing.Imaging.ImageFormat.Jpeg)
 
@@ -291,8 +289,6 @@ Module modMain
 
     Public Sub TermineAdd(Startdatum As Date, Startzeit As Date, Text As String, CalenderID As Long, lvTermine As ListView, lvDashboardTermine As ListView)
         Dim SQLString As String, MyTerminRec As New ADODB.Recordset
-
-        MyTerminRec = New ADODB.Recordset
 
         ' Finds the appointment linked to the calendar item by CalenderID. If none exists, a new one
         ' is inserted as 'Privater Termin', not done.

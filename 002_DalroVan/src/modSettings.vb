@@ -60,17 +60,17 @@ Module modSettings
 
   End Sub
   Public Sub ReadAllLabelText()
-    Dim MyRS As New ADODB.Recordset
+    Dim MyRS As ADODB.Recordset
     Dim strSQL As String
 
-    If Conn.State = 0 Then
+    If Conn.State = ConnectionState.Closed Then
       MainCLS.OpenConnection()
       MainCLS.OpenOLEDBConnection()
     End If
 
     ' If the connection is still closed after trying to open it, the lookup stays unfilled and
     ' no error is raised.
-    If Conn.State = 0 Then Exit Sub
+    If Conn.State = ConnectionState.Closed Then Exit Sub
 
 
     strSQL = "Select * from Sprachen"

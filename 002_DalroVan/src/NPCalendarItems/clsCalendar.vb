@@ -10,7 +10,7 @@ Public Class clsCalendar
     End Sub
 
     Public Function FindItem(ByVal ID As Double) As clsCalItems
-        Dim cThisItem As New clsCalItems
+        Dim cThisItem As clsCalItems = Nothing
 
         If dictCal.Count = 0 Then FindItem = Nothing
 
