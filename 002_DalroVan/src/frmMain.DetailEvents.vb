@@ -265,7 +265,6 @@ Partial Public Class frmMain
         Dim dblFileSize As Double
         Const cUnknown As String = "Unbekannt.jpg"
 
-        rs = New ADODB.Recordset
         ' The list is cleared before the count check, so with no vehicle selected it stays empty.
         lvDokumente.Clear()
 
@@ -344,9 +343,8 @@ Partial Public Class frmMain
         Dim strFileName As String
         Dim strSQL As String
         Dim strPfad As String
-        Dim rs As New ADODB.Recordset
         Dim strName As String
-        Dim strVergleich As Object
+        Dim strTeile As Object
         Dim fs As New Scripting.FileSystemObject
 
         ' A fresh ImageList is created because LoadDokumente adds one image per row and never
@@ -364,8 +362,8 @@ Partial Public Class frmMain
 
             ' The name is the last "\" or "/" segment and the path is everything before it. For
             ' example, "C:\Docs\Bericht.pdf" gives "Bericht.pdf" and "C:\Docs".
-            strVergleich = strFileName.Split("\"c, "/"c)
-            strName = strVergleich(UBound(strVergleich))
+            strTeile = strFileName.Split("\"c, "/"c)
+            strName = strTeile(UBound(strTeile))
             strPfad = strFileName.Substring(0, strFileName.LastIndexOfAny({"\"c, "/"c}))
 
             ' LoadDokumente takes the text after the last dot as the extension, so a name without

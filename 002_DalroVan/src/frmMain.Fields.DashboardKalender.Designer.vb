@@ -48,14 +48,14 @@ Partial Class frmMain
     Friend WithEvents MusterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DiagonalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VertikalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HorizonalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HorizontalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents hatchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents noneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ZeitskalaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnu1Hour As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnu30Min As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFifthenMinutes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu15Min As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnu10Min As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnu6Min As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnu5Min As System.Windows.Forms.ToolStripMenuItem

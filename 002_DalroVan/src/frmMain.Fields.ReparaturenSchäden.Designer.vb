@@ -2,7 +2,7 @@ Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents cReifenDimVorneRechts As System.Windows.Forms.ColumnHeader
-    Friend WithEvents cRefienDimHintenLinks As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cReifenDimHintenLinks As System.Windows.Forms.ColumnHeader
     Friend WithEvents cReifenDimHintenRechts As System.Windows.Forms.ColumnHeader
     Friend WithEvents cReifenBemerkungen As System.Windows.Forms.ColumnHeader
     Friend WithEvents cmdDeleteReifen As MyXPButton.MyXPButton

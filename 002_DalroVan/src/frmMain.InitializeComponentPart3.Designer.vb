@@ -888,7 +888,7 @@ Partial Class frmMain
         '
         Me.lvReifen.Activation = System.Windows.Forms.ItemActivation.OneClick
         Me.BallTT.SetBalloonText(Me.lvReifen, Nothing)
-        Me.lvReifen.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.cReifenID, Me.cReifenNr, Me.cReifenEinbauDatum, Me.cReifenAusbauDatum, Me.cReifenHersteller, Me.cReifenBezeichnung, Me.cReifenLieferant, Me.cReifenTyp, Me.cReifenBreite, Me.cReifenHöhe, Me.cReifenZoll, Me.cReifenAlterZustand, Me.cReifenLagerort, Me.cReifenLaufleistung, Me.cReifenKmStandEinbau, Me.cReifenKmStandAusbau, Me.cReifenDimVorneLinks, Me.cReifenDimVorneRechts, Me.cRefienDimHintenLinks, Me.cReifenDimHintenRechts, Me.cReifenBemerkungen})
+        Me.lvReifen.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.cReifenID, Me.cReifenNr, Me.cReifenEinbauDatum, Me.cReifenAusbauDatum, Me.cReifenHersteller, Me.cReifenBezeichnung, Me.cReifenLieferant, Me.cReifenTyp, Me.cReifenBreite, Me.cReifenHöhe, Me.cReifenZoll, Me.cReifenAlterZustand, Me.cReifenLagerort, Me.cReifenLaufleistung, Me.cReifenKmStandEinbau, Me.cReifenKmStandAusbau, Me.cReifenDimVorneLinks, Me.cReifenDimVorneRechts, Me.cReifenDimHintenLinks, Me.cReifenDimHintenRechts, Me.cReifenBemerkungen})
         Me.lvReifen.FullRowSelect = True
         Me.lvReifen.GridLines = True
         Me.lvReifen.HideSelection = False
@@ -985,9 +985,9 @@ Partial Class frmMain
         '
         Me.cReifenDimVorneRechts.Text = "Vorne rechts"
         '
-        'cRefienDimHintenLinks
+        'cReifenDimHintenLinks
         '
-        Me.cRefienDimHintenLinks.Text = "Hinten links"
+        Me.cReifenDimHintenLinks.Text = "Hinten links"
         '
         'cReifenDimHintenRechts
         '

@@ -316,7 +316,7 @@ Partial Class frmMain
         otherColorTagToolStripMenuItem.Text = "Weitere Markierungsfarben..."
         ToolStripSeparator1.Name = "ToolStripSeparator1"
         ToolStripSeparator1.Size = New System.Drawing.Size(223, 6)
-        MusterToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DiagonalToolStripMenuItem, Me.VertikalToolStripMenuItem, Me.HorizonalToolStripMenuItem, Me.hatchToolStripMenuItem, Me.ToolStripSeparator2, Me.noneToolStripMenuItem})
+        MusterToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DiagonalToolStripMenuItem, Me.VertikalToolStripMenuItem, Me.HorizontalToolStripMenuItem, Me.hatchToolStripMenuItem, Me.ToolStripSeparator2, Me.noneToolStripMenuItem})
         MusterToolStripMenuItem.Name = "MusterToolStripMenuItem"
         MusterToolStripMenuItem.Size = New System.Drawing.Size(226, 22)
         MusterToolStripMenuItem.Text = "Muster"
@@ -326,9 +326,9 @@ Partial Class frmMain
         VertikalToolStripMenuItem.Name = "VertikalToolStripMenuItem"
         VertikalToolStripMenuItem.Size = New System.Drawing.Size(125, 22)
         VertikalToolStripMenuItem.Text = "Vertikal"
-        HorizonalToolStripMenuItem.Name = "HorizonalToolStripMenuItem"
-        HorizonalToolStripMenuItem.Size = New System.Drawing.Size(125, 22)
-        HorizonalToolStripMenuItem.Text = "Horizonal"
+        HorizontalToolStripMenuItem.Name = "HorizontalToolStripMenuItem"
+        HorizontalToolStripMenuItem.Size = New System.Drawing.Size(125, 22)
+        HorizontalToolStripMenuItem.Text = "Horizonal"
         hatchToolStripMenuItem.Name = "hatchToolStripMenuItem"
         hatchToolStripMenuItem.Size = New System.Drawing.Size(125, 22)
         hatchToolStripMenuItem.Text = "Gekreuzt"
@@ -337,7 +337,7 @@ Partial Class frmMain
         noneToolStripMenuItem.Name = "noneToolStripMenuItem"
         noneToolStripMenuItem.Size = New System.Drawing.Size(125, 22)
         noneToolStripMenuItem.Text = "Keine"
-        ZeitskalaToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnu1Hour, Me.mnu30Min, Me.mnuFifthenMinutes, Me.mnu10Min, Me.mnu6Min, Me.mnu5Min})
+        ZeitskalaToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnu1Hour, Me.mnu30Min, Me.mnu15Min, Me.mnu10Min, Me.mnu6Min, Me.mnu5Min})
         ZeitskalaToolStripMenuItem.Name = "ZeitskalaToolStripMenuItem"
         ZeitskalaToolStripMenuItem.Size = New System.Drawing.Size(226, 22)
         ZeitskalaToolStripMenuItem.Text = "Zeitskala"
@@ -347,9 +347,9 @@ Partial Class frmMain
         mnu30Min.Name = "mnu30Min"
         mnu30Min.Size = New System.Drawing.Size(134, 22)
         mnu30Min.Text = "30 Minuten"
-        mnuFifthenMinutes.Name = "mnuFifthenMinutes"
-        mnuFifthenMinutes.Size = New System.Drawing.Size(134, 22)
-        mnuFifthenMinutes.Text = "15 Minuten"
+        mnu15Min.Name = "mnu15Min"
+        mnu15Min.Size = New System.Drawing.Size(134, 22)
+        mnu15Min.Text = "15 Minuten"
         mnu10Min.Name = "mnu10Min"
         mnu10Min.Size = New System.Drawing.Size(134, 22)
         mnu10Min.Text = "10 Minuten"

@@ -66,7 +66,7 @@ Partial Public Class frmMain
         If contextItem Is Nothing Then Exit Sub
 
         CalenderSelected = True
-        CalItemHandler = contextItem.id
+        CalItemID = contextItem.id
         MySelDate = contextItem.StartDate
         KalenderStartVorher = contextItem.StartDate
         DTPKalenderStartDatum.Value = contextItem.StartDate
@@ -139,8 +139,8 @@ Partial Public Class frmMain
         If contextItem.StartDate = KalenderStartVorher Then Exit Sub
 
         If contextItem.id = 0 Then contextItem.id = NeueKalenderID()
-        CalItemHandler = contextItem.id
-        TermineAdd(contextItem.StartDate, contextItem.StartDate, contextItem.Text, CalItemHandler, lvTermine, lvDashboardTermine)
+        CalItemID = contextItem.id
+        TermineAdd(contextItem.StartDate, contextItem.StartDate, contextItem.Text, CalItemID, lvTermine, lvDashboardTermine)
         KalenderStartVorher = contextItem.StartDate
     End Sub
 
@@ -190,7 +190,7 @@ Partial Public Class frmMain
         SetKalenderMuster(HatchStyle.Vertical, Color.Gray)
     End Sub
 
-    Private Sub HorizonalToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HorizonalToolStripMenuItem.Click
+    Private Sub HorizontalToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HorizontalToolStripMenuItem.Click
         SetKalenderMuster(HatchStyle.Horizontal, Color.Gray)
     End Sub
 
@@ -221,7 +221,7 @@ Partial Public Class frmMain
         Calendar.TimeScale = 10
     End Sub
 
-    Private Sub mnuFifthenMinutes_Click(sender As Object, e As EventArgs) Handles mnuFifthenMinutes.Click
+    Private Sub mnu15Min_Click(sender As Object, e As EventArgs) Handles mnu15Min.Click
         Calendar.TimeScale = 15
     End Sub
 

@@ -156,13 +156,10 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub lvKontakte_DoubleClick(sender As Object, e As EventArgs) Handles lvKontakte.DoubleClick
-        Dim KontaktID As Long
-
         With frmKontakt
             ' The contact ID is held in the item's Tag. The handler needs at least one selected
             ' item.
-            KontaktID = CLng(lvKontakte.SelectedItems(0).Tag)
-            .OpenKontaktID = KontaktID
+            .OpenKontaktID = CLng(lvKontakte.SelectedItems(0).Tag)
             .NewFlag = False
             .ShowDialog()
         End With
@@ -225,12 +222,12 @@ Partial Public Class frmMain
         MainCLS.ShowSchadenDetails()
     End Sub
     Private Sub lvTermine_DoubleClick(sender As Object, e As EventArgs) Handles lvTermine.DoubleClick
-        Dim rsTermine As New ADODB.Recordset
+        Dim rsTermine As ADODB.Recordset
         Dim Sql As String
         Dim Datum As Date
-        Dim Datum2 As Date
-        Dim Datum5 As Date
-        Dim datum4 As Date
+        Dim StartAlt As Date
+        Dim EndeAlt As Date
+        Dim DatumEnde As Date
         Dim Diff As Long
         Dim Bez As String = ""
         Dim AppFound As Boolean
@@ -261,7 +258,7 @@ Partial Public Class frmMain
                         Datum = rsTermine.Fields("Datum").Value & " " & rsTermine.Fields("Zeit").Value
                         ' The default end is 30 minutes after the start. For example, a start of
                         ' 10:00 ends at 10:30.
-                        datum4 = DateAdd("n", 30, Datum)
+                        DatumEnde = DateAdd("n", 30, Datum)
                         Bez = rsTermine.Fields("Terminart").Value & " " & rsTermine.Fields("Ort").Value
                     End If
                     rsTermine.Close()
@@ -274,9 +271,9 @@ Partial Public Class frmMain
                     ' runs 14:00 to 15:15.
                     For Each Appointment As CalendarItem In _items
                         If Appointment.ExtID = TerminID Then
-                            Datum2 = Appointment.StartDate
-                            Datum5 = Appointment.EndDate
-                            Diff = DateDiff(DateInterval.Minute, Datum2, Datum5)
+                            StartAlt = Appointment.StartDate
+                            EndeAlt = Appointment.EndDate
+                            Diff = DateDiff(DateInterval.Minute, StartAlt, EndeAlt)
                             Appointment.StartDate = Datum
                             Appointment.EndDate = DateAdd(DateInterval.Minute, Diff, Datum)
                             Appointment.Text = Bez
@@ -298,7 +295,7 @@ Partial Public Class frmMain
                         If Diff <> 0 Then
                             ci.EndDate = DateAdd(DateInterval.Minute, Diff, Datum)
                         Else
-                            ci.EndDate = datum4
+                            ci.EndDate = DatumEnde
                         End If
 
                         ci.Text = Bez
@@ -316,11 +313,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub lvÜbrigeKosten_DoubleClick(sender As Object, e As EventArgs) Handles lvÜbrigeKosten.DoubleClick
-        Dim ÜbrigeKostenID As Long
-
         With frmÜbrigeKostenDetails
-            ÜbrigeKostenID = CLng(Split(lvÜbrigeKosten.SelectedItems(0).Tag, ";")(0))
-            .ÜbrigeKostenID = ÜbrigeKostenID
+            .ÜbrigeKostenID = CLng(Split(lvÜbrigeKosten.SelectedItems(0).Tag, ";")(0))
             .FahrzeugID = CType(BS.Current, DataRowView)!ID
             .Kennzeichen = CType(BS.Current, DataRowView)!Kennzeichen
             ' bUpdate True opens the existing record. The add handlers pass False to create a new
@@ -331,7 +325,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdAddTermin_Click(sender As Object, e As EventArgs) Handles cmdAddTermin.Click
-        Dim AddDate As Microsoft.VisualBasic.MsgBoxResult
+        Dim Antwort As Microsoft.VisualBasic.MsgBoxResult
 
         With frmTermine
             .FahrzeugID = CType(BS.Current, DataRowView)!ID
@@ -341,10 +335,10 @@ Partial Public Class frmMain
 
             ' The calendar question comes after the dialog closes. AdAppointToKalender runs only
             ' on Yes.
-            AddDate = MsgBox(MyNSLabels.GetItem(521, cSettings.SprachID), MsgBoxStyle.YesNo Or MsgBoxStyle.Question,
+            Antwort = MsgBox(MyNSLabels.GetItem(521, cSettings.SprachID), MsgBoxStyle.YesNo Or MsgBoxStyle.Question,
                                          MyNSLabels.GetItem(522, cSettings.SprachID))
 
-            If AddDate = MsgBoxResult.Yes Then
+            If Antwort = MsgBoxResult.Yes Then
                 AdAppointToKalender()
             End If
 
@@ -443,14 +437,14 @@ Partial Public Class frmMain
     Private Sub cmdDeleteTermin_Click(sender As Object, e As EventArgs) Handles cmdDeleteTermin.Click
         Dim Antwort As MsgBoxResult
         Dim Sql As String
-        Dim Datum3 As String
+        Dim TerminDatum As String
 
         If lvTermine.SelectedItems.Count = 0 Then Exit Sub
-        Datum3 = lvTermine.SelectedItems(0).SubItems(3).Text
+        TerminDatum = lvTermine.SelectedItems(0).SubItems(3).Text
         ' TerminID is this form's field. Both the database delete and the calendar removal use it.
         TerminID = lvTermine.SelectedItems(0).Text
         If lvTermine.SelectedItems.Count > 0 Then
-            Antwort = MsgBox(MyNSLabels.GetItem(201, cSettings.SprachID) & " " & Datum3 & MyNSLabels.GetItem(196, cSettings.SprachID),
+            Antwort = MsgBox(MyNSLabels.GetItem(201, cSettings.SprachID) & " " & TerminDatum & MyNSLabels.GetItem(196, cSettings.SprachID),
                         vbQuestion + vbYesNo, MyNSLabels.GetItem(202, cSettings.SprachID))
             If Antwort = vbYes Then
                 ' The database row is removed and the list reloaded before the calendar is asked
@@ -480,10 +474,10 @@ Partial Public Class frmMain
     Private Sub cmdDeleteÜbrigeKosten_Click(sender As Object, e As EventArgs) Handles cmdDeleteÜbrigeKosten.Click
         Dim Antwort As MsgBoxResult
         Dim Sql As String
-        Dim Präfix As String
+        Dim KostenText As String
         If lvÜbrigeKosten.SelectedItems.Count > 0 Then
-            Präfix = lvÜbrigeKosten.SelectedItems(0).SubItems(1).Text & " " & lvÜbrigeKosten.SelectedItems(0).SubItems(3).Text
-            Antwort = MsgBox(MyNSLabels.GetItem(203, cSettings.SprachID) & " " & Präfix & MyNSLabels.GetItem(196, cSettings.SprachID),
+            KostenText = lvÜbrigeKosten.SelectedItems(0).SubItems(1).Text & " " & lvÜbrigeKosten.SelectedItems(0).SubItems(3).Text
+            Antwort = MsgBox(MyNSLabels.GetItem(203, cSettings.SprachID) & " " & KostenText & MyNSLabels.GetItem(196, cSettings.SprachID),
                         vbQuestion + vbYesNo, MyNSLabels.GetItem(204, cSettings.SprachID))
             If Antwort = vbYes Then
                 ' The row is identified by the item's first column. The prompt shows the second
@@ -499,13 +493,13 @@ Partial Public Class frmMain
     Private Sub cmdDeleteFahrtenbuchItem_Click(sender As Object, e As EventArgs) Handles cmdDeleteFahrtenbuchItem.Click
         Dim Antwort As MsgBoxResult
         Dim Sql As String
-        Dim FBID As Integer
+        Dim FBNr As Integer
         Dim FBText As String
 
         ' The prompt shows the number in the second column. The row deleted is the one whose ID is
         ' in the first column.
-        FBID = CInt(LVFahrtenbuch.SelectedItems(0).SubItems(1).Text)
-        FBText = MyNSLabels.GetItem(205, cSettings.SprachID) & " " & CStr(FBID) & MyNSLabels.GetItem(196, cSettings.SprachID)
+        FBNr = CInt(LVFahrtenbuch.SelectedItems(0).SubItems(1).Text)
+        FBText = MyNSLabels.GetItem(205, cSettings.SprachID) & " " & CStr(FBNr) & MyNSLabels.GetItem(196, cSettings.SprachID)
 
         Antwort = MsgBox(FBText, vbQuestion + vbYesNo, MyNSLabels.GetItem(206, cSettings.SprachID))
         If Antwort = vbYes Then
@@ -519,12 +513,12 @@ Partial Public Class frmMain
     Private Sub cmdDeleteTankItem_Click(sender As Object, e As EventArgs) Handles cmdDeleteTankItem.Click
         Dim Antwort As MsgBoxResult
         Dim Sql As String
-        Dim TankID As Integer
+        Dim TankNr As Integer
         Dim TankText As String
 
         ' The prompt number comes from the second column. The ID deleted comes from the first.
-        TankID = CInt(lvTankdaten.SelectedItems(0).SubItems(1).Text)
-        TankText = MyNSLabels.GetItem(209, cSettings.SprachID) & " " & CStr(TankID) & MyNSLabels.GetItem(196, cSettings.SprachID)
+        TankNr = CInt(lvTankdaten.SelectedItems(0).SubItems(1).Text)
+        TankText = MyNSLabels.GetItem(209, cSettings.SprachID) & " " & CStr(TankNr) & MyNSLabels.GetItem(196, cSettings.SprachID)
 
         Antwort = MsgBox(TankText, vbQuestion + vbYesNo, MyNSLabels.GetItem(210, cSettings.SprachID))
         If Antwort = vbYes Then

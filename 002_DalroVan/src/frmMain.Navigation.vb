@@ -8,22 +8,20 @@ Partial Public Class frmMain
     ''' vehicle order.
     ''' </summary>
     Public Sub LoadAllLogo()
-        Dim rstHersteller As New ADODB.Recordset
+        Dim rstHersteller As ADODB.Recordset
         Dim rs As New ADODB.Recordset
-        rs = New ADODB.Recordset
         Dim strHerstellerLogo As String
         Dim strSQL As String
 
         strSQL = "Select Hersteller, Baureihe, Kennzeichen From Fahrzeuge"
-        ' Cursor type 3 and lock type 3 are the ADO static cursor and optimistic locking.
-        rs.Open(strSQL, Conn, 3, 3)
+        rs.Open(strSQL, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
         Do While Not rs.EOF
             rstHersteller = New ADODB.Recordset
             ' Appending "" turns a Null manufacturer into an empty string, and doubled quotes keep
             ' a name such as O'Neil inside the SQL literal.
             strSQL = "Select * From Hersteller Where Hersteller = '" & Replace(rs.Fields("Hersteller").Value & "", "'", "''") & "'"
-            rstHersteller.Open(strSQL, Conn, 3, 3)
+            rstHersteller.Open(strSQL, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If Not rstHersteller.EOF Then
                 strHerstellerLogo = rstHersteller.Fields("Logo").Value

@@ -297,7 +297,7 @@ Partial Public Class frmMain
     '------------------------------------------------------------------------------------------
     Public Sub LoadAndResize()
 
-        Dim objFSO As New Scripting.FileSystemObject
+        Dim objFSO As Scripting.FileSystemObject
         MainCLS = New clsMain
         circle = New clsDraw
 
@@ -551,7 +551,6 @@ Partial Public Class frmMain
         End Set
     End Property
 
-    ' Fields
     Private dt As New DataTable
     Private m_DataSet As New DataSet
 

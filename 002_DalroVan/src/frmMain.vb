@@ -36,7 +36,7 @@ Partial Public Class frmMain
     ''' Long is 64-bit, like _TerminID below. The field is Public, so any code holding a frmMain
     ''' reference can read or overwrite it.
     ''' </summary>
-    Public CalItemHandler As Long
+    Public CalItemID As Long
 
 #Region "Global Vars"
     ''' <summary>
