@@ -1,7 +1,7 @@
 Public Class frmAnlassliste
-    Private Sub cmdAddKm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddAnlass.Click
+    Private Sub cmdAddAnlass_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddAnlass.Click
         Dim strSQL As String
-        Dim rs As New ADODB.Recordset
+        Dim rs As ADODB.Recordset
         Dim itm As ListViewItem
         Dim AnlassID As Long
         Dim Anlass As String

@@ -36,7 +36,7 @@ Partial Class frmErinnerung
         Me.lblErneutErinnern = New System.Windows.Forms.Label
         Me.numUpDown = New System.Windows.Forms.NumericUpDown
         Me.lblMinuten = New System.Windows.Forms.Label
-        Me.cmdErnuetErinnern = New MyXPButton.MyXPButton
+        Me.cmdErneutErinnern = New MyXPButton.MyXPButton
         Me.T2 = New System.Windows.Forms.Timer(Me.components)
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numUpDown, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -148,17 +148,17 @@ Partial Class frmErinnerung
         Me.lblMinuten.TabIndex = 72
         Me.lblMinuten.Text = "Minuten"
         '
-        'cmdErnuetErinnern
+        'cmdErneutErinnern
         '
-        Me.cmdErnuetErinnern.AdjustImageLocation = New System.Drawing.Point(0, 0)
-        Me.cmdErnuetErinnern.BtnShape = MyXPButton.emunType.BtnShape.Normal
-        Me.cmdErnuetErinnern.BtnStyle = MyXPButton.emunType.XPStyle.XP
-        Me.cmdErnuetErinnern.Location = New System.Drawing.Point(393, 263)
-        Me.cmdErnuetErinnern.Name = "cmdErnuetErinnern"
-        Me.cmdErnuetErinnern.Size = New System.Drawing.Size(104, 24)
-        Me.cmdErnuetErinnern.TabIndex = 73
-        Me.cmdErnuetErinnern.Text = "Erneut erinnern"
-        Me.cmdErnuetErinnern.UseVisualStyleBackColor = True
+        Me.cmdErneutErinnern.AdjustImageLocation = New System.Drawing.Point(0, 0)
+        Me.cmdErneutErinnern.BtnShape = MyXPButton.emunType.BtnShape.Normal
+        Me.cmdErneutErinnern.BtnStyle = MyXPButton.emunType.XPStyle.XP
+        Me.cmdErneutErinnern.Location = New System.Drawing.Point(393, 263)
+        Me.cmdErneutErinnern.Name = "cmdErneutErinnern"
+        Me.cmdErneutErinnern.Size = New System.Drawing.Size(104, 24)
+        Me.cmdErneutErinnern.TabIndex = 73
+        Me.cmdErneutErinnern.Text = "Erneut erinnern"
+        Me.cmdErneutErinnern.UseVisualStyleBackColor = True
         '
         'T2
         '
@@ -169,7 +169,7 @@ Partial Class frmErinnerung
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(509, 291)
-        Me.Controls.Add(Me.cmdErnuetErinnern)
+        Me.Controls.Add(Me.cmdErneutErinnern)
         Me.Controls.Add(Me.lblMinuten)
         Me.Controls.Add(Me.numUpDown)
         Me.Controls.Add(Me.lblErneutErinnern)
@@ -203,6 +203,6 @@ Partial Class frmErinnerung
     Friend WithEvents lblErneutErinnern As System.Windows.Forms.Label
     Friend WithEvents numUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents lblMinuten As System.Windows.Forms.Label
-    Friend WithEvents cmdErnuetErinnern As MyXPButton.MyXPButton
+    Friend WithEvents cmdErneutErinnern As MyXPButton.MyXPButton
     Friend WithEvents T2 As System.Windows.Forms.Timer
 End Class

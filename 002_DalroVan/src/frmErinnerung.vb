@@ -91,7 +91,7 @@ Public Class frmErinnerung
 
     End Sub
 
-    Private Sub cmdErnuetErinnern_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdErnuetErinnern.Click
+    Private Sub cmdErneutErinnern_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdErneutErinnern.Click
         Dim Startdatum As DateTime, i As Integer
         Dim ID As Long
         For Each item In _items

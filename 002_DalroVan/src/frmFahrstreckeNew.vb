@@ -20,7 +20,7 @@ Public Class frmFahrstreckeNew
     Private Sub cmdSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSpeichern.Click
         Dim strSQL As String
         Dim MyNeu As Integer
-        Dim MyRS As New Recordset
+        Dim MyRS As Recordset
         Dim frmMyFahrstrecke As frmFahrstrecke
         Dim MyRet As MsgBoxResult
         Dim MyTitel As String
@@ -89,10 +89,10 @@ Public Class frmFahrstreckeNew
         If Not e.KeyChar = vbBack And Not e.KeyChar = "." Then
             blnOK = IsNumeric(e.KeyChar)
             If Not blnOK Then
-                Dim myTitel As String = modMain.MyNSLabels.GetItem(189, modMain.cSettings.SprachID)
-                Dim myMsg As String = modMain.MyNSLabels.GetItem(255, modMain.cSettings.SprachID)
+                Dim myMsg As String = modMain.MyNSLabels.GetItem(189, modMain.cSettings.SprachID)
+                Dim myTitel As String = modMain.MyNSLabels.GetItem(255, modMain.cSettings.SprachID)
 
-                MsgBox(myTitel, MsgBoxStyle.Information, myMsg)
+                MsgBox(myMsg, MsgBoxStyle.Information, myTitel)
                 e.Handled = True
             End If
         End If

@@ -155,7 +155,7 @@ Public Class frmFahrten
     Private Sub ShowFahrtDetails()
 
         Dim MySQL As String
-        Dim MyRSDetails As New ADODB.Recordset
+        Dim MyRSDetails As ADODB.Recordset
 
         MyRSDetails = New ADODB.Recordset
 
@@ -339,7 +339,7 @@ Public Class frmFahrten
         'Neuen Eintrag speichern, oder updaten 27.07.09
         Dim MySQL As String
         Dim MyLaufNummer As Long
-        Dim MyRS As New ADODB.Recordset
+        Dim MyRS As ADODB.Recordset
         Dim frmM As frmMain
 
         If bUpdate = False Then
@@ -403,9 +403,7 @@ Public Class frmFahrten
 
         'Den letzten Kilometerstand einfügen 27.07.09
         Dim MySQL As String
-        Dim MyRSKM As New ADODB.Recordset
-
-        MyRSKM = New ADODB.Recordset
+        Dim MyRSKM As ADODB.Recordset
 
         'TotalKM der jüngsten erfassten Fahrt dieses Fahrzeugs beim Abfahrtsstand einfügen
         MySQL = "Select TotalKM From Fahrtenbuch Where ID = (Select Max(F2.ID) From Fahrtenbuch As F2 Where F2.FahrzeugID = ?)"

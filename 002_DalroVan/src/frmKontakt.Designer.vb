@@ -55,7 +55,7 @@ Partial Class frmKontakt
       Me.cmdOpenOutlookMail = New MyXPButton.MyXPButton()
       Me.txtHomepage = New System.Windows.Forms.TextBox()
       Me.txtMail = New System.Windows.Forms.TextBox()
-      Me.txtZusatz = New System.Windows.Forms.TextBox()
+      Me.txtFreifeld = New System.Windows.Forms.TextBox()
       Me.txtTel2 = New System.Windows.Forms.TextBox()
       Me.txtTel1 = New System.Windows.Forms.TextBox()
       Me.lblWeb = New System.Windows.Forms.Label()
@@ -385,7 +385,7 @@ Partial Class frmKontakt
       Me.TabPage1.Controls.Add(Me.cmdOpenOutlookMail)
       Me.TabPage1.Controls.Add(Me.txtHomepage)
       Me.TabPage1.Controls.Add(Me.txtMail)
-      Me.TabPage1.Controls.Add(Me.txtZusatz)
+      Me.TabPage1.Controls.Add(Me.txtFreifeld)
       Me.TabPage1.Controls.Add(Me.txtTel2)
       Me.TabPage1.Controls.Add(Me.txtTel1)
       Me.TabPage1.Controls.Add(Me.lblWeb)
@@ -448,15 +448,15 @@ Partial Class frmKontakt
       Me.txtMail.Size = New System.Drawing.Size(138, 21)
       Me.txtMail.TabIndex = 15
       '
-      'txtZusatz
+      'txtFreifeld
       '
-      Me.BTT.SetBalloonText(Me.txtZusatz, Nothing)
-      Me.txtZusatz.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-      Me.txtZusatz.Location = New System.Drawing.Point(91, 50)
-      Me.txtZusatz.MaxLength = 100
-      Me.txtZusatz.Name = "txtZusatz"
-      Me.txtZusatz.Size = New System.Drawing.Size(138, 21)
-      Me.txtZusatz.TabIndex = 14
+      Me.BTT.SetBalloonText(Me.txtFreifeld, Nothing)
+      Me.txtFreifeld.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+      Me.txtFreifeld.Location = New System.Drawing.Point(91, 50)
+      Me.txtFreifeld.MaxLength = 100
+      Me.txtFreifeld.Name = "txtFreifeld"
+      Me.txtFreifeld.Size = New System.Drawing.Size(138, 21)
+      Me.txtFreifeld.TabIndex = 14
       '
       'txtTel2
       '
@@ -808,7 +808,7 @@ End Sub
     Friend WithEvents lblTel1 As System.Windows.Forms.Label
     Friend WithEvents txtHomepage As System.Windows.Forms.TextBox
     Friend WithEvents txtMail As System.Windows.Forms.TextBox
-    Friend WithEvents txtZusatz As System.Windows.Forms.TextBox
+    Friend WithEvents txtFreifeld As System.Windows.Forms.TextBox
     Friend WithEvents txtTel2 As System.Windows.Forms.TextBox
     Friend WithEvents txtTel1 As System.Windows.Forms.TextBox
     Friend WithEvents cmdSchliessen As MyXPButton.MyXPButton

@@ -185,7 +185,7 @@ Public Class frmKontakt
       txtBemerkungen.Text = ""
       txtTel1.Text = ""
       txtTel2.Text = ""
-      txtZusatz.Text = ""
+      txtFreifeld.Text = ""
       txtMail.Text = ""
       txtHomepage.Text = ""
       PicPerson.Image = Nothing
@@ -212,7 +212,7 @@ Public Class frmKontakt
         txtBemerkungen.Text = myRS("Bemerkungen").Value.ToString
         txtTel1.Text = myRS("Tel1").Value.ToString
         txtTel2.Text = myRS("Tel2").Value.ToString
-        txtZusatz.Text = myRS("Freifeld").Value.ToString
+        txtFreifeld.Text = myRS("Freifeld").Value.ToString
         txtMail.Text = myRS("Mail").Value.ToString
         txtHomepage.Text = myRS("Homepage").Value.ToString
         ' A NULL in Bild is treated like an empty path, meaning no picture.
@@ -257,7 +257,7 @@ Public Class frmKontakt
         ' below, so nothing is saved.
         mySQL &= ", PLZ = " & If(txtPLZ.Text = "", 0L, CLng(txtPLZ.Text)) & ", Ort = '" & SqlText(txtOrt.Text) & "', Zusatz = '" & SqlText(txtAdresszusatz.Text) & "', Land = '" & SqlText(cmbLand.Text) & "'"
         mySQL &= ", Bemerkungen = '" & SqlText(txtBemerkungen.Text) & "', Tel1 = '" & SqlText(txtTel1.Text) & "', Tel2 = '" & SqlText(txtTel2.Text) & "'"
-        mySQL &= ", Freifeld = '" & SqlText(txtZusatz.Text) & "', Mail = '" & SqlText(txtMail.Text) & "', Homepage = '" & SqlText(txtHomepage.Text) & "' "
+        mySQL &= ", Freifeld = '" & SqlText(txtFreifeld.Text) & "', Mail = '" & SqlText(txtMail.Text) & "', Homepage = '" & SqlText(txtHomepage.Text) & "' "
         mySQL &= ", Aktiv = " & chkAktiv.Checked & " "
         mySQL &= "Where ID = " & OpenKontaktID
         Conn.Execute(mySQL)
@@ -269,7 +269,7 @@ Public Class frmKontakt
         mySQL &= ", Freifeld, Mail, Homepage, Aktiv, Bild, FahrzeugID) Values ('" & SqlText(cmbGruppe.Text) & "', '" & SqlText(txtFirma.Text) & "', '" & SqlText(cmbAnrede.Text) & "' "
         mySQL &= ", '" & SqlText(txtVorname.Text) & "', '" & SqlText(txtNachname.Text) & "', '" & SqlText(txtStrasse.Text) & "', " & If(txtPLZ.Text = "", 0L, CLng(txtPLZ.Text)) & " "
         mySQL &= ", '" & SqlText(txtOrt.Text) & "', '" & SqlText(txtAdresszusatz.Text) & "', '" & SqlText(cmbLand.Text) & "', '" & SqlText(txtBemerkungen.Text) & "' "
-        mySQL &= ", '" & SqlText(txtTel1.Text) & "', '" & SqlText(txtTel2.Text) & "', '" & SqlText(txtZusatz.Text) & "', '" & SqlText(txtMail.Text) & "', '" & SqlText(txtHomepage.Text) & "' "
+        mySQL &= ", '" & SqlText(txtTel1.Text) & "', '" & SqlText(txtTel2.Text) & "', '" & SqlText(txtFreifeld.Text) & "', '" & SqlText(txtMail.Text) & "', '" & SqlText(txtHomepage.Text) & "' "
         ' Aktiv is written as -1 when checked and 0 otherwise.
         mySQL &= ", " & IIf(chkAktiv.Checked = False, 0, -1) & ", '" & SqlText(KontaktBild) & "', " & FahrzeugID & ") "
         Conn.Execute(mySQL)
@@ -298,7 +298,7 @@ Public Class frmKontakt
 
   Private Sub cmdAddDokument_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddDokument.Click
     Dim mySQL As String
-    Dim myRS As New ADODB.Recordset
+    Dim myRS As ADODB.Recordset
     Dim myPath As String
     Dim myArray
     Dim myData As String
@@ -379,7 +379,7 @@ Public Class frmKontakt
 
   Private Sub LoadDokumente()
     Dim mySQL As String
-    Dim myRS As New ADODB.Recordset
+    Dim myRS As ADODB.Recordset
     Dim Datei As String
     Dim Dateityp As String
 
@@ -435,7 +435,7 @@ Public Class frmKontakt
     Dim mySQL As String
     Dim Pfad As String
     Dim Datei As String
-    Dim myRS As New ADODB.Recordset
+    Dim myRS As ADODB.Recordset
 
     If lvKontaktDokumente.SelectedItems.Count = 0 Then Exit Sub
     ' The second part of the Tag is the Dokumente ID. The query also requires the row to belong to
@@ -546,8 +546,8 @@ Public Class frmKontakt
       txtHomepage.Text = ""
     Else
       If myURL <> "" Then
-        Dim myArr As Integer = myURL.Split(".").Count
-        If myArr < 3 Then
+        Dim myAnzahl As Integer = myURL.Split(".").Count
+        If myAnzahl < 3 Then
           Dim myPrompt As String = MyNSLabels.GetItem(290, cSettings.SprachID)
           Dim myTitle As String = MyNSLabels.GetItem(190, cSettings.SprachID)
           MsgBox(myPrompt, MsgBoxStyle.Critical, myTitle)
@@ -561,7 +561,7 @@ Public Class frmKontakt
   End Sub
 
   Private Sub cmdDokumentOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDokumentOpen.Click
-    Dim myRS As New ADODB.Recordset
+    Dim myRS As ADODB.Recordset
     Dim mySQL As String
     Dim myPath As String
     Dim myFile As String

@@ -140,7 +140,7 @@ Public Class frmReifenDetails
         cmdSchliessen.Text = MyNSLabels.GetItem(321, cSettings.SprachID)
     End Sub
 
-    Private Sub dtpDatum_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpEinbauDatum.GotFocus
+    Private Sub dtpEinbauDatum_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpEinbauDatum.GotFocus
         ' A blank picker (Text " ", set in Load) gets today's date and switches to the visible
         ' dd.MM.yyyy format.
         If dtpEinbauDatum.Text = " " Then
@@ -224,7 +224,7 @@ Public Class frmReifenDetails
     ''' keep the state set in Load.
     ''' </summary>
     Private Sub ShowReifenDaten()
-        Dim rs As New ADODB.Recordset
+        Dim rs As ADODB.Recordset
         Dim strSQL As String
 
         strSQL = "Select * from Reifen Where ID = " & ReifenID
@@ -298,7 +298,6 @@ Public Class frmReifenDetails
 
     Private Sub cmdSpeichern_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSpeichern.Click
         Dim strSQL As String
-        Dim rs As New ADODB.Recordset
         Dim fMain As frmMain
 
         Try
@@ -369,13 +368,13 @@ Public Class frmReifenDetails
                 strSQL &= "Zoll = " & SqlNumber(cmbReifenZoll.Text) & ", "
                 strSQL &= "[Alter] = '" & SqlText(cmbZustand.Text) & "', "
                 strSQL &= "Lagerort = '" & SqlText(cmbLagerort.Text) & "', "
-                strSQL &= "" & IfIeldIsNull("Laufleistung = ", txtLaufleistung) & "" & CheckValue(CheckFieldValue(False, "", txtLaufleistung)) & " "
-                strSQL &= "" & IfIeldIsNull("KmStandEinbau = ", txtKmStandEinbau) & "" & CheckValue(CheckFieldValue(False, "", txtKmStandEinbau)) & " "
-                strSQL &= "" & IfIeldIsNull("KmStandAusbau = ", txtKmStandAusbau) & "" & CheckValue(CheckFieldValue(False, "", txtKmStandAusbau)) & " "
-                strSQL &= "" & IfIeldIsNull("DimVL = ", txtVorneLinks) & "" & CheckFieldValue(False, "", txtVorneLinks) & " "
-                strSQL &= "" & IfIeldIsNull("DimVR = ", txtVorneRechts) & "" & CheckFieldValue(False, "", txtVorneRechts) & " "
-                strSQL &= "" & IfIeldIsNull("DimHL = ", txtHintenLinks) & "" & CheckFieldValue(False, "", txtHintenLinks) & " "
-                strSQL &= "" & IfIeldIsNull("DimHR = ", txtHintenRechts) & "" & CheckFieldValue(False, "", txtHintenRechts) & " "
+                strSQL &= "" & IfFieldIsNull("Laufleistung = ", txtLaufleistung) & "" & CheckValue(CheckFieldValue(False, "", txtLaufleistung)) & " "
+                strSQL &= "" & IfFieldIsNull("KmStandEinbau = ", txtKmStandEinbau) & "" & CheckValue(CheckFieldValue(False, "", txtKmStandEinbau)) & " "
+                strSQL &= "" & IfFieldIsNull("KmStandAusbau = ", txtKmStandAusbau) & "" & CheckValue(CheckFieldValue(False, "", txtKmStandAusbau)) & " "
+                strSQL &= "" & IfFieldIsNull("DimVL = ", txtVorneLinks) & "" & CheckFieldValue(False, "", txtVorneLinks) & " "
+                strSQL &= "" & IfFieldIsNull("DimVR = ", txtVorneRechts) & "" & CheckFieldValue(False, "", txtVorneRechts) & " "
+                strSQL &= "" & IfFieldIsNull("DimHL = ", txtHintenLinks) & "" & CheckFieldValue(False, "", txtHintenLinks) & " "
+                strSQL &= "" & IfFieldIsNull("DimHR = ", txtHintenRechts) & "" & CheckFieldValue(False, "", txtHintenRechts) & " "
                 strSQL &= "Bemerkungen = '" & SqlText(txtBemerkungen.RTBText) & "', "
                 strSQL &= "PlainBemerkungen = '" & SqlText(txtBemerkungen.Text) & "', Eingebaut = " & GetCheckboxValue(chkEingebaut) & ", "
                 strSQL &= "Ausgebaut = " & GetCheckboxValue(chkAusgebaut) & " "
@@ -422,9 +421,9 @@ Public Class frmReifenDetails
     ''' Returns the field name only when the box holds text; otherwise the result is Nothing, which
     ''' concatenates as an empty string, so the assignment prefix drops out.
     ''' </summary>
-    Private Function IfIeldIsNull(ByVal Fieldname As String, ByVal Fld As TextBox) As String
+    Private Function IfFieldIsNull(ByVal Fieldname As String, ByVal Fld As TextBox) As String
         If Not Fld.Text = "" Then
-            IfIeldIsNull = Fieldname
+            IfFieldIsNull = Fieldname
         End If
     End Function
 

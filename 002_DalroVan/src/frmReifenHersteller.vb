@@ -15,7 +15,7 @@ Public Class frmReifenHersteller
     Private Sub cmdAddReifenHersteller_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddReifenHersteller.Click
         Dim strNeuerReifenHersteller As String
         Dim strSQL As String
-        Dim rsReifenHersteller As New ADODB.Recordset
+        Dim rsReifenHersteller As ADODB.Recordset
         Dim inpMessage As String = MyNSLabels.GetItem(327, cSettings.SprachID)
         Dim inpTitle As String = MyNSLabels.GetItem(328, cSettings.SprachID)
 

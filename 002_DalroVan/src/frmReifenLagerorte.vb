@@ -48,7 +48,7 @@ Public Class frmReifenLagerorte
         Dim strMsg As String
         Dim strTitle As String
         Dim sSQL As String
-        Dim rs As ADODB.Recordset = New ADODB.Recordset
+        Dim rs As ADODB.Recordset
 
         strMsg = MyNSLabels.GetItem(337, cSettings.SprachID)
         strTitle = MyNSLabels.GetItem(338, cSettings.SprachID)
@@ -69,12 +69,12 @@ Public Class frmReifenLagerorte
             frmReifenDetails.LoadDetailDaten()
         Else
             Dim strMessage As String
-            Dim strMsgTitle As String
-            Dim strMsgOK As String
+            Dim strMessageEnde As String
+            Dim strMsgCaption As String
             strMessage = MyNSLabels.GetItem(339, cSettings.SprachID)
-            strMsgTitle = MyNSLabels.GetItem(340, cSettings.SprachID)
-            strMsgOK = MyNSLabels.GetItem(220, cSettings.SprachID)
-            MsgBox(strMessage & " " & neueLagerort & strMsgTitle, MsgBoxStyle.Information, strMsgOK)
+            strMessageEnde = MyNSLabels.GetItem(340, cSettings.SprachID)
+            strMsgCaption = MyNSLabels.GetItem(220, cSettings.SprachID)
+            MsgBox(strMessage & " " & neueLagerort & strMessageEnde, MsgBoxStyle.Information, strMsgCaption)
         End If
     End Sub
 

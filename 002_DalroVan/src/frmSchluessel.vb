@@ -147,7 +147,7 @@ Public Class frmSchlüssel
     End Sub
 
     Private Sub ShowSchlüsselDetails()
-        Dim rs As New ADODB.Recordset
+        Dim rs As ADODB.Recordset
         Dim strSQL As String
 
         rs = New ADODB.Recordset
@@ -196,7 +196,7 @@ Public Class frmSchlüssel
     ''' </summary>
     Private Sub cmdSpeichern_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSpeichern.Click
         Dim strSQL As String
-        Dim rs As New ADODB.Recordset
+        Dim rs As ADODB.Recordset
         Dim cmd As New ADODB.Command
         cmd.ActiveConnection = Conn
         cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
@@ -351,18 +351,18 @@ Public Class frmSchlüssel
         Dim strVorname As String = LupView("Vorname").ToString()
         Dim strNachname As String = LupView("Nachname").ToString()
 
-        Dim boundg_txt_Firma As Rectangle = e.Bounds
-        boundg_txt_Firma.X = e.Bounds.Width / 8
-        boundg_txt_Firma.Width = boundg_txt_Firma.Width / 4
+        Dim boundg_txt_Vorname As Rectangle = e.Bounds
+        boundg_txt_Vorname.X = e.Bounds.Width / 8
+        boundg_txt_Vorname.Width = boundg_txt_Vorname.Width / 4
         Using objBrush As New SolidBrush(Color.Black)
-            e.Graphics.DrawString(strVorname, e.Font, objBrush, boundg_txt_Firma)
+            e.Graphics.DrawString(strVorname, e.Font, objBrush, boundg_txt_Vorname)
         End Using
 
-        Dim boundg_txt_Standort As Rectangle = e.Bounds
-        boundg_txt_Standort.X = e.Bounds.Width / 3
-        boundg_txt_Standort.Width = boundg_txt_Standort.Width / 4
+        Dim boundg_txt_Nachname As Rectangle = e.Bounds
+        boundg_txt_Nachname.X = e.Bounds.Width / 3
+        boundg_txt_Nachname.Width = boundg_txt_Nachname.Width / 4
         Using objBrush As New SolidBrush(Color.Black)
-            e.Graphics.DrawString(strNachname, e.Font, objBrush, boundg_txt_Standort)
+            e.Graphics.DrawString(strNachname, e.Font, objBrush, boundg_txt_Nachname)
         End Using
     End Sub
 

@@ -78,7 +78,7 @@ Partial Class frmSettings
         Me.panWALC = New System.Windows.Forms.Panel()
         Me.CmdWALC = New fsButton.fsButton()
         Me.cmdStephanstag = New fsButton.fsButton()
-        Me.PanCololorSt = New System.Windows.Forms.Panel()
+        Me.panColorSt = New System.Windows.Forms.Panel()
         Me.cmdWeihnachtenColor = New fsButton.fsButton()
         Me.panColorWN = New System.Windows.Forms.Panel()
         Me.panColorWNA = New System.Windows.Forms.Panel()
@@ -962,7 +962,7 @@ Partial Class frmSettings
         Me.PslPanel1.Controls.Add(Me.panWALC)
         Me.PslPanel1.Controls.Add(Me.CmdWALC)
         Me.PslPanel1.Controls.Add(Me.cmdStephanstag)
-        Me.PslPanel1.Controls.Add(Me.PanCololorSt)
+        Me.PslPanel1.Controls.Add(Me.panColorSt)
         Me.PslPanel1.Controls.Add(Me.cmdWeihnachtenColor)
         Me.PslPanel1.Controls.Add(Me.panColorWN)
         Me.PslPanel1.Controls.Add(Me.panColorWNA)
@@ -1043,13 +1043,13 @@ Partial Class frmSettings
         Me.cmdStephanstag.TabIndex = 5
         Me.cmdStephanstag.Text = "26.12. Color"
         '
-        'PanCololorSt
+        'panColorSt
         '
-        Me.BallTT.SetBalloonText(Me.PanCololorSt, Nothing)
-        Me.PanCololorSt.Location = New System.Drawing.Point(167, 65)
-        Me.PanCololorSt.Name = "PanCololorSt"
-        Me.PanCololorSt.Size = New System.Drawing.Size(24, 19)
-        Me.PanCololorSt.TabIndex = 4
+        Me.BallTT.SetBalloonText(Me.panColorSt, Nothing)
+        Me.panColorSt.Location = New System.Drawing.Point(167, 65)
+        Me.panColorSt.Name = "panColorSt"
+        Me.panColorSt.Size = New System.Drawing.Size(24, 19)
+        Me.panColorSt.TabIndex = 4
         '
         'cmdWeihnachtenColor
         '

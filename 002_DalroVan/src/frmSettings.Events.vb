@@ -14,7 +14,7 @@ Partial Public Class frmSettings
         panWALC.BackColor = FeiertagFarbe("Weinachtsabend-Label", Color.OrangeRed)
         panColorWN.BackColor = FeiertagFarbe("Weinachten", Color.LemonChiffon)
         panWLC.BackColor = FeiertagFarbe("Weinachten-Label", Color.Orange)
-        PanCololorSt.BackColor = FeiertagFarbe("Stephanstag", Color.LightGreen)
+        panColorSt.BackColor = FeiertagFarbe("Stephanstag", Color.LightGreen)
         panSTLC.BackColor = FeiertagFarbe("Stephanstag-Label", Color.Orange)
 
         MainCLS.LoadHersteller(cmbHersteller)
@@ -252,7 +252,7 @@ Partial Public Class frmSettings
         SaveSetting("Cars-Management", "Settings", "Weinachtsabend-Label", panWALC.BackColor.ToArgb.ToString)
         SaveSetting("Cars-Management", "Settings", "Weinachten", panColorWN.BackColor.ToArgb.ToString)
         SaveSetting("Cars-Management", "Settings", "Weinachten-Label", panWLC.BackColor.ToArgb.ToString)
-        SaveSetting("Cars-Management", "Settings", "Stephanstag", PanCololorSt.BackColor.ToArgb.ToString)
+        SaveSetting("Cars-Management", "Settings", "Stephanstag", panColorSt.BackColor.ToArgb.ToString)
         SaveSetting("Cars-Management", "Settings", "Stephanstag-Label", panSTLC.BackColor.ToArgb.ToString)
 
         ' A typed path is kept as well; the default path beside the program is not written into the setting.

@@ -54,7 +54,7 @@ Partial Public Class frmSettings
     Friend WithEvents panColorWN As Panel
     Friend WithEvents cmdWeihnachtenColor As fsButton.fsButton
     Friend WithEvents cmdStephanstag As fsButton.fsButton
-    Friend WithEvents PanCololorSt As Panel
+    Friend WithEvents panColorSt As Panel
     Friend WithEvents CmdSTLC As fsButton.fsButton
     Friend WithEvents panSTLC As Panel
     Friend WithEvents CmdWLC As fsButton.fsButton
