@@ -417,14 +417,11 @@ Namespace Global.Microsoft.Office.Interop.Access.Dao
         Private Function Find(ByVal index As Object) As [Property]
             Return Pick(All(), index, Function(p) p.Name)
         End Function
-        Public Function Item(ByVal index As Object) As [Property]
-            Dim p As [Property] = Find(index)
-            If p Is Nothing Then Fail(3270, "Property not found.")
-            Return p
-        End Function
-        Default Public ReadOnly Property Prop(ByVal index As Object) As [Property]
+        Default Public ReadOnly Property Item(ByVal index As Object) As [Property]
             Get
-                Return Item(index)
+                Dim p As [Property] = Find(index)
+                If p Is Nothing Then Fail(3270, "Property not found.")
+                Return p
             End Get
         End Property
         Public Sub Delete(ByVal Name As String)

@@ -55,14 +55,13 @@ Public Class frmErinnerung
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdClose.Click
-        Dim ID As Long, _Id As Long, Index As Integer
+        Dim ID As Long, Index As Integer
         If lvTermine.SelectedItems.Count > 0 Then
             ID = CLng(lvTermine.SelectedItems(0).SubItems(0).Text)
             Index = lvTermine.SelectedIndices(0)
         End If
         For Each itm In _items
-            _Id = itm.id
-            If _Id = ID Then
+            If itm.id = ID Then
                 itm.RemindAtSet = False
                 itm.RemindIn = 0
                 ' Reminded = True keeps the item out of every later rebuild.

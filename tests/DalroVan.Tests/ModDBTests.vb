@@ -70,7 +70,7 @@ Public Class ModDBTests
             Assert.Equal(TestDb.Scalar(template, "SELECT group_concat(name) FROM sqlite_master WHERE type = 'view'"),
                          TestDb.Scalar(work, "SELECT group_concat(name) FROM sqlite_master WHERE type = 'view'"))
             Dim rs As New ADODB.Recordset
-            rs.Open("Select * From Lizenzinfos", DalroVan.modMain.Conn, 3, 3)
+            rs.Open("Select * From Lizenzinfos", DalroVan.modMain.Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             Assert.True(rs.EOF)
             rs.Close()
         Finally

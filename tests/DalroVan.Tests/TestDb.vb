@@ -25,7 +25,7 @@ Public Class TestDb
             End Using
         End Using
         SaveSetting("Cars-Management", "Settings", "DBPfad", file)
-        If DalroVan.modMain.Conn.State <> 0 Then DalroVan.modMain.Conn.Close()
+        If DalroVan.modMain.Conn.State <> Data.ConnectionState.Closed Then DalroVan.modMain.Conn.Close()
         DalroVan.modMain.MainCLS.OpenConnection()
         Return file
     End Function
